@@ -1,0 +1,70 @@
+Imports Telerik.WinControls.UI
+
+Partial Class FrmAsociado
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btnFotoDescartar As System.Windows.Forms.Button
+    Friend WithEvents lblCategoria As System.Windows.Forms.Label
+    Friend WithEvents cbxCategoria As System.Windows.Forms.ComboBox
+    Friend WithEvents cmsFoto As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents btnVerZoom As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents gbxDatosPropietario As System.Windows.Forms.GroupBox
+    Friend WithEvents cbxTipoPropiedad As System.Windows.Forms.ComboBox
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents cbxTipoPropietario As System.Windows.Forms.ComboBox
+    Friend WithEvents Label75 As System.Windows.Forms.Label
+    Friend WithEvents Label76 As System.Windows.Forms.Label
+    Friend WithEvents Label78 As System.Windows.Forms.Label
+    Friend WithEvents Label79 As System.Windows.Forms.Label
+    Friend WithEvents txtUbicacion2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtUbicacion1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtValor2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtValor1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRentaMensual2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRentaMensual1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtGravamen2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtGravamen1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label80 As System.Windows.Forms.Label
+    Friend WithEvents Label81 As System.Windows.Forms.Label
+    Friend WithEvents Label82 As System.Windows.Forms.Label
+    Friend WithEvents txtAyNAcreedorHipotecario As System.Windows.Forms.TextBox
+    Friend WithEvents txtMarca As System.Windows.Forms.TextBox
+    Friend WithEvents cbxTipoPropiedadRodado As System.Windows.Forms.ComboBox
+    Friend WithEvents txtModelo As System.Windows.Forms.TextBox
+    Friend WithEvents txtValor As System.Windows.Forms.TextBox
+    Friend WithEvents Label83 As System.Windows.Forms.Label
+    Friend WithEvents txtPatente As System.Windows.Forms.TextBox
+    Friend WithEvents Label84 As System.Windows.Forms.Label
+    Friend WithEvents Label87 As System.Windows.Forms.Label
+    Friend WithEvents Label85 As System.Windows.Forms.Label
+    Friend WithEvents Label86 As System.Windows.Forms.Label
+    Friend WithEvents Label63 As System.Windows.Forms.Label
+    Friend WithEvents Label89 As System.Windows.Forms.Label
+    Friend WithEvents Label88 As System.Windows.Forms.Label
+    Friend WithEvents gbxAutorizacion As System.Windows.Forms.GroupBox
+    Friend WithEvents chkAutoriza As System.Windows.Forms.CheckBox
+    Friend WithEvents lblAutoriza As System.Windows.Forms.Label
+    Friend WithEvents InfoProvider As System.Windows.Forms.ErrorProvider
+    Friend WithEvents cmtMail As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents btnMailModificar As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents chkCategoria As System.Windows.Forms.CheckBox
+    Friend WithEvents flpDietas As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents spcCobradorObserv As System.Windows.Forms.SplitContainer
+    Friend WithEvents lblImporteCuota As System.Windows.Forms.Label
+    Friend WithEvents btnModificarCuota As System.Windows.Forms.Button
+    Friend WithEvents btnTrabLocalidad As System.Windows.Forms.Button
+    Friend WithEvents txtTrabAntiguedad As System.Windows.Forms.TextBox
+    Friend WithEvents chkTrabAntiguedad As System.Windows.Forms.CheckBox
+    Friend WithEvents chkTrabIngreso As System.Windows.Forms.CheckBox
+    Friend WithEvents txtTrabOficina As System.Windows.Forms.TextBox
+    Friend WithEvents txtTrabSector As System.Windows.Forms.TextBox
+    Friend WithEvents Label91 As System.Windows.Forms.Label
+    Friend WithEvents lblTrabLocalidad As System.Windows.Forms.Label
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents Label90 As System.Windows.Forms.Label
+    Friend WithEvents btnMailBajar As System.Windows.Forms.Button
+    Friend WithEvents btnMailSubir As System.Windows.Forms.Button
+    Friend WithEvents TabFidelizacion As System.Windows.Forms.TabPage
+    Friend WithEvents lblNumImg As System.Windows.Forms.Label
+    Friend WithEvents btnAutorizaCredito As System.Windows.Forms.Button
+End Class
