@@ -1,0 +1,59 @@
+-- The tables that modEntidad reads and writes, named after the modEntities data classes.
+SET NAMES utf8mb4;
+
+CREATE TABLE empresa (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  razonsocial VARCHAR(150) NOT NULL DEFAULT '',
+  cuit VARCHAR(20) NOT NULL DEFAULT ''
+);
+
+CREATE TABLE entidad (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  apellido VARCHAR(100) NOT NULL DEFAULT '',
+  nombre VARCHAR(100) NOT NULL DEFAULT '',
+  cuil VARCHAR(20) NOT NULL DEFAULT '',
+  sexo VARCHAR(20) NOT NULL DEFAULT '',
+  estado_civil VARCHAR(30) NOT NULL DEFAULT '',
+  domicilio VARCHAR(200) NOT NULL DEFAULT '',
+  fecha_nacimiento DATETIME NOT NULL DEFAULT '1900-01-01',
+  tipo_documento VARCHAR(10) NOT NULL DEFAULT '',
+  nro_documento BIGINT NOT NULL DEFAULT 0,
+  iva VARCHAR(60) NOT NULL DEFAULT '',
+  foto MEDIUMBLOB NULL,
+  observacion TEXT NULL,
+  baja TINYINT(1) NOT NULL DEFAULT 0,
+  fecha_baja DATETIME NOT NULL DEFAULT '1900-01-01',
+  localidad_id INT NOT NULL DEFAULT 0
+);
+
+CREATE TABLE usuario (
+  entidad_id INT PRIMARY KEY,
+  usuario VARCHAR(100) NOT NULL DEFAULT '',
+  password VARCHAR(64) NOT NULL DEFAULT '',
+  sistema VARCHAR(100) NOT NULL DEFAULT '',
+  activo TINYINT(1) NOT NULL DEFAULT 1,
+  superusuario TINYINT(1) NOT NULL DEFAULT 0
+);
+
+CREATE TABLE sucursal (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  nro INT NOT NULL DEFAULT 0,
+  nombre VARCHAR(100) NOT NULL DEFAULT '',
+  empresa_id INT NOT NULL,
+  entidad_id INT NOT NULL DEFAULT 0,
+  localidad_id INT NOT NULL DEFAULT 0,
+  direccion VARCHAR(200) NOT NULL DEFAULT '',
+  telefono VARCHAR(50) NOT NULL DEFAULT '',
+  celular VARCHAR(50) NOT NULL DEFAULT '',
+  marca VARCHAR(100) NOT NULL DEFAULT '',
+  activa TINYINT(1) NOT NULL DEFAULT 1
+);
+
+CREATE TABLE parametro (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  nombre VARCHAR(100) NOT NULL UNIQUE,
+  valor TEXT NULL,
+  descripcion VARCHAR(255) NOT NULL DEFAULT '',
+  acceso INT NOT NULL DEFAULT 0,
+  modulo VARCHAR(50) NOT NULL DEFAULT ''
+);

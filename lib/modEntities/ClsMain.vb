@@ -1,0 +1,20 @@
+''' <summary>Base of the Cls* controllers: the session's connection and transaction.</summary>
+Public Class ClsMain
+    Public Function getConn() As MySqlConnection
+        Return ClsVariablesSesion.Instancia.getConn
+    End Function
+
+    Public Function gettrn() As MySqlTransaction
+        Return ClsVariablesSesion.Instancia.getTrn
+    End Function
+
+    Public Sub IniciarTrn()
+        ClsVariablesSesion.Instancia.IniciarTrn()
+    End Sub
+
+    Public Shared ReadOnly Property FechaHoy As Date
+        Get
+            Return ClsVariablesSesion.Instancia.FechaHoy
+        End Get
+    End Property
+End Class

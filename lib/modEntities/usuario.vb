@@ -1,0 +1,15 @@
+''' <summary>A user of the system: a person (entidad) with a row in table usuario keyed by its entidad_id.</summary>
+Public Class usuario
+    Inherits entidad
+
+    Public Property entidad_id As Integer
+    Public Property usuario As String = ""
+    Public Property password As String = ""
+    Public Property sistema As String = ""
+    Public Property activo As Boolean = True
+    Public Property superusuario As Boolean
+
+    Public Sub FillByUsuario(entidadId As Integer, conn As MySqlConnection)
+        Llenar(Me, conn, "SELECT e.*, u.* FROM usuario u JOIN entidad e ON e.id=u.entidad_id WHERE u.entidad_id=@p0", entidadId)
+    End Sub
+End Class
