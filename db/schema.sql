@@ -4,7 +4,8 @@ SET NAMES utf8mb4;
 CREATE TABLE empresa (
   id INT AUTO_INCREMENT PRIMARY KEY,
   razonsocial VARCHAR(150) NOT NULL DEFAULT '',
-  cuit VARCHAR(20) NOT NULL DEFAULT ''
+  cuit VARCHAR(20) NOT NULL DEFAULT '',
+  domicilio VARCHAR(200) NOT NULL DEFAULT ''
 );
 
 CREATE TABLE entidad (
@@ -56,4 +57,77 @@ CREATE TABLE parametro (
   descripcion VARCHAR(255) NOT NULL DEFAULT '',
   acceso INT NOT NULL DEFAULT 0,
   modulo VARCHAR(50) NOT NULL DEFAULT ''
+);
+
+CREATE TABLE permiso (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  codigo VARCHAR(100) NOT NULL UNIQUE,
+  descripcion VARCHAR(255) NOT NULL DEFAULT ''
+);
+
+CREATE TABLE usuario_permiso (
+  usuario_id INT NOT NULL,
+  codigo VARCHAR(100) NOT NULL,
+  PRIMARY KEY (usuario_id, codigo)
+);
+
+CREATE TABLE enumerado (
+  lista VARCHAR(50) NOT NULL,
+  valor VARCHAR(100) NOT NULL,
+  orden INT NOT NULL DEFAULT 0,
+  PRIMARY KEY (lista, valor)
+);
+
+CREATE TABLE pais (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  nombre VARCHAR(100) NOT NULL
+);
+
+CREATE TABLE provincia (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  pais_id INT NOT NULL,
+  nombre VARCHAR(100) NOT NULL
+);
+
+CREATE TABLE localidad (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  provincia_id INT NOT NULL,
+  nombre VARCHAR(100) NOT NULL,
+  cp VARCHAR(10) NOT NULL DEFAULT ''
+);
+
+CREATE TABLE telefono (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  entidad_id INT NOT NULL,
+  tipo VARCHAR(30) NOT NULL DEFAULT '',
+  cod_area VARCHAR(10) NOT NULL DEFAULT '',
+  numero VARCHAR(30) NOT NULL DEFAULT '',
+  horario_manana VARCHAR(30) NOT NULL DEFAULT '',
+  horario_tarde VARCHAR(30) NOT NULL DEFAULT '',
+  observaciones VARCHAR(255) NOT NULL DEFAULT ''
+);
+
+CREATE TABLE mail (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  entidad_id INT NOT NULL,
+  direccion VARCHAR(100) NOT NULL DEFAULT '',
+  dominio VARCHAR(100) NOT NULL DEFAULT '',
+  contacto VARCHAR(100) NOT NULL DEFAULT ''
+);
+
+CREATE TABLE relacion (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  entidad_id_Origen INT NOT NULL,
+  entidad_id_Destino INT NOT NULL,
+  relacion VARCHAR(50) NOT NULL DEFAULT ''
+);
+
+CREATE TABLE entidad_cuenta (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  entidad_id INT NOT NULL DEFAULT 0,
+  descripcion VARCHAR(150) NOT NULL DEFAULT '',
+  tipo VARCHAR(30) NOT NULL DEFAULT '',
+  banco VARCHAR(100) NOT NULL DEFAULT '',
+  cbu VARCHAR(22) NOT NULL DEFAULT '',
+  cuit VARCHAR(20) NOT NULL DEFAULT ''
 );

@@ -76,6 +76,8 @@ Friend Module Datos
             End If
             p.SetValue(obj, v)
         Next
+        ' A row read from the table is neither new nor changed.
+        Propiedad(obj, "EstadoFila")?.SetValue(obj, "")
     End Sub
 
     Private Function Valor(obj As Object, nombre As String) As Object

@@ -1,10 +1,31 @@
 ''' <summary>A company that owns branches (table empresa).</summary>
 Public Class empresa
+    Private Const Columnas As String = "razonsocial,cuit,domicilio"
+
+    Public Property EstadoFila As String = "N"
     Public Property id As Integer
     Public Property razonsocial As String = ""
     Public Property cuit As String = ""
+    Public Property domicilio As String = ""
 
     Public Sub FillByempresa(id As Integer, conn As MySqlConnection)
         Llenar(Me, conn, "SELECT * FROM empresa WHERE id=@p0", id)
+    End Sub
+
+    Public Shared Function FillList(conn As MySqlConnection) As List(Of empresa)
+        Return Lista(Of empresa)(conn, "SELECT * FROM empresa ORDER BY razonsocial")
+    End Function
+
+    Public Function Insert(conn As MySqlConnection, trn As MySqlTransaction) As Integer
+        id = Insertar(conn, trn, "empresa", Me, Columnas)
+        Return id
+    End Function
+
+    Public Sub Update(conn As MySqlConnection, trn As MySqlTransaction)
+        Actualizar(conn, trn, "empresa", Me, Columnas)
+    End Sub
+
+    Public Sub Delete(conn As MySqlConnection, trn As MySqlTransaction)
+        Ejecutar(conn, trn, "DELETE FROM empresa WHERE id=@p0", id)
     End Sub
 End Class

@@ -2,6 +2,8 @@
 Public Class entidad
     Friend Const Columnas As String = "apellido,nombre,cuil,sexo,estado_civil,domicilio,fecha_nacimiento,tipo_documento,nro_documento,iva,foto,observacion,baja,fecha_baja,localidad_id"
 
+    ''' <summary>"N" new, "U" changed, "D" to delete, "" as read.</summary>
+    Public Property EstadoFila As String = "N"
     Public Property id As Integer
     Public Property apellido As String = ""
     Public Property nombre As String = ""
@@ -19,9 +21,88 @@ Public Class entidad
     Public Property fecha_baja As Date = New Date(1900, 1, 1)
     Public Property localidad_id As Integer
 
+    Public ReadOnly Property AyN As String
+        Get
+            Return Trim(apellido & " " & nombre)
+        End Get
+    End Property
+
+    Private _Localidad As localidad
+    Public Property Localidad As localidad
+        Get
+            If _Localidad Is Nothing OrElse _Localidad.id <> localidad_id Then
+                _Localidad = New localidad
+                _Localidad.FillBylocalidad(localidad_id, ClsVariablesSesion.Instancia.getConn)
+            End If
+            Return _Localidad
+        End Get
+        Set(value As localidad)
+            _Localidad = value
+            If value IsNot Nothing Then localidad_id = value.id
+        End Set
+    End Property
+
+    Private _lst_Telefono As List(Of telefono)
+    Public Property lst_Telefono As List(Of telefono)
+        Get
+            If _lst_Telefono Is Nothing Then _lst_Telefono = telefono.FillListByEntidad(id, ClsVariablesSesion.Instancia.getConn)
+            Return _lst_Telefono
+        End Get
+        Set(value As List(Of telefono))
+            _lst_Telefono = value
+        End Set
+    End Property
+
+    Private _lstMail As List(Of mail)
+    Public Property lstMail As List(Of mail)
+        Get
+            If _lstMail Is Nothing Then _lstMail = mail.FillListByEntidad(id, ClsVariablesSesion.Instancia.getConn)
+            Return _lstMail
+        End Get
+        Set(value As List(Of mail))
+            _lstMail = value
+        End Set
+    End Property
+
+    Private _lst_Relacion As List(Of relacion)
+    Public Property lst_Relacion As List(Of relacion)
+        Get
+            If _lst_Relacion Is Nothing Then _lst_Relacion = relacion.FillListByEntidad(id, ClsVariablesSesion.Instancia.getConn)
+            Return _lst_Relacion
+        End Get
+        Set(value As List(Of relacion))
+            _lst_Relacion = value
+        End Set
+    End Property
+
+    Private _lstEntidadCuenta As List(Of entidad_cuenta)
+    Public Property lstEntidadCuenta As List(Of entidad_cuenta)
+        Get
+            If _lstEntidadCuenta Is Nothing Then _lstEntidadCuenta = entidad_cuenta.FillListByEntidad(id, ClsVariablesSesion.Instancia.getConn)
+            Return _lstEntidadCuenta
+        End Get
+        Set(value As List(Of entidad_cuenta))
+            _lstEntidadCuenta = value
+        End Set
+    End Property
+
     Public Sub FillByentidad(id As Integer, conn As MySqlConnection)
         Llenar(Me, conn, "SELECT * FROM entidad WHERE id=@p0", id)
     End Sub
+
+    ''' <summary>
+    ''' The people whose surname, name and CUIT contain the texts given and whose document is dni (0: any),
+    ''' among all ("TODOS") or among the clients, suppliers or users; those de baja only when conBajas.
+    ''' </summary>
+    Public Shared Function FillListByFilter(conn As MySqlConnection, apellido As String, nombre As String, dni As UInt32,
+                                            razonSocial As String, tipo As String, conBajas As Boolean, cuil As String) As List(Of entidad)
+        Dim sql = "SELECT e.* FROM entidad e WHERE e.apellido LIKE @p0 AND e.nombre LIKE @p1 AND e.cuil LIKE @p2 AND (@p3=0 OR e.nro_documento=@p3)" &
+                  " AND (@p4 OR e.baja=0)"
+        Dim tabla = Choose(Array.IndexOf({"CLIENTES", "PROVEEDORES", "USUARIOS"}, UCase(tipo)) + 1, "cliente", "proveedor", "usuario")
+        If tabla IsNot Nothing Then sql &= " AND EXISTS (SELECT 1 FROM " & tabla & " t WHERE t.entidad_id=e.id)"
+        Return Lista(Of entidad)(conn, sql & " ORDER BY e.apellido, e.nombre",
+                                 "%" & apellido & "%", "%" & nombre & "%", "%" & cuil & "%", CLng(dni), conBajas)
+    End Function
 
     Public Function Insert(conn As MySqlConnection, trn As MySqlTransaction) As Integer
         id = Insertar(conn, trn, "entidad", Me, Columnas)

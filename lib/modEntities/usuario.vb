@@ -12,4 +12,9 @@ Public Class usuario
     Public Sub FillByUsuario(entidadId As Integer, conn As MySqlConnection)
         Llenar(Me, conn, "SELECT e.*, u.* FROM usuario u JOIN entidad e ON e.id=u.entidad_id WHERE u.entidad_id=@p0", entidadId)
     End Sub
+
+    ''' <summary>Loads the active user with that login and hashed password; False when there is none.</summary>
+    Public Function FillByLogin(login As String, passwordMd5 As String, conn As MySqlConnection) As Boolean
+        Return Llenar(Me, conn, "SELECT e.*, u.* FROM usuario u JOIN entidad e ON e.id=u.entidad_id WHERE u.usuario=@p0 AND u.password=@p1 AND u.activo=1", login, passwordMd5)
+    End Function
 End Class

@@ -1,0 +1,89 @@
+Imports System.IO
+Imports System.Security.Cryptography
+Imports System.Text
+
+''' <summary>General helpers of the program: checks of tax and bank codes, text, key and image handling.</summary>
+Public Module FuncUtiles
+
+    Private Function Digitos(texto As String) As String
+        Return New String((If(texto, "")).Where(Function(c) Char.IsDigit(c)).ToArray)
+    End Function
+
+    ''' <summary>An Argentine CUIT/CUIL: 11 digits (dashes allowed) whose last is the modulo 11 check digit.</summary>
+    Public Function CuitValido(cuit As String) As Boolean
+        Dim d = Digitos(cuit)
+        If d.Length <> 11 Then Return False
+        Dim pesos() As Integer = {5, 4, 3, 2, 7, 6, 5, 4, 3, 2}
+        Dim suma = Enumerable.Range(0, 10).Sum(Function(i) Val(d(i)) * pesos(i))
+        Dim verificador = 11 - suma Mod 11
+        If verificador = 11 Then verificador = 0
+        If verificador = 10 Then verificador = 9
+        Return verificador = Val(d(10))
+    End Function
+
+    ''' <summary>An Argentine CBU: 22 digits, the 8th and the 22nd the check digits of the bank block and of the account block.</summary>
+    Public Function CbuValido(cbu As String) As Boolean
+        If cbu Is Nothing OrElse cbu.Length <> 22 OrElse Digitos(cbu).Length <> 22 Then Return False
+        Return BloqueCbuValido(cbu.Substring(0, 8), {7, 1, 3, 9, 7, 1, 3}) AndAlso
+               BloqueCbuValido(cbu.Substring(8, 14), {3, 9, 7, 1, 3, 9, 7, 1, 3, 9, 7, 1, 3})
+    End Function
+
+    Private Function BloqueCbuValido(bloque As String, pesos() As Integer) As Boolean
+        Dim suma = Enumerable.Range(0, pesos.Length).Sum(Function(i) Val(bloque(i)) * pesos(i))
+        Return (10 - suma Mod 10) Mod 10 = Val(bloque(pesos.Length))
+    End Function
+
+    ''' <summary>
+    ''' The key to let through a KeyPress on a numeric box: digits and control keys; unless soloEnteros,
+    ''' one decimal separator and at most decimales digits after it. Any other key becomes Chr(0).
+    ''' </summary>
+    Public Function contDecimal(sender As Object, tecla As Char, soloEnteros As Boolean, decimales As Integer) As Char
+        If Char.IsControl(tecla) Then Return tecla
+        Dim texto As String = If(TryCast(sender, Control)?.Text, "")
+        If tecla = "."c OrElse tecla = ","c Then
+            If soloEnteros OrElse texto.IndexOfAny({"."c, ","c}) >= 0 Then Return Chr(0)
+            Return tecla
+        End If
+        If Not Char.IsDigit(tecla) Then Return Chr(0)
+        Dim separador = texto.IndexOfAny({"."c, ","c})
+        Dim caja = TryCast(sender, TextBox)
+        If separador >= 0 AndAlso caja IsNot Nothing AndAlso caja.SelectionStart > separador AndAlso
+           texto.Length - separador - 1 >= decimales AndAlso caja.SelectionLength = 0 Then Return Chr(0)
+        Return tecla
+    End Function
+
+    ''' <summary>texto filled with relleno up to largo characters, on the left when izquierda, else on the right.</summary>
+    Public Function CerosAIzq(texto As String, largo As Integer, relleno As String, izquierda As Boolean) As String
+        texto = If(texto, "")
+        Return If(izquierda, texto.PadLeft(largo, relleno(0)), texto.PadRight(largo, relleno(0)))
+    End Function
+
+    Public Function Bytes2Image(bytes As Byte()) As Image
+        If bytes Is Nothing OrElse bytes.Length = 0 Then Return Nothing
+        Using ms As New MemoryStream(bytes)
+            Return New Bitmap(Image.FromStream(ms))
+        End Using
+    End Function
+
+    Public Function Image2Bytes(imagen As Image) As Byte()
+        If imagen Is Nothing Then Return Nothing
+        Using ms As New MemoryStream
+            imagen.Save(ms, Imaging.ImageFormat.Png)
+            Return ms.ToArray
+        End Using
+    End Function
+
+    ''' <summary>An image picked from a file by the user; Nothing when none is chosen.</summary>
+    Public Function NewImage() As Image
+        Using dlg As New OpenFileDialog With {.Filter = "Imágenes|*.png;*.jpg;*.jpeg;*.bmp;*.gif|Todos|*.*"}
+            If dlg.ShowDialog <> DialogResult.OK Then Return Nothing
+            Return Bytes2Image(File.ReadAllBytes(dlg.FileName))
+        End Using
+    End Function
+
+    Public Function generarMD5(texto As String) As String
+        Using md5 As MD5 = MD5.Create
+            Return String.Concat(md5.ComputeHash(Encoding.UTF8.GetBytes(texto)).Select(Function(b) b.ToString("x2")))
+        End Using
+    End Function
+End Module
