@@ -5,10 +5,10 @@ Public Module Dialogos
         Esperar(Function() Application.OpenForms.OfType(Of T).FirstOrDefault(Function(f) f.Visible), accion)
     End Sub
 
-    ''' <summary>Answers the next message box by clicking its button with that text (e.g. "Yes", "OK").</summary>
-    Public Sub Responder(boton As String)
+    ''' <summary>Answers the next message box with that result (e.g. DialogResult.Yes).</summary>
+    Public Sub Responder(respuesta As DialogResult)
         Esperar(Function() Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso f.GetType.Name = "MessageBoxForm"),
-                Sub(f As Form) Botones(f).First(Function(b) b.Text.Replace("&", "") = boton).PerformClick())
+                Sub(f As Form) f.DialogResult = respuesta)
     End Sub
 
     Private Sub Esperar(Of T As Form)(buscar As Func(Of T), accion As Action(Of T))
@@ -22,13 +22,4 @@ Public Module Dialogos
                                End Sub
         reloj.Start()
     End Sub
-
-    Private Iterator Function Botones(c As Control) As IEnumerable(Of Button)
-        For Each h As Control In c.Controls
-            If TypeOf h Is Button Then Yield DirectCast(h, Button)
-            For Each b In Botones(h)
-                Yield b
-            Next
-        Next
-    End Function
 End Module

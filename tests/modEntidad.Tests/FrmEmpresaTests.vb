@@ -62,15 +62,8 @@ Public Class FrmEmpresaTests
         Dim emp = NuevaEmpresa()
         Using frm = Abrir()
             Elegir(frm, emp.id)
-            ' Answers Yes to the confirmation box once it is open.
-            Dim t As New Timer With {.Interval = 200}
-            AddHandler t.Tick, Sub()
-                                   Dim caja = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Modal)
-                                   If caja IsNot Nothing Then t.Stop() : caja.DialogResult = DialogResult.Yes
-                               End Sub
-            t.Start()
+            Dialogos.Responder(DialogResult.Yes)
             frm.btnEliminar.PerformClick()
-            t.Dispose()
             Assert.Null(Leer(emp.id))
         End Using
     End Sub
