@@ -131,3 +131,7 @@ CREATE TABLE entidad_cuenta (
   cbu VARCHAR(22) NOT NULL DEFAULT '',
   cuit VARCHAR(20) NOT NULL DEFAULT ''
 );
+
+CREATE TABLE cliente (
+  entidad_id INT PRIMARY KEY
+);
