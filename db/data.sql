@@ -19,3 +19,4 @@ INSERT INTO provincia (id, pais_id, nombre) VALUES (1, 1, 'BUENOS AIRES'), (2, 1
 INSERT INTO localidad (id, provincia_id, nombre, cp) VALUES (1, 1, 'LA PLATA', '1900'), (2, 1, 'MAR DEL PLATA', '7600'), (3, 2, 'CORDOBA', '5000'), (4, 3, 'ASUNCION', '1001');
 UPDATE entidad SET localidad_id = 1;
 UPDATE sucursal SET localidad_id = 1;
+INSERT INTO enumerado (lista, valor, orden) VALUES ('FUENTE_TIPO', 'EVENTO', 1), ('FUENTE_TIPO', 'ENTIDAD', 2);

@@ -70,4 +70,53 @@ Public Class ClsEnumerados
             _Paises = value
         End Set
     End Property
+    Private _Profesiones As List(Of profesion)
+    Public Property Profesiones As List(Of profesion)
+        Get
+            If _Profesiones Is Nothing Then _Profesiones = profesion.FillList(ClsVariablesSesion.Instancia.getConn)
+            Return _Profesiones
+        End Get
+        Set(value As List(Of profesion))
+            _Profesiones = value
+        End Set
+    End Property
+
+    Private _Ocupaciones As List(Of ocupacion)
+    Public Property Ocupaciones As List(Of ocupacion)
+        Get
+            If _Ocupaciones Is Nothing Then _Ocupaciones = ocupacion.FillList(ClsVariablesSesion.Instancia.getConn)
+            Return _Ocupaciones
+        End Get
+        Set(value As List(Of ocupacion))
+            _Ocupaciones = value
+        End Set
+    End Property
+
+    Private _Hobbies As List(Of hobbie)
+    Public Property Hobbies As List(Of hobbie)
+        Get
+            If _Hobbies Is Nothing Then _Hobbies = hobbie.FillList(ClsVariablesSesion.Instancia.getConn)
+            Return _Hobbies
+        End Get
+        Set(value As List(Of hobbie))
+            _Hobbies = value
+        End Set
+    End Property
+
+    Private _lstFuente As List(Of fuente)
+    Public Property lstFuente As List(Of fuente)
+        Get
+            If _lstFuente Is Nothing Then _lstFuente = fuente.FillList(ClsVariablesSesion.Instancia.getConn)
+            Return _lstFuente
+        End Get
+        Set(value As List(Of fuente))
+            _lstFuente = value
+        End Set
+    End Property
+
+    Public ReadOnly Property lst_Fuente_tipo As List(Of String)
+        Get
+            Return Valores("FUENTE_TIPO")
+        End Get
+    End Property
 End Class

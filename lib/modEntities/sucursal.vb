@@ -15,4 +15,7 @@ Public Class sucursal
     Public Sub FillBysucursal(id As Integer, conn As MySqlConnection)
         Llenar(Me, conn, "SELECT * FROM sucursal WHERE id=@p0", id)
     End Sub
+
+    ''' <summary>The branch's window icon (.ico bytes); Nothing when it has none.</summary>
+    Public Property pic_icon As Byte()
 End Class

@@ -86,4 +86,18 @@ Public Module FuncUtiles
             Return String.Concat(md5.ComputeHash(Encoding.UTF8.GetBytes(texto)).Select(Function(b) b.ToString("x2")))
         End Using
     End Function
+
+    ''' <summary>Whether texto holds every word of palabras, ignoring case; any texto does when palabras has none.</summary>
+    Public Function ContienePalabras(texto As String, palabras As String) As Boolean
+        Dim t = If(texto, "").ToUpperInvariant
+        Return If(palabras, "").ToUpperInvariant.Split({" "c}, StringSplitOptions.RemoveEmptyEntries).All(Function(p) t.Contains(p))
+    End Function
+
+    ''' <summary>The icon held in bytes (.ico); Nothing when there are none.</summary>
+    Public Function Bytes2Icon(bytes As Byte()) As Icon
+        If bytes Is Nothing OrElse bytes.Length = 0 Then Return Nothing
+        Using ms As New MemoryStream(bytes)
+            Return New Icon(ms)
+        End Using
+    End Function
 End Module

@@ -1,0 +1,3 @@
+''' <summary>A client (asociado) of the company.</summary>
+Public Class cliente
+End Class
