@@ -58,6 +58,7 @@ Public Class FrmFuente
             FuenteDataGridView.Enabled = False
             Panel2.Enabled = True
             Cls.Fuente = FuenteBindingSource.Item(FuenteBindingSource.Position)
+            Cls.Fuente.EstadoFila = "U"c
         End If
     End Sub
 

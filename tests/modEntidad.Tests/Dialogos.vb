@@ -7,7 +7,7 @@ Public Module Dialogos
 
     ''' <summary>Answers the next message box with that result (e.g. DialogResult.Yes).</summary>
     Public Sub Responder(respuesta As DialogResult)
-        Esperar(Function() Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso f.GetType.Name = "MessageBoxForm"),
+        Esperar(Function() Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso f.GetType.Name = "MessageBoxForm" AndAlso f.DialogResult = DialogResult.None),
                 Sub(f As Form) f.DialogResult = respuesta)
     End Sub
 
