@@ -64,13 +64,10 @@ Public Class FrmEntidad
     Private Sub btnEditTel_Click(sender As Object, e As EventArgs) Handles btnEditTel.Click
         Dim tel As telefono = TelefonoBindingSource.Current
         If tel Is Nothing Then Exit Sub
-        Dim Dlg As New FrmTelefono(tel)
+        Dim Dlg As New FrmTelefono With {.ObjTelefono = tel}
         If Dlg.ShowDialog = DialogResult.OK Then
-            Dim editado As telefono = Dlg.Tag
-            Dim lista = Cls.Entidad.lst_Telefono
-            lista(lista.IndexOf(tel)) = editado
             ' A phone not yet saved stays new.
-            editado.EstadoFila = If(editado.id > 0, "U", "N")
+            If tel.id > 0 Then tel.EstadoFila = "U"
             MostrarTelefonos()
         End If
     End Sub

@@ -45,4 +45,20 @@ Public Class DlgEntidadTests
             Assert.Equal({otra.id}, dlg.dgvEntidades.Rows.Cast(Of DataGridViewRow).Select(Function(r) CType(r.DataBoundItem, entidad).id))
         End Using
     End Sub
+    <Fact>
+    Public Sub NuevaPersonaSeCreaEnFrmPersonaYQuedaElegida()
+        BaseDatos.Conectar()
+        Dim apellido = "Nueva" & Guid.NewGuid.ToString("N").Substring(0, 8)
+        Using dlg As New DlgEntidad("Todos")
+            dlg.Show()
+            Dialogos.AlAbrir(Of FrmPersona)(Sub(f)
+                                                f.txtApellido.Text = apellido
+                                                f.BtnGuardar.PerformClick()
+                                            End Sub)
+            dlg.btnNuevo.PerformClick()
+            dlg.btnAceptar.PerformClick()
+            Assert.Equal(apellido, CType(dlg.Tag, entidad).apellido)
+            Assert.Single(entidad.FillListByFilter(ClsVariablesSesion.Instancia.getConn, apellido, "", 0UI, "", "TODOS", False, ""))
+        End Using
+    End Sub
 End Class
