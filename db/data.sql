@@ -19,3 +19,15 @@ INSERT INTO provincia (id, pais_id, nombre) VALUES (1, 1, 'BUENOS AIRES'), (2, 1
 INSERT INTO localidad (id, provincia_id, nombre, cp) VALUES (1, 1, 'LA PLATA', '1900'), (2, 1, 'MAR DEL PLATA', '7600'), (3, 2, 'CORDOBA', '5000'), (4, 3, 'ASUNCION', '1001');
 UPDATE entidad SET localidad_id = 1;
 UPDATE sucursal SET localidad_id = 1;
+
+-- Characteristics: the types that Form1's FrmCaracteristica and FrmAsociado's diagnosis picker open, and
+-- entidad 165169 with its "CLIENTE_" characteristics for Form1's FrmCaracteristicasDinam.
+INSERT INTO caracteristica (id, tipo, descripcion, color, detalle) VALUES
+  (1, 'ESTADO ORDEN PENDIENTE', 'EN PREPARACION', -256, 'La orden se está armando'),
+  (2, 'ESTADO ORDEN PENDIENTE', 'DEMORADA', -65536, 'Falta mercadería'),
+  (3, 'DIAGNOSTICO', 'CELIAQUIA', 0, ''), (4, 'DIAGNOSTICO', 'DIABETES', 0, ''), (5, 'DIAGNOSTICO', 'HIPERTENSION', 0, ''),
+  (6, 'CLIENTE_RUBRO', 'COMERCIO', 0, ''), (7, 'CLIENTE_RUBRO', 'INDUSTRIA', 0, ''), (8, 'CLIENTE_RUBRO', 'SERVICIOS', 0, ''),
+  (9, 'CLIENTE_ZONA', 'NORTE', 0, ''), (10, 'CLIENTE_ZONA', 'SUR', 0, ''),
+  (11, 'CLIENTE_CANAL', 'MOSTRADOR', 0, ''), (12, 'CLIENTE_CANAL', 'WEB', 0, '');
+INSERT INTO entidad (id, apellido, nombre, tipo_documento, nro_documento, localidad_id) VALUES (165169, 'Cliente', 'Con Características', 'DNI', 20165169, 1);
+INSERT INTO entidad_caracteristica (entidad_id, caracteristica_id) VALUES (165169, 6), (165169, 10);

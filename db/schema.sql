@@ -131,3 +131,25 @@ CREATE TABLE entidad_cuenta (
   cbu VARCHAR(22) NOT NULL DEFAULT '',
   cuit VARCHAR(20) NOT NULL DEFAULT ''
 );
+
+CREATE TABLE sucursal_adicional (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  sucursal_id INT NOT NULL,
+  clave VARCHAR(100) NOT NULL,
+  valor VARCHAR(255) NOT NULL DEFAULT ''
+);
+
+CREATE TABLE caracteristica (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  tipo VARCHAR(100) NOT NULL,
+  descripcion VARCHAR(150) NOT NULL DEFAULT '',
+  color INT NOT NULL DEFAULT 0,
+  imagen MEDIUMBLOB NULL,
+  detalle VARCHAR(255) NOT NULL DEFAULT ''
+);
+
+CREATE TABLE entidad_caracteristica (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  entidad_id INT NOT NULL,
+  caracteristica_id INT NOT NULL
+);

@@ -67,7 +67,7 @@ Public Class DlgSucursal
         Me.Close()
     End Sub
 
-    Private Sub dgv_DataBindingComplete(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewBindingCompleteEventArgs) Handles dgv.DataBindingComplete
+    Private Sub dgv_DataBindingComplete(ByVal sender As Object, ByVal e As EventArgs) Handles dgv.DataBindingComplete, dgv.SelectionChanged
         ' Re-evaluated after every rebind, so an empty filter result disables selecting.
         btnSeleccionar.Enabled = dgv.CurrentRow IsNot Nothing AndAlso dgv.SelectedRows.Count > 0
     End Sub

@@ -70,4 +70,54 @@ Public Class ClsEnumerados
             _Paises = value
         End Set
     End Property
+
+    Private _lst_Sucursal As List(Of sucursal)
+    ''' <summary>Every branch, active or not, by name.</summary>
+    Public Property lst_Sucursal As List(Of sucursal)
+        Get
+            If _lst_Sucursal Is Nothing Then _lst_Sucursal = Lista(Of sucursal)(ClsVariablesSesion.Instancia.getConn, "SELECT * FROM sucursal ORDER BY nombre")
+            Return _lst_Sucursal
+        End Get
+        Set(value As List(Of sucursal))
+            _lst_Sucursal = value
+        End Set
+    End Property
+
+    Private _lst_SucursalActivas As List(Of sucursal)
+    Public Property lst_SucursalActivas As List(Of sucursal)
+        Get
+            If _lst_SucursalActivas Is Nothing Then _lst_SucursalActivas = Lista(Of sucursal)(ClsVariablesSesion.Instancia.getConn, "SELECT * FROM sucursal WHERE activa=1 ORDER BY nombre")
+            Return _lst_SucursalActivas
+        End Get
+        Set(value As List(Of sucursal))
+            _lst_SucursalActivas = value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' The branches a user can be given to log in to, by company and name: the active ones (all with incluirInactivas),
+    ''' of every company or only the session's; recargar reads the branches again first.
+    ''' </summary>
+    Public Function get_lst_SucursalConLogin(soloEmpresaSesion As Boolean, incluirInactivas As Boolean, recargar As Boolean) As List(Of sucursal)
+        If recargar Then lst_Sucursal = Nothing
+        Dim empresaId = ClsVariablesSesion.Instancia.Empresa.id
+        Return lst_Sucursal.Where(Function(s) (incluirInactivas OrElse s.activa) AndAlso (Not soloEmpresaSesion OrElse s.empresa_id = empresaId)).
+            OrderBy(Function(s) s.v_EmpresaNombre).ThenBy(Function(s) s.nombre).ToList
+    End Function
+
+    Private _lstTiposCaracteristicas As List(Of String)
+    ''' <summary>The types of characteristic: the distinct values of caracteristica.tipo.</summary>
+    Public ReadOnly Property lstTiposCaracteristicas As List(Of String)
+        Get
+            If _lstTiposCaracteristicas Is Nothing Then
+                _lstTiposCaracteristicas = Tabla(ClsVariablesSesion.Instancia.getConn, "SELECT DISTINCT tipo FROM caracteristica ORDER BY tipo").
+                    Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))).ToList
+            End If
+            Return _lstTiposCaracteristicas
+        End Get
+    End Property
+
+    Public Sub ClearLstTiposCaracteristicas()
+        _lstTiposCaracteristicas = Nothing
+    End Sub
 End Class

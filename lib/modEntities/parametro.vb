@@ -4,7 +4,6 @@ Public Class parametro
     Public Property nombre As String = ""
     Public Property valor As String = ""
     Public Property descripcion As String = ""
-    Public Property acceso As Integer
     Public Property modulo As String = ""
 
     ''' <summary>The value of the setting; a missing one is added with its default and returned.</summary>
