@@ -1,3 +1,5 @@
+Imports System.Reflection
+
 ''' <summary>Acts on modal windows (dialogs, message boxes) that the code under test opens, from a timer that runs inside their modal loop.</summary>
 Public Module Dialogos
     ''' <summary>Runs accion on the next visible form of type T.</summary>
@@ -23,3 +25,30 @@ Public Module Dialogos
         reloj.Start()
     End Sub
 End Module
+
+''' <summary>Answers the message boxes that a click opens, recording their captions and texts.</summary>
+Friend Class RespondeMensajes
+    Implements IDisposable
+    Private WithEvents reloj As New Timer With {.Interval = 50}
+    Private ReadOnly respuesta As DialogResult
+    Public ReadOnly Property Mensajes As New List(Of String)
+
+    Public Sub New(respuesta As DialogResult)
+        Me.respuesta = respuesta
+        reloj.Start()
+    End Sub
+
+    Private Sub reloj_Tick(sender As Object, e As EventArgs) Handles reloj.Tick
+        For Each f In Application.OpenForms.Cast(Of Form).ToList
+            If f.GetType.Name = "MessageBoxForm" AndAlso f.Visible Then
+                Dim texto = f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)?.GetValue(f)
+                Mensajes.Add(f.Text & ": " & CStr(texto))
+                f.DialogResult = respuesta
+            End If
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        reloj.Dispose()
+    End Sub
+End Class
