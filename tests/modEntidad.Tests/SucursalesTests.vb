@@ -33,8 +33,17 @@ Public Class SucursalesTests
             frm.txtPrefijo.Text = "S7"
             frm.cbxEmpresa.SelectedValue = 1
             frm.cbxLocalidad.SelectedValue = 2
+            Dim persona As New entidad With {.apellido = nombre}
+            persona.Insert(ClsVariablesSesion.Instancia.getConn, Nothing)
+            Dialogos.AlAbrir(Of DlgEntidad)(Sub(d)
+                                                d.txtApellido.Text = nombre
+                                                d.btnBuscar.PerformClick()
+                                                d.btnAceptar.PerformClick()
+                                            End Sub)
+            frm.btnBuscarEnt.PerformClick()
+            Assert.Equal(persona.AyN, frm.lblEntidad.Text)
             frm.btnGuardar.PerformClick()
-            Dim id = CInt(Leer("SELECT id FROM sucursal WHERE nombre=@p0 AND nro=7 AND direccion='Calle 7' AND localidad_id=2 AND empresa_id=1 AND activa=1", nombre))
+            Dim id = CInt(Leer("SELECT id FROM sucursal WHERE nombre=@p0 AND nro=7 AND direccion='Calle 7' AND localidad_id=2 AND empresa_id=1 AND activa=1 AND entidad_id=@p1", nombre, persona.id))
             Assert.Equal("S7", Leer("SELECT valor FROM sucursal_adicional WHERE sucursal_id=@p0 AND clave='prefijo'", id))
             Assert.True(frm.dgvSucursal.Enabled)
 
