@@ -20,3 +20,22 @@ INSERT INTO localidad (id, provincia_id, nombre, cp) VALUES (1, 1, 'LA PLATA', '
 UPDATE entidad SET localidad_id = 1;
 UPDATE sucursal SET localidad_id = 1;
 INSERT INTO enumerado (lista, valor, orden) VALUES ('FUENTE_TIPO', 'EVENTO', 1), ('FUENTE_TIPO', 'ENTIDAD', 2);
+
+-- Clients: zones, categories, and the clients Form1's buttons name (2530 and 190 with a branch).
+INSERT INTO zona (id, nombre) VALUES (1, 'CENTRO'), (2, 'NORTE'), (3, 'SUR');
+INSERT INTO cliente_categoria (id, categoria, descripcion, padre_id, adicionales) VALUES
+  (1, 'MINORISTA', 'Clientes de mostrador', 0, '{}'),
+  (2, 'MAYORISTA', 'Clientes por mayor', 0, '{"ES_MAYORISTA":true}');
+INSERT INTO entidad (id, apellido, nombre, tipo_documento, nro_documento, cuil, domicilio, localidad_id) VALUES
+  (2, 'Socio', 'Prueba', 'DNI', 20000002, '', 'Calle 7 700', 1),
+  (5448, 'Gomez', 'Maria', 'DNI', 25544800, '27-25544800-0', 'Calle 50 1234', 1),
+  (31049, 'Lopez', 'Carlos', 'DNI', 31104900, '', 'Avenida 1 310', 1),
+  (2530, 'Distribuidora Norte', '', 'CUIT', 0, '30-70253000-4', 'Ruta 2 km 25', 2),
+  (190, 'Almacen El Sol', '', 'CUIT', 0, '30-70019000-1', 'Calle 19 190', 3);
+INSERT INTO cliente (entidad_id, fecha_alta) VALUES (2, '2020-01-01'), (5448, '2020-01-01'), (31049, '2020-01-01'), (2530, '2020-01-01'), (190, '2020-01-01');
+INSERT INTO cliente_cliente_cat (cliente_id, cliente_categoria_id) VALUES (5448, 1), (2530, 2);
+INSERT INTO mail (entidad_id, direccion, dominio) VALUES (5448, 'mgomez', 'example.com');
+INSERT INTO telefono (entidad_id, tipo, cod_area, numero) VALUES (5448, 'CELULAR', '221', '4550000');
+INSERT INTO cliente_sucursal (cliente_id, nombre, direccion, zona_id) VALUES
+  (2530, 'Casa Central', 'Ruta 2 km 25', 2),
+  (190, 'Casa Central', 'Calle 19 190', 1);

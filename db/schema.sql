@@ -162,3 +162,56 @@ CREATE TABLE fuente (
   fecha DATETIME NOT NULL DEFAULT '1900-01-01',
   entidad_id INT NOT NULL DEFAULT 0
 );
+
+-- Clients: the client's own columns, its branches and their zones, its categories and its web login.
+ALTER TABLE cliente
+  ADD COLUMN id_web INT NOT NULL DEFAULT 0,
+  ADD COLUMN legajo VARCHAR(20) NOT NULL DEFAULT '',
+  ADD COLUMN fecha_alta DATETIME NOT NULL DEFAULT '1900-01-01',
+  ADD COLUMN cupo DECIMAL(14,2) NOT NULL DEFAULT 0,
+  ADD COLUMN fecha_actualizacion DATETIME NOT NULL DEFAULT '1900-01-01',
+  ADD COLUMN domicilio_laboral VARCHAR(200) NOT NULL DEFAULT '',
+  ADD COLUMN fecha_casamiento DATETIME NOT NULL DEFAULT '1900-01-01',
+  ADD COLUMN baja_cliente DATETIME NOT NULL DEFAULT '1900-01-01';
+
+CREATE TABLE zona (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  nombre VARCHAR(100) NOT NULL
+);
+
+CREATE TABLE cliente_sucursal (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  cliente_id INT NOT NULL DEFAULT 0,
+  nombre VARCHAR(100) NOT NULL DEFAULT '',
+  direccion VARCHAR(200) NOT NULL DEFAULT '',
+  zona_id INT NOT NULL DEFAULT 0
+);
+
+CREATE TABLE cliente_categoria (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  categoria VARCHAR(100) NOT NULL,
+  descripcion VARCHAR(255) NOT NULL DEFAULT '',
+  padre_id INT NOT NULL DEFAULT 0,
+  adicionales TEXT NULL
+);
+
+CREATE TABLE cliente_cliente_cat (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  cliente_id INT NOT NULL,
+  cliente_categoria_id INT NOT NULL
+);
+
+CREATE TABLE sf_guard_user (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  username VARCHAR(128) NOT NULL DEFAULT '',
+  algorithm VARCHAR(128) NOT NULL DEFAULT 'sha1',
+  salt VARCHAR(128) NOT NULL DEFAULT '',
+  clave VARCHAR(128) NOT NULL DEFAULT '',
+  is_active TINYINT(1) NOT NULL DEFAULT 1,
+  first_name VARCHAR(100) NOT NULL DEFAULT '',
+  last_name VARCHAR(100) NOT NULL DEFAULT '',
+  email_address VARCHAR(150) NOT NULL DEFAULT '',
+  cliente_id VARCHAR(20) NOT NULL DEFAULT ''
+);
+
+ALTER TABLE usuario ADD COLUMN json_usuario TEXT NULL;

@@ -208,7 +208,7 @@ Class Form1
         Dim entidad As New cliente
         entidad.FillBycliente(190, modEntities.ClsVariablesSesion.Instancia.getConn)
         ' As above, First throws when the client has no branch entries.
-        Dim obj As New FrmClienteSucursalNuevo(modEntities.ClsVariablesSesion.Instancia, entidad.lst_Cliente_sucursal.First)
+        Dim obj As New FrmClienteSucursal(modEntities.ClsVariablesSesion.Instancia, entidad.lst_Cliente_sucursal.First)
         obj.Show()
     End Sub
 

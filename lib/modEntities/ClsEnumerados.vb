@@ -119,4 +119,26 @@ Public Class ClsEnumerados
             Return Valores("FUENTE_TIPO")
         End Get
     End Property
+
+    Private _lstClienteCategoria As List(Of cliente_categoria)
+    Public Property lstClienteCategoria As List(Of cliente_categoria)
+        Get
+            If _lstClienteCategoria Is Nothing Then _lstClienteCategoria = cliente_categoria.FillList(ClsVariablesSesion.Instancia.getConn)
+            Return _lstClienteCategoria
+        End Get
+        Set(value As List(Of cliente_categoria))
+            _lstClienteCategoria = value
+        End Set
+    End Property
+
+    Private _lstZona As List(Of zona)
+    Public Property lstZona As List(Of zona)
+        Get
+            If _lstZona Is Nothing Then _lstZona = zona.FillList(ClsVariablesSesion.Instancia.getConn)
+            Return _lstZona
+        End Get
+        Set(value As List(Of zona))
+            _lstZona = value
+        End Set
+    End Property
 End Class

@@ -84,4 +84,13 @@ Public Class ClsVariablesSesion
             Return Date.Today
         End Get
     End Property
+
+    Private _cfg As cfg_Configuracion
+    ''' <summary>The configuration of the installation.</summary>
+    Public ReadOnly Property cfg As cfg_Configuracion
+        Get
+            If _cfg Is Nothing Then _cfg = New cfg_Configuracion
+            Return _cfg
+        End Get
+    End Property
 End Class

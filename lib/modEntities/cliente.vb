@@ -7,4 +7,165 @@ Public Class cliente
     Public Sub FillBycliente(id As Integer, conn As MySqlConnection)
         Llenar(Me, conn, "SELECT e.*, c.* FROM cliente c JOIN entidad e ON e.id=c.entidad_id WHERE c.entidad_id=@p0", id)
     End Sub
+
+    Private Const ColumnasCliente As String = "entidad_id,id_web,legajo,fecha_alta,cupo,fecha_actualizacion,domicilio_laboral,fecha_casamiento,baja_cliente"
+    Private Shared ReadOnly SinFecha As New Date(1900, 1, 1)
+
+    Private _EstadoFila_cliente As String
+    ''' <summary>"N" while the person has no cliente row, "U" when it has one.</summary>
+    Public Property EstadoFila_cliente As String
+        Get
+            Return If(_EstadoFila_cliente, If(entidad_id > 0, "U", "N"))
+        End Get
+        Set(value As String)
+            _EstadoFila_cliente = value
+        End Set
+    End Property
+
+    ''' <summary>The client's customer id on the web store; 0 when it has none.</summary>
+    Public Property id_web As Integer
+    Public Property legajo As String = ""
+    Public Property fecha_alta As Date = Date.Today
+    Public Property cupo As Decimal
+    Public Property fecha_actualizacion As Date = SinFecha
+    Public Property domicilio_laboral As String = ""
+    Public Property fecha_casamiento As Date = SinFecha
+    ''' <summary>When the client was given de baja; 1900-01-01 while active.</summary>
+    Public Property baja_cliente As Date = SinFecha
+
+    Public ReadOnly Property ApeyNom As String
+        Get
+            Return AyN
+        End Get
+    End Property
+
+    Public ReadOnly Property v_Baja As Boolean
+        Get
+            Return baja
+        End Get
+    End Property
+
+    Public ReadOnly Property vLocalidad As String
+        Get
+            Return If(localidad_id = 0, "", Localidad.nombre)
+        End Get
+    End Property
+
+    Public ReadOnly Property vProvincia As String
+        Get
+            Return If(localidad_id = 0, "", Localidad.Provincia.nombre)
+        End Get
+    End Property
+
+    Public ReadOnly Property v_telefonosLinea As String
+        Get
+            Return String.Join(" / ", lst_Telefono.Where(Function(t) t.EstadoFila <> "D").Select(Function(t) Trim(t.cod_area & " " & t.numero)))
+        End Get
+    End Property
+
+    Public ReadOnly Property v_emails As String
+        Get
+            Return String.Join("; ", lstMail.Where(Function(m) m.EstadoFila <> "D").Select(Function(m) m.v_email))
+        End Get
+    End Property
+
+    ''' <summary>The first mail address; "" when it has none.</summary>
+    Public ReadOnly Property v_FirstMail As String
+        Get
+            Dim m = lstMail.FirstOrDefault(Function(x) x.EstadoFila <> "D")
+            Return If(m Is Nothing, "", m.v_email)
+        End Get
+    End Property
+
+    Public ReadOnly Property v_cumpleanios As String
+        Get
+            Return If(fecha_nacimiento = SinFecha, "", fecha_nacimiento.ToString("dd/MM"))
+        End Get
+    End Property
+
+    Public ReadOnly Property vCategorias As String
+        Get
+            Return String.Join(", ", lst_ClienteClienteCat.Where(Function(c) c.EstadoFila <> "D").Select(Function(c) c.Cliente_categoria.categoria))
+        End Get
+    End Property
+
+    ''' <summary>How much is known of the client: COMPLETA with document, phone and mail; BASICA with document or phone; else INCOMPLETA.</summary>
+    Public ReadOnly Property v_Informacion As String
+        Get
+            Dim doc = nro_documento > 0 OrElse cuil <> ""
+            Dim tel = lst_Telefono.Any
+            If doc AndAlso tel AndAlso lstMail.Any Then Return "COMPLETA"
+            If doc OrElse tel Then Return "BASICA"
+            Return "INCOMPLETA"
+        End Get
+    End Property
+
+    Private _lst_Cliente_sucursal As List(Of cliente_sucursal)
+    Public Property lst_Cliente_sucursal As List(Of cliente_sucursal)
+        Get
+            If _lst_Cliente_sucursal Is Nothing Then _lst_Cliente_sucursal = cliente_sucursal.FillListByCliente(id, ClsVariablesSesion.Instancia.getConn)
+            Return _lst_Cliente_sucursal
+        End Get
+        Set(value As List(Of cliente_sucursal))
+            _lst_Cliente_sucursal = value
+        End Set
+    End Property
+
+    Private _lst_ClienteClienteCat As List(Of cliente_cliente_cat)
+    Public Property lst_ClienteClienteCat As List(Of cliente_cliente_cat)
+        Get
+            If _lst_ClienteClienteCat Is Nothing Then _lst_ClienteClienteCat = cliente_cliente_cat.FillListByCliente(id, ClsVariablesSesion.Instancia.getConn)
+            Return _lst_ClienteClienteCat
+        End Get
+        Set(value As List(Of cliente_cliente_cat))
+            _lst_ClienteClienteCat = value
+        End Set
+    End Property
+
+    ''' <summary>A field the client search can look in: identificador names it, nombre is its caption, valor whether it is used.</summary>
+    Public Class filtro_busqueda_json
+        Public Property identificador As String = ""
+        Public Property nombre As String = ""
+        Public Property valor As Boolean
+    End Class
+
+    ''' <summary>The SQL of each field a search can look in, by its identificador.</summary>
+    Private Shared ReadOnly CamposBusqueda As New Dictionary(Of String, String) From {
+        {"apellido", "e.apellido"}, {"nombre", "e.nombre"}, {"nro_documento", "CAST(e.nro_documento AS CHAR)"},
+        {"cuil", "e.cuil"}, {"legajo", "c.legajo"}, {"domicilio", "e.domicilio"}}
+
+    ''' <summary>
+    ''' The clients each of whose words of texto is found in one of the fields of filtros (apellido, nombre,
+    ''' document and CUIL when Nothing); those de baja too when conBajas; only those of the category
+    ''' categoriaId unless it is 0.
+    ''' </summary>
+    Public Shared Function FillListByBusqueda(conn As MySqlConnection, texto As String, conBajas As Boolean, categoriaId As Integer,
+                                              filtros As List(Of filtro_busqueda_json)) As List(Of cliente)
+        Dim ids = If(filtros Is Nothing, {"apellido", "nombre", "nro_documento", "cuil"}.ToList, filtros.Select(Function(f) f.identificador).ToList)
+        Dim campos = ids.Where(Function(c) CamposBusqueda.ContainsKey(c)).Select(Function(c) CamposBusqueda(c)).ToList
+        Dim valores As New List(Of Object) From {conBajas, categoriaId}
+        Dim sql = "SELECT e.*, c.* FROM cliente c JOIN entidad e ON e.id=c.entidad_id WHERE (@p0 OR e.baja=0)" &
+                  " AND (@p1=0 OR EXISTS (SELECT 1 FROM cliente_cliente_cat cc WHERE cc.cliente_id=c.entidad_id AND cc.cliente_categoria_id=@p1))"
+        For Each palabra In texto.Split({" "c}, StringSplitOptions.RemoveEmptyEntries)
+            valores.Add("%" & palabra & "%")
+            Dim p = "@p" & (valores.Count - 1)
+            sql &= " AND (" & If(campos.Any, String.Join(" OR ", campos.Select(Function(c) c & " LIKE " & p)), "FALSE") & ")"
+        Next
+        Return Lista(Of cliente)(conn, sql & " ORDER BY e.apellido, e.nombre", valores.ToArray)
+    End Function
+
+    ''' <summary>Inserts the person when it is new (else updates it), then its cliente row; returns the id.</summary>
+    Public Shadows Function Insert(conn As MySqlConnection, trn As MySqlTransaction) As Integer
+        If id = 0 Then MyBase.Insert(conn, trn) Else MyBase.Update(conn, trn)
+        entidad_id = id
+        Insertar(conn, trn, "cliente", Me, ColumnasCliente)
+        EstadoFila_cliente = "U"
+        Return id
+    End Function
+
+    ''' <summary>Updates the person and its cliente row.</summary>
+    Public Shadows Sub Update(conn As MySqlConnection, trn As MySqlTransaction)
+        MyBase.Update(conn, trn)
+        Actualizar(conn, trn, "cliente", Me, ColumnasCliente, "entidad_id")
+    End Sub
 End Class

@@ -100,4 +100,13 @@ Public Module FuncUtiles
             Return New Icon(ms)
         End Using
     End Function
+
+    ''' <summary>Widens the drop-down of cbx to its longest item.</summary>
+    Public Sub cbxAjustaAncho(cbx As ComboBox)
+        Dim ancho = cbx.Width
+        For Each item In cbx.Items
+            ancho = Math.Max(ancho, TextRenderer.MeasureText(cbx.GetItemText(item), cbx.Font).Width + SystemInformation.VerticalScrollBarWidth)
+        Next
+        cbx.DropDownWidth = ancho
+    End Sub
 End Module

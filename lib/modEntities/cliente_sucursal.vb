@@ -1,0 +1,44 @@
+''' <summary>A branch of a client (table cliente_sucursal): where it receives, with its delivery zone.</summary>
+Public Class cliente_sucursal
+    Private Const Columnas As String = "cliente_id,nombre,direccion,zona_id"
+
+    Public Property EstadoFila As String = "N"
+    Public Property id As Integer
+    Public Property cliente_id As Integer
+    Public Property nombre As String = ""
+    Public Property direccion As String = ""
+    Public Property zona_id As Integer
+
+    Public ReadOnly Property vZonaNombre As String
+        Get
+            Dim z = ClsEnumerados.Instancia.lstZona.Find(Function(x) x.id = zona_id)
+            Return If(z Is Nothing, "", z.nombre)
+        End Get
+    End Property
+
+    Public Shared Function FillListByCliente(clienteId As Integer, conn As MySqlConnection) As List(Of cliente_sucursal)
+        Return Lista(Of cliente_sucursal)(conn, "SELECT * FROM cliente_sucursal WHERE cliente_id=@p0 ORDER BY id", clienteId)
+    End Function
+
+    Public Function Insert(conn As MySqlConnection, trn As MySqlTransaction) As Integer
+        id = Insertar(conn, trn, "cliente_sucursal", Me, Columnas)
+        Return id
+    End Function
+
+    Public Sub Update(conn As MySqlConnection, trn As MySqlTransaction)
+        Actualizar(conn, trn, "cliente_sucursal", Me, Columnas)
+    End Sub
+
+    Public Sub Delete(conn As MySqlConnection, trn As MySqlTransaction)
+        Ejecutar(conn, trn, "DELETE FROM cliente_sucursal WHERE id=@p0", id)
+    End Sub
+
+    ''' <summary>Writes the row as EstadoFila says: insert, update or delete.</summary>
+    Public Sub InsertUpdate(conn As MySqlConnection, trn As MySqlTransaction)
+        Select Case EstadoFila
+            Case "N" : Insert(conn, trn)
+            Case "U" : Update(conn, trn)
+            Case "D" : Delete(conn, trn)
+        End Select
+    End Sub
+End Class

@@ -1,0 +1,16 @@
+''' <summary>
+''' Provisional: the client card under the name FrmAsociado, which DlgCliente and DlgClienteOld open for
+''' Nuevo and Modificar, until the FrmAsociado files come into the build; then this file goes.
+''' </summary>
+Public Class FrmAsociado
+    Inherits FrmCliente
+
+    Public Sub New()
+        MyBase.New()
+    End Sub
+
+    Public Sub New(cli As cliente)
+        MyBase.New()
+        Cls.Cliente = cli
+    End Sub
+End Class
