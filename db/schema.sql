@@ -134,7 +134,15 @@ CREATE TABLE entidad_cuenta (
 );
 
 CREATE TABLE cliente (
-  entidad_id INT PRIMARY KEY
+  entidad_id INT PRIMARY KEY,
+  id_web INT NOT NULL DEFAULT 0,
+  legajo VARCHAR(20) NOT NULL DEFAULT '',
+  fecha_alta DATETIME NOT NULL DEFAULT '1900-01-01',
+  cupo DECIMAL(14,2) NOT NULL DEFAULT 0,
+  fecha_actualizacion DATETIME NOT NULL DEFAULT '1900-01-01',
+  domicilio_laboral VARCHAR(200) NOT NULL DEFAULT '',
+  fecha_casamiento DATETIME NOT NULL DEFAULT '1900-01-01',
+  baja_cliente DATETIME NOT NULL DEFAULT '1900-01-01'
 );
 
 CREATE TABLE profesion (
@@ -184,3 +192,46 @@ CREATE TABLE entidad_caracteristica (
   entidad_id INT NOT NULL,
   caracteristica_id INT NOT NULL
 );
+
+-- Clients: their branches and the branches' zones, their categories and their web login.
+CREATE TABLE zona (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  nombre VARCHAR(100) NOT NULL
+);
+
+CREATE TABLE cliente_sucursal (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  cliente_id INT NOT NULL DEFAULT 0,
+  nombre VARCHAR(100) NOT NULL DEFAULT '',
+  direccion VARCHAR(200) NOT NULL DEFAULT '',
+  zona_id INT NOT NULL DEFAULT 0
+);
+
+CREATE TABLE cliente_categoria (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  categoria VARCHAR(100) NOT NULL,
+  descripcion VARCHAR(255) NOT NULL DEFAULT '',
+  padre_id INT NOT NULL DEFAULT 0,
+  adicionales TEXT NULL
+);
+
+CREATE TABLE cliente_cliente_cat (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  cliente_id INT NOT NULL,
+  cliente_categoria_id INT NOT NULL
+);
+
+CREATE TABLE sf_guard_user (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  username VARCHAR(128) NOT NULL DEFAULT '',
+  algorithm VARCHAR(128) NOT NULL DEFAULT 'sha1',
+  salt VARCHAR(128) NOT NULL DEFAULT '',
+  clave VARCHAR(128) NOT NULL DEFAULT '',
+  is_active TINYINT(1) NOT NULL DEFAULT 1,
+  first_name VARCHAR(100) NOT NULL DEFAULT '',
+  last_name VARCHAR(100) NOT NULL DEFAULT '',
+  email_address VARCHAR(150) NOT NULL DEFAULT '',
+  cliente_id VARCHAR(20) NOT NULL DEFAULT ''
+);
+
+ALTER TABLE usuario ADD COLUMN json_usuario TEXT NULL;

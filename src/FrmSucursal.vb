@@ -305,6 +305,8 @@ Public Class FrmSucursal
     End Sub
 
     Private Sub cargarSucursales(ByVal activas As Boolean)
+        ' Under Mono the grid keeps the old position while the new list binds, past the end of a shorter one.
+        sucursalBinding.Position = 0
         If activas Then
             sucursalBinding.DataSource = Instancia.lst_SucursalActivas
         Else
