@@ -32,3 +32,11 @@ INSERT INTO caracteristica (id, tipo, descripcion, color, detalle) VALUES
   (11, 'CLIENTE_CANAL', 'MOSTRADOR', 0, ''), (12, 'CLIENTE_CANAL', 'WEB', 0, '');
 INSERT INTO entidad (id, apellido, nombre, tipo_documento, nro_documento, localidad_id) VALUES (165169, 'Cliente', 'Con Características', 'DNI', 20165169, 1);
 INSERT INTO entidad_caracteristica (entidad_id, caracteristica_id) VALUES (165169, 6), (165169, 10);
+
+-- Suppliers: the currencies, the category tree, and the characteristics the supplier card ticks.
+INSERT INTO moneda (id, nombre, simbolo, cotizacion, depende_id, es_base, orden) VALUES
+  (1, 'PESO', '$', 1, 0, 1, 1), (2, 'DOLAR', 'U$S', 1000, 1, 0, 2), (3, 'EURO', '€', 1100, 2, 0, 3);
+INSERT INTO proveedor_categoria (id, categoria, padre_id) VALUES
+  (1, 'INSUMOS', 0), (2, 'PAPELERIA', 1), (3, 'LIMPIEZA', 1), (4, 'SERVICIOS', 0);
+INSERT INTO caracteristica (tipo, descripcion) VALUES
+  ('PAGO PROVEEDOR', 'Pago Pendiente'), ('PROVEEDOR CONCILIADO', 'SI'), ('PROVEEDOR CONCILIADO', 'NO');

@@ -184,3 +184,85 @@ CREATE TABLE entidad_caracteristica (
   entidad_id INT NOT NULL,
   caracteristica_id INT NOT NULL
 );
+
+-- Suppliers.
+CREATE TABLE proveedor (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  entidad_id INT NOT NULL,
+  razon_social VARCHAR(60) NOT NULL DEFAULT '',
+  fnombre VARCHAR(60) NOT NULL DEFAULT '',
+  legajo INT NOT NULL DEFAULT 0,
+  codigo VARCHAR(100) NOT NULL DEFAULT '',
+  condicioniva VARCHAR(60) NOT NULL DEFAULT '',
+  condimpgan VARCHAR(2) NOT NULL DEFAULT '',
+  cupo DECIMAL(15,2) NOT NULL DEFAULT 0,
+  direccion_empresa VARCHAR(60) NOT NULL DEFAULT '',
+  baja DATETIME NOT NULL DEFAULT '1900-01-01'
+);
+
+CREATE TABLE proveedor_categoria (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  categoria VARCHAR(100) NOT NULL DEFAULT '',
+  padre_id INT NOT NULL DEFAULT 0
+);
+
+CREATE TABLE proveedor_proveedor_categoria (
+  proveedor_id INT NOT NULL,
+  proveedor_categoria_id INT NOT NULL,
+  PRIMARY KEY (proveedor_id, proveedor_categoria_id)
+);
+
+CREATE TABLE moneda (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  nombre VARCHAR(50) NOT NULL,
+  simbolo VARCHAR(5) NOT NULL DEFAULT '',
+  cotizacion DECIMAL(15,4) NOT NULL DEFAULT 1,
+  depende_id INT NOT NULL DEFAULT 0,
+  es_base TINYINT(1) NOT NULL DEFAULT 0,
+  orden INT NOT NULL DEFAULT 0
+);
+
+CREATE TABLE proveedor_moneda (
+  proveedor_id INT NOT NULL,
+  moneda_id INT NOT NULL,
+  PRIMARY KEY (proveedor_id, moneda_id)
+);
+
+-- The branches table is also the clients'; suppliers own theirs through proveedor_id.
+CREATE TABLE IF NOT EXISTS cliente_sucursal (
+  id INT AUTO_INCREMENT PRIMARY KEY
+);
+ALTER TABLE cliente_sucursal ADD COLUMN IF NOT EXISTS proveedor_id INT NOT NULL DEFAULT 0;
+
+CREATE TABLE entidad_retencion_percepcion (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  entidad_id INT NOT NULL
+);
+
+CREATE TABLE pago_prov_cuenta (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  entidad_cuenta_id INT NOT NULL
+);
+
+CREATE TABLE foto (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  entidad_id INT NOT NULL,
+  foto MEDIUMBLOB NULL
+);
+
+CREATE TABLE deposito_entidad (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  entidad_id INT NOT NULL,
+  nombre VARCHAR(100) NOT NULL DEFAULT '',
+  activo TINYINT(1) NOT NULL DEFAULT 1
+);
+
+CREATE TABLE log (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  fecha DATETIME NOT NULL,
+  usuario_id INT NOT NULL DEFAULT 0,
+  accion VARCHAR(100) NOT NULL DEFAULT '',
+  tabla VARCHAR(100) NOT NULL DEFAULT '',
+  registro_id INT NOT NULL DEFAULT 0,
+  detalle TEXT NULL
+);

@@ -660,7 +660,6 @@ Public Class ClsProveedor
             .tipo_documento = Frm.CbxTipoDoc.Text
             ' CbxLocalidad must have a localidad selected; with none, reading .id throws.
             .localidad_id = CType(Frm.CbxLocalidad.SelectedItem, localidad).id
-            .fecha_nacimiento = Frm.dtpFechaNac.Value
             .observacion = Frm.txtObservaciones.Text
 
             Dim objfoto As New modImagenes.ClsImagenFoto

@@ -79,7 +79,7 @@ Public Class DlgProveedor
 
     Public Function ProveedorSeleccionado() As proveedor
         ' Position is -1 when the list is empty, so the result is Nothing.
-        If bgsProveedor.Position <> -1 Then
+        If bgsProveedor.Position <> -1 AndAlso bgsProveedor.Position < bgsProveedor.Count Then
             Return bgsProveedor.Item(bgsProveedor.Position)
         Else
             Return Nothing

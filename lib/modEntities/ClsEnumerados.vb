@@ -169,4 +169,50 @@ Public Class ClsEnumerados
     Public Sub ClearLstTiposCaracteristicas()
         _lstTiposCaracteristicas = Nothing
     End Sub
+
+    Private _Proveedor_Categorias As List(Of proveedor_categoria)
+    ''' <summary>The supplier categories; the screens that add or delete one keep it in step.</summary>
+    Public Property Proveedor_Categorias As List(Of proveedor_categoria)
+        Get
+            If _Proveedor_Categorias Is Nothing Then _Proveedor_Categorias = proveedor_categoria.FillList(ClsVariablesSesion.Instancia.getConn)
+            Return _Proveedor_Categorias
+        End Get
+        Set(value As List(Of proveedor_categoria))
+            _Proveedor_Categorias = value
+        End Set
+    End Property
+
+    Private _lst_Proveedor As List(Of proveedor)
+    Public Property lst_Proveedor As List(Of proveedor)
+        Get
+            If _lst_Proveedor Is Nothing Then _lst_Proveedor = proveedor.FillList(ClsVariablesSesion.Instancia.getConn)
+            Return _lst_Proveedor
+        End Get
+        Set(value As List(Of proveedor))
+            _lst_Proveedor = value
+        End Set
+    End Property
+
+    Private _lst_Moneda As List(Of moneda)
+    Public Property lst_Moneda As List(Of moneda)
+        Get
+            If _lst_Moneda Is Nothing Then _lst_Moneda = moneda.FillList(ClsVariablesSesion.Instancia.getConn)
+            Return _lst_Moneda
+        End Get
+        Set(value As List(Of moneda))
+            _lst_Moneda = value
+        End Set
+    End Property
+
+    Private _lstCaracteristicaActivas As List(Of caracteristica)
+    ''' <summary>Every characteristic (not the rows that only keep a type), by type and description.</summary>
+    Public Property lstCaracteristicaActivas As List(Of caracteristica)
+        Get
+            If _lstCaracteristicaActivas Is Nothing Then _lstCaracteristicaActivas = Lista(Of caracteristica)(ClsVariablesSesion.Instancia.getConn, "SELECT * FROM caracteristica WHERE descripcion<>'' ORDER BY tipo, descripcion")
+            Return _lstCaracteristicaActivas
+        End Get
+        Set(value As List(Of caracteristica))
+            _lstCaracteristicaActivas = value
+        End Set
+    End Property
 End Class

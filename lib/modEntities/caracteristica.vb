@@ -71,4 +71,9 @@ Public Class caracteristica
         Ejecutar(conn, trn, "DELETE FROM entidad_caracteristica WHERE caracteristica_id=@p0", id)
         Ejecutar(conn, trn, "DELETE FROM caracteristica WHERE id=@p0", id)
     End Sub
+
+    ''' <summary>The id of the characteristic with that description and type; 0 when there is none.</summary>
+    Public Shared Function getCaracteristicaId(descripcion As String, tipo As String) As Integer
+        Return CInt(If(Escalar(ClsVariablesSesion.Instancia.getConn, "SELECT id FROM caracteristica WHERE descripcion=@p0 AND tipo=@p1", descripcion, tipo), 0))
+    End Function
 End Class

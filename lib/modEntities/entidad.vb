@@ -56,7 +56,7 @@ Public Class entidad
     Private _lstMail As List(Of mail)
     Public Property lstMail As List(Of mail)
         Get
-            If _lstMail Is Nothing Then _lstMail = mail.FillListByEntidad(id, ClsVariablesSesion.Instancia.getConn)
+            If _lstMail Is Nothing Then _lstMail = Global.modEntities.mail.FillListByEntidad(id, ClsVariablesSesion.Instancia.getConn)
             Return _lstMail
         End Get
         Set(value As List(Of mail))
@@ -112,4 +112,63 @@ Public Class entidad
     Public Sub Update(conn As MySqlConnection, trn As MySqlTransaction)
         Actualizar(conn, trn, "entidad", Me, Columnas)
     End Sub
+
+    ''' <summary>The CUIT/CUIL, or the document number when there is none.</summary>
+    Public ReadOnly Property cuitOdni As String
+        Get
+            Return If(cuil <> "", cuil, nro_documento.ToString)
+        End Get
+    End Property
+
+    ''' <summary>The person's main mail address, as text.</summary>
+    Public Property mail As String = ""
+
+    Private _lstFoto As List(Of foto)
+    Public Property lstFoto As List(Of foto)
+        Get
+            If _lstFoto Is Nothing Then _lstFoto = Global.modEntities.foto.FillListByEntidad(id, ClsVariablesSesion.Instancia.getConn)
+            Return _lstFoto
+        End Get
+        Set(value As List(Of foto))
+            _lstFoto = value
+        End Set
+    End Property
+
+    Private _lstEntidadRetencionPercepcion As List(Of entidad_retencion_percepcion)
+    Public Property lstEntidadRetencionPercepcion As List(Of entidad_retencion_percepcion)
+        Get
+            If _lstEntidadRetencionPercepcion Is Nothing Then _lstEntidadRetencionPercepcion = entidad_retencion_percepcion.FillListByEntidad(id, ClsVariablesSesion.Instancia.getConn)
+            Return _lstEntidadRetencionPercepcion
+        End Get
+        Set(value As List(Of entidad_retencion_percepcion))
+            _lstEntidadRetencionPercepcion = value
+        End Set
+    End Property
+
+    Private _lstEntidadCaracteristica As List(Of entidad_caracteristica)
+    Public Property lstEntidadCaracteristica As List(Of entidad_caracteristica)
+        Get
+            If _lstEntidadCaracteristica Is Nothing Then _lstEntidadCaracteristica = entidad_caracteristica.FillListByEntidad(id, ClsVariablesSesion.Instancia.getConn)
+            Return _lstEntidadCaracteristica
+        End Get
+        Set(value As List(Of entidad_caracteristica))
+            _lstEntidadCaracteristica = value
+        End Set
+    End Property
+
+    Private _lst_DepositoEntidad As List(Of deposito_entidad)
+    Public Property lst_DepositoEntidad As List(Of deposito_entidad)
+        Get
+            If _lst_DepositoEntidad Is Nothing Then _lst_DepositoEntidad = deposito_entidad.FillListByEntidad(id, ClsVariablesSesion.Instancia.getConn)
+            Return _lst_DepositoEntidad
+        End Get
+        Set(value As List(Of deposito_entidad))
+            _lst_DepositoEntidad = value
+        End Set
+    End Property
+
+    ''' <summary>The person's warehouses that are active (activos) and/or inactive (inactivos).</summary>
+    Public Function vLstDepositoEntidadProv(activos As Boolean, inactivos As Boolean) As List(Of deposito_entidad)
+        Return lst_DepositoEntidad.FindAll(Function(d) If(d.activo, activos, inactivos))
+    End Function
 End Class

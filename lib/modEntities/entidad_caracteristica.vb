@@ -19,4 +19,18 @@ Public Class entidad_caracteristica
     Public Shared Function FillListByEntidad(entidadId As Integer, conn As MySqlConnection) As List(Of entidad_caracteristica)
         Return Lista(Of entidad_caracteristica)(conn, "SELECT * FROM entidad_caracteristica WHERE entidad_id=@p0 ORDER BY id", entidadId)
     End Function
+
+    Public WriteOnly Property Entidad As entidad
+        Set(value As entidad)
+            entidad_id = value.id
+        End Set
+    End Property
+
+    Public Sub Insert(conn As MySqlConnection, trn As MySqlTransaction)
+        id = Insertar(conn, trn, "entidad_caracteristica", Me, "entidad_id,caracteristica_id")
+    End Sub
+
+    Public Sub Delete(conn As MySqlConnection, trn As MySqlTransaction)
+        Ejecutar(conn, trn, "DELETE FROM entidad_caracteristica WHERE id=@p0", id)
+    End Sub
 End Class

@@ -56,4 +56,15 @@ Public Class entidad_cuenta
             Case "D" : Ejecutar(conn, trn, "DELETE FROM entidad_cuenta WHERE id=@p0", id)
         End Select
     End Sub
+
+    Private _lstPagoProvCuenta As List(Of pago_prov_cuenta)
+    Public Property lstPagoProvCuenta As List(Of pago_prov_cuenta)
+        Get
+            If _lstPagoProvCuenta Is Nothing Then _lstPagoProvCuenta = pago_prov_cuenta.FillListByCuenta(id, ClsVariablesSesion.Instancia.getConn)
+            Return _lstPagoProvCuenta
+        End Get
+        Set(value As List(Of pago_prov_cuenta))
+            _lstPagoProvCuenta = value
+        End Set
+    End Property
 End Class

@@ -17,4 +17,9 @@ Public Class usuario
     Public Function FillByLogin(login As String, passwordMd5 As String, conn As MySqlConnection) As Boolean
         Return Llenar(Me, conn, "SELECT e.*, u.* FROM usuario u JOIN entidad e ON e.id=u.entidad_id WHERE u.usuario=@p0 AND u.password=@p1 AND u.activo=1", login, passwordMd5)
     End Function
+
+    ''' <summary>Whether the user holds the right codigo.</summary>
+    Public Function vTienePermiso(codigo As String) As Boolean
+        Return permiso.UsuarioTiene(Me, codigo, "", ClsVariablesSesion.Instancia.getConn)
+    End Function
 End Class

@@ -18,4 +18,18 @@ Public Class ClsEstilo
             Next
         Next
     End Function
+
+    ''' <summary>The program's named style values; names ignore case.</summary>
+    Private Shared ReadOnly Valores As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase) From {
+        {"ColorResaltado2", Color.DarkRed}}
+
+    ''' <summary>Sets the property of the control to the style value named clave; an unknown name leaves it as it is.</summary>
+    Public Shared Sub AplicarPropiedad(ctrl As Control, propiedad As String, clave As String)
+        If Valores.ContainsKey(clave) Then ctrl.GetType.GetProperty(propiedad).SetValue(ctrl, Valores(clave))
+    End Sub
+
+    ''' <summary>Whether the keys are the test-mode shortcut, Ctrl+Shift+P.</summary>
+    Public Shared Function PresionoPrueba(e As KeyEventArgs) As Boolean
+        Return e.KeyCode = Keys.P AndAlso e.Control AndAlso e.Shift
+    End Function
 End Class

@@ -21,4 +21,9 @@ Public Class FrmAutorizar
             MessageBox.Show("El usuario no está autorizado.", "Atención", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End If
     End Sub
+
+    Public Sub New(sesion As ClsVariablesSesion, codigo As String, descripcion As String)
+        Me.New(codigo, descripcion)
+        ClsVariablesSesion.Instancia = sesion
+    End Sub
 End Class
