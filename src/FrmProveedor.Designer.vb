@@ -401,7 +401,6 @@ Partial Class FrmProveedor
         'ltbCategorias
         '
         Me.ltbCategorias.DisplayMember = "CategoriaArbol"
-        Me.ltbCategorias.HorizontalScrollbar = True
         Me.ltbCategorias.Location = New System.Drawing.Point(440, 123)
         Me.ltbCategorias.Name = "ltbCategorias"
         Me.ltbCategorias.Size = New System.Drawing.Size(300, 56)

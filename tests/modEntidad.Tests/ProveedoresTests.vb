@@ -77,6 +77,24 @@ Public Class ProveedoresTests
     End Sub
 
     <Fact>
+    Public Sub FrmProveedorSinFechaDeNacimientoGuardaLaFechaVacia()
+        Dim p = NuevoProveedor(Unico())
+        p.Entidad.fecha_nacimiento = New Date(1980, 5, 6)
+        p.Entidad.Update(conn, Nothing)
+        Using f As New FrmProveedor(p, ClsVariablesSesion.Instancia)
+            f.Show()
+            Assert.True(f.CheckBoxFechaNacimiento.Checked)
+            f.CheckBoxFechaNacimiento.Checked = False
+            Dialogos.Responder(DialogResult.OK)
+            f.BtnGuardar.PerformClick()
+            Assert.Equal(DialogResult.OK, f.DialogResult)
+        End Using
+        Dim e As New entidad
+        e.FillByentidad(p.entidad_id, conn)
+        Assert.Equal(New Date(1900, 1, 1), e.fecha_nacimiento)
+    End Sub
+
+    <Fact>
     Public Sub DlgProveedorBuscaPorNombreYLegajoYAvisaSiNoHayResultados()
         Dim p = NuevoProveedor(Unico())
         Using d As New DlgProveedor, r As New RespondeMensajes(DialogResult.OK)
@@ -234,6 +252,22 @@ Public Class ProveedoresTests
     End Sub
 
     <Fact>
+    Public Sub FrmProveedorCompletoGuardaElProveedor()
+        Dim p = NuevoProveedor(Unico())
+        Using f As New FrmProveedorCompleto(p)
+            f.Show()
+            f.txtFNombre.Text = "acme sur"
+            f.txtCupo.Text = "1500"
+            Dialogos.Responder(DialogResult.Yes)
+            Dialogos.Responder(DialogResult.OK)
+            f.BtnGuardar.PerformClick()
+            Assert.Equal(DialogResult.OK, f.DialogResult)
+        End Using
+        Dim leido = Leer(p.id)
+        Assert.Equal(("Acme Sur", 1500D), (leido.fnombre, leido.cupo))
+    End Sub
+
+    <Fact>
     Public Sub FrmProveedorAddCategoriaTildaCategoriasDelProveedor()
         Dim p = NuevoProveedor(Unico())
         Using f As New FrmProveedorAnt(p)
@@ -247,6 +281,28 @@ Public Class ProveedoresTests
             GuardarAnt(f)
         End Using
         Assert.Equal(2, Assert.Single(proveedor_proveedor_categoria.FillListByProveedor(p.id, conn)).proveedor_categoria_id)
+    End Sub
+
+    <Fact>
+    Public Sub FrmProveedorAddCategoriaMuestraTildadasLasDelProveedorYQuitaLaDestildada()
+        Dim p = NuevoProveedor(Unico())
+        Dim link As New proveedor_proveedor_categoria With {.proveedor_id = p.id, .proveedor_categoria_id = 3}
+        link.Insert(conn, Nothing)
+        Dim tildada As Boolean
+        Using f As New FrmProveedorAnt(p)
+            f.Show()
+            Dialogos.AlAbrir(Of FrmProveedorAddCategoria)(Sub(c)
+                                                             Dim limpieza = Nodo(c.trvCategoriaProveedor.Nodes, "LIMPIEZA")
+                                                             tildada = limpieza.Checked
+                                                             limpieza.Checked = False
+                                                             c.btnCerrar.PerformClick()
+                                                         End Sub)
+            f.btnCategorias.PerformClick()
+            Assert.True(tildada)
+            Assert.Empty(f.ltbCategorias.Items)
+            GuardarAnt(f)
+        End Using
+        Assert.Empty(proveedor_proveedor_categoria.FillListByProveedor(p.id, conn))
     End Sub
 
     <Fact>
