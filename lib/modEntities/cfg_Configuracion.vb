@@ -28,6 +28,13 @@ Public Class cfg_Configuracion
         End Get
     End Property
 
+    ''' <summary>Whether suppliers and clients keep branches (cliente_sucursal).</summary>
+    Public Shared ReadOnly Property Param_USA_CLIENTE_SUCURSAL As Boolean
+        Get
+            Return parametro.GetValor("USA CLIENTE SUCURSAL", "0", "Usa sucursales de clientes y proveedores", ClsEnumerados.Acceso.Publico, "SISTEMA") = "1"
+        End Get
+    End Property
+
     ''' <summary>The installation this is (parametro PROYECTO); GENERICO when it names none known.</summary>
     Public ReadOnly Property proyecto As cfg_proyecto
         Get

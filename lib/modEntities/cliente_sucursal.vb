@@ -1,6 +1,6 @@
-''' <summary>A branch of a client (table cliente_sucursal): where it receives, with its delivery zone.</summary>
+''' <summary>A branch of a client or supplier (table cliente_sucursal): where it receives, with its delivery zone.</summary>
 Public Class cliente_sucursal
-    Private Const Columnas As String = "cliente_id,nombre,direccion,zona_id"
+    Private Const Columnas As String = "cliente_id,nombre,direccion,zona_id,proveedor_id"
 
     Public Property EstadoFila As String = "N"
     Public Property id As Integer
@@ -8,6 +8,7 @@ Public Class cliente_sucursal
     Public Property nombre As String = ""
     Public Property direccion As String = ""
     Public Property zona_id As Integer
+    Public Property proveedor_id As Integer
 
     Public ReadOnly Property vZonaNombre As String
         Get
@@ -18,6 +19,10 @@ Public Class cliente_sucursal
 
     Public Shared Function FillListByCliente(clienteId As Integer, conn As MySqlConnection) As List(Of cliente_sucursal)
         Return Lista(Of cliente_sucursal)(conn, "SELECT * FROM cliente_sucursal WHERE cliente_id=@p0 ORDER BY id", clienteId)
+    End Function
+
+    Public Shared Function FillListByProveedor(proveedorId As Integer, conn As MySqlConnection) As List(Of cliente_sucursal)
+        Return Lista(Of cliente_sucursal)(conn, "SELECT * FROM cliente_sucursal WHERE proveedor_id=@p0 ORDER BY id", proveedorId)
     End Function
 
     Public Function Insert(conn As MySqlConnection, trn As MySqlTransaction) As Integer
