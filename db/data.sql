@@ -19,3 +19,14 @@ INSERT INTO provincia (id, pais_id, nombre) VALUES (1, 1, 'BUENOS AIRES'), (2, 1
 INSERT INTO localidad (id, provincia_id, nombre, cp) VALUES (1, 1, 'LA PLATA', '1900'), (2, 1, 'MAR DEL PLATA', '7600'), (3, 2, 'CORDOBA', '5000'), (4, 3, 'ASUNCION', '1001');
 UPDATE entidad SET localidad_id = 1;
 UPDATE sucursal SET localidad_id = 1;
+
+-- Users: roles, the branch of user 330, price lists, and the branch's sender of self-service mails,
+-- which goes to a local SMTP receiver on 127.0.0.1:2525 (e.g. python3 -m aiosmtpd -n -l 127.0.0.1:2525).
+INSERT INTO rol (id, nombre, web) VALUES (1, 'ADMINISTRADOR', 0), (2, 'VENDEDOR', 0), (3, 'CLIENTE AUTOGESTION', 1);
+INSERT INTO usuario_rol (usuario_id, rol_id) VALUES (330, 1);
+INSERT INTO usuario_sucursal (usuario_id, sucursal_id) VALUES (330, 1);
+INSERT INTO lista_precio (id, nombre, descripcion) VALUES (1, 'GENERAL', 'Lista de precios general'), (2, 'MAYORISTA', 'Lista de precios mayorista');
+INSERT INTO salutacion_categoria (id, descripcion) VALUES (1, 'AUTOGESTION');
+INSERT INTO mail (entidad_id, direccion, dominio, vServidorSMTPAdic, vPuertoAdic, vDesdeNombreAdic)
+  VALUES (1, 'autogestion', 'empresademo.example', '127.0.0.1', 2525, 'Empresa Demo');
+INSERT INTO mail_permiso (mail_id, salutacion_categoria_id) SELECT id, 1 FROM mail WHERE entidad_id = 1 AND direccion = 'autogestion';

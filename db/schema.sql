@@ -135,3 +135,69 @@ CREATE TABLE entidad_cuenta (
 CREATE TABLE cliente (
   entidad_id INT PRIMARY KEY
 );
+
+-- Users, roles, branches of a user, self-service users, price lists, senders' mail (h5).
+ALTER TABLE usuario ADD COLUMN vNroUsuarioAdic INT NOT NULL DEFAULT 0;
+ALTER TABLE cliente ADD COLUMN lista_precio_id INT NOT NULL DEFAULT 0;
+ALTER TABLE mail
+  ADD COLUMN vServidorSMTPAdic VARCHAR(100) NOT NULL DEFAULT '',
+  ADD COLUMN vPuertoAdic INT NOT NULL DEFAULT 0,
+  ADD COLUMN vUsuarioAdic VARCHAR(100) NOT NULL DEFAULT '',
+  ADD COLUMN vPasswordAdic VARCHAR(100) NOT NULL DEFAULT '',
+  ADD COLUMN vDesdeNombreAdic VARCHAR(100) NOT NULL DEFAULT '',
+  ADD COLUMN vIsEnableSslAdic TINYINT(1) NOT NULL DEFAULT 0;
+
+CREATE TABLE rol (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  nombre VARCHAR(100) NOT NULL DEFAULT '',
+  web TINYINT(1) NOT NULL DEFAULT 0
+);
+
+CREATE TABLE usuario_rol (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  usuario_id INT NOT NULL,
+  rol_id INT NOT NULL
+);
+
+CREATE TABLE usuario_sucursal (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  usuario_id INT NOT NULL,
+  sucursal_id INT NOT NULL
+);
+
+CREATE TABLE usuario_online (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  entidad_id INT NOT NULL,
+  usuario VARCHAR(200) NOT NULL DEFAULT '',
+  clave VARCHAR(64) NOT NULL DEFAULT ''
+);
+
+CREATE TABLE lista_precio (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  nombre VARCHAR(100) NOT NULL DEFAULT '',
+  descripcion VARCHAR(255) NOT NULL DEFAULT '',
+  baja TINYINT(1) NOT NULL DEFAULT 0
+);
+
+CREATE TABLE vehiculo (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  cliente_id INT NOT NULL,
+  patente VARCHAR(20) NOT NULL DEFAULT ''
+);
+
+CREATE TABLE usuario_vehiculo (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  usuario_id INT NOT NULL,
+  vehiculo_id INT NOT NULL
+);
+
+CREATE TABLE salutacion_categoria (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  descripcion VARCHAR(100) NOT NULL DEFAULT ''
+);
+
+CREATE TABLE mail_permiso (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  mail_id INT NOT NULL,
+  salutacion_categoria_id INT NOT NULL
+);

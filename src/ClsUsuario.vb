@@ -121,6 +121,7 @@ Public Class ClsUsuario
         Next
 
         For Each m As mail In Usuario.lstMail
+            If m.EstadoFila = "D" Then Continue For
             m.entidad_id = Usuario.entidad_id
             m.Insert(getConn, gettrn)
         Next

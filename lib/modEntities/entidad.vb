@@ -112,4 +112,12 @@ Public Class entidad
     Public Sub Update(conn As MySqlConnection, trn As MySqlTransaction)
         Actualizar(conn, trn, "entidad", Me, Columnas)
     End Sub
+
+    ''' <summary>The person's main mail.</summary>
+    Public Property mail As mail
+
+    ''' <summary>The person's mails that send messages: those with an SMTP server.</summary>
+    Public Function mailsRemitentes() As List(Of mail)
+        Return lstMail.FindAll(Function(m) m.vServidorSMTPAdic <> "")
+    End Function
 End Class

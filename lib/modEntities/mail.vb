@@ -40,4 +40,21 @@ Public Class mail
             Case "D" : Delete(conn, trn)
         End Select
     End Sub
+
+    ' The SMTP account of a sender's mail.
+    Public Property vServidorSMTPAdic As String = ""
+    Public Property vPuertoAdic As Integer
+    Public Property vUsuarioAdic As String = ""
+    Public Property vPasswordAdic As String = ""
+    Public Property vDesdeNombreAdic As String = ""
+    Public Property vIsEnableSslAdic As Boolean
+
+    Private _lstMailPermiso As List(Of mail_permiso)
+    ''' <summary>The kinds of message this sender's mail may send.</summary>
+    Public ReadOnly Property lstMailPermiso As List(Of mail_permiso)
+        Get
+            If _lstMailPermiso Is Nothing Then _lstMailPermiso = mail_permiso.FillListByMail(id, ClsVariablesSesion.Instancia.getConn)
+            Return _lstMailPermiso
+        End Get
+    End Property
 End Class

@@ -15,4 +15,31 @@ Public Class sucursal
     Public Sub FillBysucursal(id As Integer, conn As MySqlConnection)
         Llenar(Me, conn, "SELECT * FROM sucursal WHERE id=@p0", id)
     End Sub
+
+    ' Members used by the user screens (h5).
+    Public Property pic_icon As Byte()
+    Public Property v_EmpresaNombre As String = ""
+
+    Private _Localidad As localidad
+    Public ReadOnly Property Localidad As localidad
+        Get
+            If _Localidad Is Nothing OrElse _Localidad.id <> localidad_id Then
+                _Localidad = New localidad
+                _Localidad.FillBylocalidad(localidad_id, ClsVariablesSesion.Instancia.getConn)
+            End If
+            Return _Localidad
+        End Get
+    End Property
+
+    Private _Entidad As entidad
+    ''' <summary>The branch's person, whose mails send the branch's messages.</summary>
+    Public ReadOnly Property Entidad As entidad
+        Get
+            If _Entidad Is Nothing OrElse _Entidad.id <> entidad_id Then
+                _Entidad = New entidad
+                _Entidad.FillByentidad(entidad_id, ClsVariablesSesion.Instancia.getConn)
+            End If
+            Return _Entidad
+        End Get
+    End Property
 End Class

@@ -17,4 +17,117 @@ Public Class usuario
     Public Function FillByLogin(login As String, passwordMd5 As String, conn As MySqlConnection) As Boolean
         Return Llenar(Me, conn, "SELECT e.*, u.* FROM usuario u JOIN entidad e ON e.id=u.entidad_id WHERE u.usuario=@p0 AND u.password=@p1 AND u.activo=1", login, passwordMd5)
     End Function
+
+    Private Const ColumnasUsuario As String = "usuario,password,sistema,activo,vNroUsuarioAdic"
+
+    ''' <summary>"N" while the person has no usuario row, "U" when it has one.</summary>
+    Public Property EstadoFila_usuario As String = "N"
+    Public Property vNroUsuarioAdic As Integer
+
+    ''' <summary>The user's person: the user itself.</summary>
+    Public ReadOnly Property Entidad As entidad
+        Get
+            Return Me
+        End Get
+    End Property
+
+    Public ReadOnly Property v_ApeyNom As String
+        Get
+            Return AyN
+        End Get
+    End Property
+
+    Private _lst_UsuarioRol As List(Of usuario_rol)
+    Public Property lst_UsuarioRol As List(Of usuario_rol)
+        Get
+            If _lst_UsuarioRol Is Nothing Then _lst_UsuarioRol = usuario_rol.FillListByUsuario(entidad_id, ClsVariablesSesion.Instancia.getConn)
+            Return _lst_UsuarioRol
+        End Get
+        Set(value As List(Of usuario_rol))
+            _lst_UsuarioRol = value
+        End Set
+    End Property
+
+    ''' <summary>The user's roles that are web roles.</summary>
+    Public ReadOnly Property vLstUsuarioRolesWeb As List(Of usuario_rol)
+        Get
+            Return lst_UsuarioRol.FindAll(Function(ur) ClsEnumerados.Instancia.lst_RolWeb.Exists(Function(r) r.id = ur.rol_id))
+        End Get
+    End Property
+
+    ''' <summary>The user's web role (the item of lst_RolWeb); Nothing when none.</summary>
+    Public ReadOnly Property RolWeb As rol
+        Get
+            Dim ur = vLstUsuarioRolesWeb.FirstOrDefault
+            If ur Is Nothing Then Return Nothing
+            Return ClsEnumerados.Instancia.lst_RolWeb.Find(Function(r) r.id = ur.rol_id)
+        End Get
+    End Property
+
+    ''' <summary>The mail that is the self-service login, else the first mail.</summary>
+    Public ReadOnly Property vMailAutogestion As mail
+        Get
+            Return If(lstMail.Find(Function(m) m.v_email = usuario), lstMail.FirstOrDefault)
+        End Get
+    End Property
+
+    Private _lst_UsuarioSucursal As List(Of usuario_sucursal)
+    ''' <summary>The user's branches of the session's company.</summary>
+    Public Property lst_UsuarioSucursal As List(Of usuario_sucursal)
+        Get
+            If _lst_UsuarioSucursal Is Nothing Then _lst_UsuarioSucursal = usuario_sucursal.FillListByUsuarioEmpresa(entidad_id, ClsVariablesSesion.Instancia.Empresa.id, ClsVariablesSesion.Instancia.getConn)
+            Return _lst_UsuarioSucursal
+        End Get
+        Set(value As List(Of usuario_sucursal))
+            _lst_UsuarioSucursal = value
+        End Set
+    End Property
+
+    Private _lstUsuarioVehiculos As List(Of usuario_vehiculo)
+    Public Property lstUsuarioVehiculos As List(Of usuario_vehiculo)
+        Get
+            If _lstUsuarioVehiculos Is Nothing Then _lstUsuarioVehiculos = usuario_vehiculo.FillListByUsuariosIDs(New List(Of Integer) From {entidad_id}, ClsVariablesSesion.Instancia.getConn)
+            Return _lstUsuarioVehiculos
+        End Get
+        Set(value As List(Of usuario_vehiculo))
+            _lstUsuarioVehiculos = value
+        End Set
+    End Property
+
+    ''' <summary>The users whose login is that mail.</summary>
+    Public Shared Function fillListByMail(direccion As String, conn As MySqlConnection) As List(Of usuario)
+        Return Lista(Of usuario)(conn, "SELECT e.*, u.* FROM usuario u JOIN entidad e ON e.id=u.entidad_id WHERE u.usuario=@p0", direccion)
+    End Function
+
+    ''' <summary>
+    ''' Inserts the usuario row of the person: first the person when it has no id yet, else updates
+    ''' the person when it was changed (EstadoFila "U"). Returns the id.
+    ''' </summary>
+    Public Shadows Function Insert(conn As MySqlConnection, trn As MySqlTransaction) As Integer
+        If entidad_id = 0 Then entidad_id = id
+        If entidad_id = 0 Then
+            MyBase.Insert(conn, trn)
+            entidad_id = id
+        Else
+            id = entidad_id
+            If EstadoFila = "U" Then MyBase.Update(conn, trn)
+        End If
+        Insertar(conn, trn, "usuario", Me, "entidad_id," & ColumnasUsuario)
+        Return id
+    End Function
+
+    ''' <summary>Updates the person and its usuario row.</summary>
+    Public Shadows Sub Update(conn As MySqlConnection, trn As MySqlTransaction)
+        MyBase.Update(conn, trn)
+        Actualizar(conn, trn, "usuario", Me, ColumnasUsuario, "entidad_id")
+    End Sub
+
+    ''' <summary>Deletes the usuario row; the person stays.</summary>
+    Public Sub Delete(conn As MySqlConnection, trn As MySqlTransaction)
+        Ejecutar(conn, trn, "DELETE FROM usuario WHERE entidad_id=@p0", entidad_id)
+    End Sub
+
+    Public Sub UpdatePassword()
+        Ejecutar(ClsVariablesSesion.Instancia.getConn, Nothing, "UPDATE usuario SET password=@p0 WHERE entidad_id=@p1", password, entidad_id)
+    End Sub
 End Class

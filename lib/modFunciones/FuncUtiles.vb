@@ -86,4 +86,41 @@ Public Module FuncUtiles
             Return String.Concat(md5.ComputeHash(Encoding.UTF8.GetBytes(texto)).Select(Function(b) b.ToString("x2")))
         End Using
     End Function
+
+    Public Function Bytes2Icon(bytes As Byte()) As Icon
+        If bytes Is Nothing OrElse bytes.Length = 0 Then Return Nothing
+        Using ms As New MemoryStream(bytes)
+            Return New Icon(ms)
+        End Using
+    End Function
+
+    ''' <summary>A Paraguayan RUC: the number, a dash and its modulo 11 check digit.</summary>
+    Public Function RUCValido(ruc As String) As Boolean
+        Dim partes = If(ruc, "").Replace(" ", "").Split("-"c)
+        If partes.Length <> 2 OrElse partes(0) = "" OrElse Digitos(partes(0)) <> partes(0) OrElse Digitos(partes(1)).Length <> 1 Then Return False
+        Dim suma = 0, peso = 2
+        For i = partes(0).Length - 1 To 0 Step -1
+            suma += Val(partes(0)(i)) * peso
+            peso = If(peso = 11, 2, peso + 1)
+        Next
+        Dim resto = suma Mod 11
+        Return If(resto > 1, 11 - resto, 0) = Val(partes(1))
+    End Function
+
+    ''' <summary>Sends a mail from the account of envio through its SMTP server; False when it could not be sent.</summary>
+    Public Function EnviarMail(envio As ClsEnvioMail, destinatario As String, asunto As String, cuerpo As String, esHtml As Boolean) As Boolean
+        Try
+            Using msg As New Net.Mail.MailMessage With {.From = New Net.Mail.MailAddress(envio.Email, envio.DesdeNombre),
+                                                        .Subject = asunto, .Body = cuerpo, .IsBodyHtml = esHtml,
+                                                        .SubjectEncoding = Encoding.UTF8, .BodyEncoding = Encoding.UTF8},
+                  smtp As New Net.Mail.SmtpClient(envio.ServidorSMTP, envio.Puerto) With {.EnableSsl = envio.EnableSsl}
+                msg.To.Add(destinatario)
+                If envio.Usuario <> "" Then smtp.Credentials = New Net.NetworkCredential(envio.Usuario, envio.Password)
+                smtp.Send(msg)
+            End Using
+            Return True
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
 End Module
