@@ -171,4 +171,9 @@ Public Class entidad
     Public Function vLstDepositoEntidadProv(activos As Boolean, inactivos As Boolean) As List(Of deposito_entidad)
         Return lst_DepositoEntidad.FindAll(Function(d) If(d.activo, activos, inactivos))
     End Function
+
+    ''' <summary>The person's mails that send messages: those with an SMTP server.</summary>
+    Public Function mailsRemitentes() As List(Of Global.modEntities.mail)
+        Return lstMail.FindAll(Function(m) m.vServidorSMTPAdic <> "")
+    End Function
 End Class
