@@ -50,3 +50,12 @@ INSERT INTO telefono (entidad_id, tipo, cod_area, numero) VALUES (5448, 'CELULAR
 INSERT INTO cliente_sucursal (cliente_id, nombre, direccion, zona_id) VALUES
   (2530, 'Casa Central', 'Ruta 2 km 25', 2),
   (190, 'Casa Central', 'Calle 19 190', 1);
+-- Credit data: the lists of FrmDatosCrediticios' combos (the states are compared by their text).
+INSERT INTO enumerado (lista, valor, orden) VALUES
+  ('ESTADO_PROPIEDAD', 'Propia', 1), ('ESTADO_PROPIEDAD', 'Alquilada', 2), ('ESTADO_PROPIEDAD', 'Prestada', 3),
+  ('ESTADO_PROPIEDAD', 'Compartida', 4), ('ESTADO_PROPIEDAD', 'Otros', 5),
+  ('PAGO_PROPIEDAD', 'Pagada', 1), ('PAGO_PROPIEDAD', 'Pagándose', 2),
+  ('RELACION_LABORAL', 'Relación de dependencia', 1), ('RELACION_LABORAL', 'Autónomo', 2),
+  ('RELACION_LABORAL', 'Monotributista', 3), ('RELACION_LABORAL', 'Jubilado', 4),
+  ('TIPO_PROPIEDAD', 'Casa', 1), ('TIPO_PROPIEDAD', 'Departamento', 2), ('TIPO_PROPIEDAD', 'Terreno', 3), ('TIPO_PROPIEDAD', 'Local', 4),
+  ('TIPO_PROPIETARIO', 'Titular', 1), ('TIPO_PROPIETARIO', 'Cotitular', 2), ('TIPO_PROPIETARIO', 'Cónyuge', 3);

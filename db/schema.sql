@@ -235,3 +235,52 @@ CREATE TABLE sf_guard_user (
 );
 
 ALTER TABLE usuario ADD COLUMN json_usuario TEXT NULL;
+
+-- Duplicate clients and credit data: what FrmClientesDuplicados copies into the preferred client, client states,
+-- and the credit data of FrmDatosCrediticios.
+ALTER TABLE cliente ADD COLUMN profesion_id INT NOT NULL DEFAULT 0, ADD COLUMN ocupacion_id INT NOT NULL DEFAULT 0,
+  ADD COLUMN estado_id INT NOT NULL DEFAULT 0, ADD COLUMN exdomicilio VARCHAR(200) NOT NULL DEFAULT '',
+  ADD COLUMN personalidad VARCHAR(100) NOT NULL DEFAULT '', ADD COLUMN tieneanio TINYINT(1) NOT NULL DEFAULT 1,
+  ADD COLUMN tienetelefono TINYINT(1) NOT NULL DEFAULT 0, ADD COLUMN tienemail TINYINT(1) NOT NULL DEFAULT 0;
+
+CREATE TABLE estado (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  estado VARCHAR(50) NOT NULL DEFAULT ''
+);
+
+CREATE TABLE dato_crediticio (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  entidad_id INT NOT NULL,
+  estado_propiedad VARCHAR(100) NOT NULL DEFAULT '',
+  pago_propiedad VARCHAR(50) NOT NULL DEFAULT '',
+  habita_desde DATETIME NOT NULL DEFAULT '1900-01-01',
+  fecha_fin DATETIME NOT NULL DEFAULT '1900-01-01',
+  propietario VARCHAR(100) NOT NULL DEFAULT '',
+  lugar_trabajo VARCHAR(100) NOT NULL DEFAULT '',
+  relacion_laboral VARCHAR(50) NOT NULL DEFAULT '',
+  fecha_ingreso DATETIME NOT NULL DEFAULT '1900-01-01',
+  jubilado_caja VARCHAR(100) NOT NULL DEFAULT '',
+  nro_beneficiario VARCHAR(30) NOT NULL DEFAULT '',
+  ingresos DECIMAL(14,2) NOT NULL DEFAULT 0,
+  ingresos_demostrables DECIMAL(14,2) NOT NULL DEFAULT 0,
+  otros_ingresos DECIMAL(14,2) NOT NULL DEFAULT 0,
+  observaciones TEXT NULL,
+  tipopropiedad VARCHAR(50) NOT NULL DEFAULT '',
+  tipo_propietario VARCHAR(50) NOT NULL DEFAULT '',
+  domicilio_propiedad VARCHAR(200) NOT NULL DEFAULT '',
+  domicilio_propiedad2 VARCHAR(200) NOT NULL DEFAULT '',
+  valor_propiedad DECIMAL(14,2) NOT NULL DEFAULT 0,
+  valor_propiedad2 DECIMAL(14,2) NOT NULL DEFAULT 0,
+  renta_mensual DECIMAL(14,2) NOT NULL DEFAULT 0,
+  renta_mensual2 DECIMAL(14,2) NOT NULL DEFAULT 0,
+  gravamen DECIMAL(14,2) NOT NULL DEFAULT 0,
+  gravamen2 DECIMAL(14,2) NOT NULL DEFAULT 0,
+  ayn_acreedor_hipotecario VARCHAR(100) NOT NULL DEFAULT '',
+  rodado_marca VARCHAR(50) NOT NULL DEFAULT '',
+  rodado_modelo VARCHAR(50) NOT NULL DEFAULT '',
+  patente VARCHAR(20) NOT NULL DEFAULT '',
+  valor DECIMAL(14,2) NOT NULL DEFAULT 0,
+  tipo_propietario_rodado VARCHAR(50) NOT NULL DEFAULT '',
+  referenciascomerciales VARCHAR(270) NOT NULL DEFAULT '',
+  autoriza_referencia TINYINT(1) NOT NULL DEFAULT 0
+);

@@ -100,7 +100,7 @@ Public Class ClsClientesDuplicados
 
         ' The preferred client is skipped even if it is marked for replacement, so its own records
         ' are never transferred to itself or deactivated.
-        For Each x In (From cli As cliente_duplicado In lstClientesReemplazo Where CBool(cli.v_dupl_reemplazar) And cli.id <> ClientePreferido.id).ToList
+        For Each x As cliente_duplicado In (From cli As cliente_duplicado In lstClientesReemplazo Where CBool(cli.v_dupl_reemplazar) And cli.id <> ClientePreferido.id).ToList
             'Reemplazo de datos
             ClientePreferido.Traspasar("FACTURAS", x.id, getConn, gettrn)
             ClientePreferido.Traspasar("ORDENES", x.id, getConn, gettrn)

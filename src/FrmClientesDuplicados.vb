@@ -99,6 +99,7 @@ Public Class FrmClientesDuplicados
         Dim noCargarCamposVacios As Boolean = (Not chkVerCamposVacios.Checked)
 
         cls.BuscarClientesDuplicados(buscarPor, noCargarCamposVacios)
+        bgsRepetidos.Position = 0 ' Under Mono, as in dgvRepetidos_SelectionChanged.
         ' Only a CUIL search is sorted by CUIL; name and DNI searches are both sorted by name.
         bgsRepetidos.DataSource = cls.lstCliente.OrderBy(Function(c) IIf(buscarPor = "CUIL", c.cuil, c.ApeyNom)).ToList
         bgsRepetidos.ResetBindings(False)
@@ -120,6 +121,8 @@ Public Class FrmClientesDuplicados
             ' Cancel and restore clear this entry for the current criterion and then rerun this
             ' handler to reload the group.
             cls.lstClientesReemplazo = bgsRepetidos(bgsRepetidos.Position).v_lst_Duplicados(buscarPor)
+            ' Under Mono the grid keeps the old position while the new list binds, past the end of a shorter one.
+            bgsClientes.Position = 0
             bgsClientes.DataSource = cls.lstClientesReemplazo
             bgsClientes.ResetBindings(False)
             cls.IdentificarPreferido()

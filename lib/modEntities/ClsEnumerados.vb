@@ -191,4 +191,41 @@ Public Class ClsEnumerados
             _lstZona = value
         End Set
     End Property
+
+    Public ReadOnly Property lst_Estado_Propiedad As List(Of String)
+        Get
+            Return Valores("ESTADO_PROPIEDAD")
+        End Get
+    End Property
+
+    Public ReadOnly Property lst_Pago_Propiedad As List(Of String)
+        Get
+            Return Valores("PAGO_PROPIEDAD")
+        End Get
+    End Property
+
+    Public ReadOnly Property lst_Relacion_Laborales As List(Of String)
+        Get
+            Return Valores("RELACION_LABORAL")
+        End Get
+    End Property
+
+    Public ReadOnly Property lst_Tipo_Propiedad As List(Of String)
+        Get
+            Return Valores("TIPO_PROPIEDAD")
+        End Get
+    End Property
+
+    Public ReadOnly Property Tipos_Propietario As List(Of String)
+        Get
+            Return Valores("TIPO_PROPIETARIO")
+        End Get
+    End Property
+
+    ''' <summary>The owner types of a vehicle: those of a property.</summary>
+    Public ReadOnly Property lst_Tipo_Propietario_Rodado As List(Of String)
+        Get
+            Return Valores("TIPO_PROPIETARIO")
+        End Get
+    End Property
 End Class

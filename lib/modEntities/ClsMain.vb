@@ -17,4 +17,11 @@ Public Class ClsMain
             Return ClsVariablesSesion.Instancia.FechaHoy
         End Get
     End Property
+
+    ''' <summary>The date and time now.</summary>
+    Public Shared ReadOnly Property FechaHora As Date
+        Get
+            Return Now
+        End Get
+    End Property
 End Class

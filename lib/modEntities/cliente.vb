@@ -168,4 +168,23 @@ Public Class cliente
         MyBase.Update(conn, trn)
         Actualizar(conn, trn, "cliente", Me, ColumnasCliente, "entidad_id")
     End Sub
+
+    Private _Dato_Crediticio As dato_crediticio
+    ''' <summary>The client's credit data, read on first use.</summary>
+    Public Property Dato_Crediticio As dato_crediticio
+        Get
+            If _Dato_Crediticio Is Nothing Then _Dato_Crediticio = dato_crediticio.FillByEntidad(id, ClsVariablesSesion.Instancia.getConn)
+            Return _Dato_Crediticio
+        End Get
+        Set(value As dato_crediticio)
+            _Dato_Crediticio = value
+        End Set
+    End Property
+
+    ''' <summary>The client as a person: itself.</summary>
+    Public ReadOnly Property Entidad As entidad
+        Get
+            Return Me
+        End Get
+    End Property
 End Class

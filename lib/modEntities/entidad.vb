@@ -112,4 +112,31 @@ Public Class entidad
     Public Sub Update(conn As MySqlConnection, trn As MySqlTransaction)
         Actualizar(conn, trn, "entidad", Me, Columnas)
     End Sub
+
+    Private _lst_Proveedor As List(Of proveedor)
+    ''' <summary>The person's supplier rows.</summary>
+    Public Property lst_Proveedor As List(Of proveedor)
+        Get
+            If _lst_Proveedor Is Nothing Then _lst_Proveedor = proveedor.FillListByEntidad(id, ClsVariablesSesion.Instancia.getConn)
+            Return _lst_Proveedor
+        End Get
+        Set(value As List(Of proveedor))
+            _lst_Proveedor = value
+        End Set
+    End Property
+
+    Private _Usuario As usuario
+    ''' <summary>The person's user; one with id 0 when it has none.</summary>
+    Public Property Usuario As usuario
+        Get
+            If _Usuario Is Nothing Then
+                _Usuario = New usuario
+                _Usuario.FillByUsuario(id, ClsVariablesSesion.Instancia.getConn)
+            End If
+            Return _Usuario
+        End Get
+        Set(value As usuario)
+            _Usuario = value
+        End Set
+    End Property
 End Class

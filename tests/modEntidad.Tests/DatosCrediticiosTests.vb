@@ -1,0 +1,35 @@
+Public Class DatosCrediticiosTests
+    Inherits ClientesPrueba
+
+    <Fact>
+    Public Sub HabilitaSegunLaPropiedadYGuardaEnElDatoCrediticioDelCliente()
+        Dim c = NuevoCliente(Unico("Cred"))
+        Using f As New FrmDatosCrediticios(c)
+            f.Show()
+            f.cbxEstadoPropiedad.SelectedItem = "Alquilada"
+            Assert.False(f.cbxPagoPropiedad.Enabled)
+            Assert.False(f.txtPropietario.Enabled)
+            Assert.True(f.dtpFechaFin.Enabled)
+            f.cbxEstadoPropiedad.SelectedItem = "Otros"
+            Assert.True(f.cbxPagoPropiedad.Enabled)
+            Assert.True(f.txtOtrosCasos.Enabled)
+            f.cbxPagoPropiedad.SelectedItem = "Pagándose"
+            Assert.True(f.dtpFechaFin.Enabled)
+
+            f.txtOtrosCasos.Text = "Usufructo"
+            f.txtDomicilioDatosCrediticios.Text = "Calle 9 900"
+            f.txtIngresosMensuales.Text = "1500"
+            f.cbxRelacionLaboral.SelectedItem = "Autónomo"
+            f.btnGuardarDatoCrediticio.PerformClick()
+            Assert.Equal("Cerrar", f.btnCancelarDatoCrediticio.Text)
+        End Using
+        With c.Dato_Crediticio
+            Assert.Equal("Usufructo.", .estado_propiedad)
+            Assert.Equal("Pagándose", .pago_propiedad)
+            Assert.Equal(1500D, .ingresos)
+            Assert.Equal("Autónomo", .relacion_laboral)
+            Assert.Equal(c.id, .entidad_id)
+        End With
+        Assert.Equal("Calle 9 900", c.domicilio)
+    End Sub
+End Class
