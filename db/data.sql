@@ -50,6 +50,15 @@ INSERT INTO telefono (entidad_id, tipo, cod_area, numero) VALUES (5448, 'CELULAR
 INSERT INTO cliente_sucursal (cliente_id, nombre, direccion, zona_id) VALUES
   (2530, 'Casa Central', 'Ruta 2 km 25', 2),
   (190, 'Casa Central', 'Calle 19 190', 1);
+
+-- Suppliers: the currencies, the category tree, and the characteristics the supplier card ticks.
+INSERT INTO moneda (id, nombre, simbolo, cotizacion, depende_id, es_base, orden) VALUES
+  (1, 'PESO', '$', 1, 0, 1, 1), (2, 'DOLAR', 'U$S', 1000, 1, 0, 2), (3, 'EURO', '€', 1100, 2, 0, 3);
+INSERT INTO proveedor_categoria (id, categoria, padre_id) VALUES
+  (1, 'INSUMOS', 0), (2, 'PAPELERIA', 1), (3, 'LIMPIEZA', 1), (4, 'SERVICIOS', 0);
+INSERT INTO caracteristica (tipo, descripcion) VALUES
+  ('PAGO PROVEEDOR', 'Pago Pendiente'), ('PROVEEDOR CONCILIADO', 'SI'), ('PROVEEDOR CONCILIADO', 'NO');
+
 -- Credit data: the lists of FrmDatosCrediticios' combos (the states are compared by their text).
 INSERT INTO enumerado (lista, valor, orden) VALUES
   ('ESTADO_PROPIEDAD', 'Propia', 1), ('ESTADO_PROPIEDAD', 'Alquilada', 2), ('ESTADO_PROPIEDAD', 'Prestada', 3),

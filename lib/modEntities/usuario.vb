@@ -56,4 +56,9 @@ Public Class usuario
         json_usuario = Newtonsoft.Json.JsonConvert.SerializeObject(j)
         Ejecutar(ClsVariablesSesion.Instancia.getConn, Nothing, "UPDATE usuario SET json_usuario=@p0 WHERE entidad_id=@p1", json_usuario, entidad_id)
     End Sub
+
+    ''' <summary>Whether the user holds the right codigo.</summary>
+    Public Function vTienePermiso(codigo As String) As Boolean
+        Return permiso.UsuarioTiene(Me, codigo, "", ClsVariablesSesion.Instancia.getConn)
+    End Function
 End Class
