@@ -69,3 +69,13 @@ INSERT INTO salutacion_categoria (id, descripcion) VALUES (1, 'AUTOGESTION');
 INSERT INTO mail (entidad_id, direccion, dominio, vServidorSMTPAdic, vPuertoAdic, vDesdeNombreAdic)
   VALUES (1, 'autogestion', 'empresademo.example', '127.0.0.1', 2525, 'Empresa Demo');
 INSERT INTO mail_permiso (mail_id, salutacion_categoria_id) SELECT id, 1 FROM mail WHERE entidad_id = 1 AND direccion = 'autogestion';
+
+-- Credit data: the lists of FrmDatosCrediticios' combos (the states are compared by their text).
+INSERT INTO enumerado (lista, valor, orden) VALUES
+  ('ESTADO_PROPIEDAD', 'Propia', 1), ('ESTADO_PROPIEDAD', 'Alquilada', 2), ('ESTADO_PROPIEDAD', 'Prestada', 3),
+  ('ESTADO_PROPIEDAD', 'Compartida', 4), ('ESTADO_PROPIEDAD', 'Otros', 5),
+  ('PAGO_PROPIEDAD', 'Pagada', 1), ('PAGO_PROPIEDAD', 'Pagándose', 2),
+  ('RELACION_LABORAL', 'Relación de dependencia', 1), ('RELACION_LABORAL', 'Autónomo', 2),
+  ('RELACION_LABORAL', 'Monotributista', 3), ('RELACION_LABORAL', 'Jubilado', 4),
+  ('TIPO_PROPIEDAD', 'Casa', 1), ('TIPO_PROPIEDAD', 'Departamento', 2), ('TIPO_PROPIEDAD', 'Terreno', 3), ('TIPO_PROPIEDAD', 'Local', 4),
+  ('TIPO_PROPIETARIO', 'Titular', 1), ('TIPO_PROPIETARIO', 'Cotitular', 2), ('TIPO_PROPIETARIO', 'Cónyuge', 3);

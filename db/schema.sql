@@ -34,7 +34,8 @@ CREATE TABLE usuario (
   sistema VARCHAR(100) NOT NULL DEFAULT '',
   activo TINYINT(1) NOT NULL DEFAULT 1,
   superusuario TINYINT(1) NOT NULL DEFAULT 0,
-  json_usuario TEXT NULL
+  json_usuario TEXT NULL,
+  vNroUsuarioAdic INT NOT NULL DEFAULT 0
 );
 
 CREATE TABLE sucursal (
@@ -114,7 +115,13 @@ CREATE TABLE mail (
   entidad_id INT NOT NULL,
   direccion VARCHAR(100) NOT NULL DEFAULT '',
   dominio VARCHAR(100) NOT NULL DEFAULT '',
-  contacto VARCHAR(100) NOT NULL DEFAULT ''
+  contacto VARCHAR(100) NOT NULL DEFAULT '',
+  vServidorSMTPAdic VARCHAR(100) NOT NULL DEFAULT '',
+  vPuertoAdic INT NOT NULL DEFAULT 0,
+  vUsuarioAdic VARCHAR(100) NOT NULL DEFAULT '',
+  vPasswordAdic VARCHAR(100) NOT NULL DEFAULT '',
+  vDesdeNombreAdic VARCHAR(100) NOT NULL DEFAULT '',
+  vIsEnableSslAdic TINYINT(1) NOT NULL DEFAULT 0
 );
 
 CREATE TABLE relacion (
@@ -143,7 +150,16 @@ CREATE TABLE cliente (
   fecha_actualizacion DATETIME NOT NULL DEFAULT '1900-01-01',
   domicilio_laboral VARCHAR(200) NOT NULL DEFAULT '',
   fecha_casamiento DATETIME NOT NULL DEFAULT '1900-01-01',
-  baja_cliente DATETIME NOT NULL DEFAULT '1900-01-01'
+  baja_cliente DATETIME NOT NULL DEFAULT '1900-01-01',
+  lista_precio_id INT NOT NULL DEFAULT 0,
+  profesion_id INT NOT NULL DEFAULT 0,
+  ocupacion_id INT NOT NULL DEFAULT 0,
+  estado_id INT NOT NULL DEFAULT 0,
+  exdomicilio VARCHAR(200) NOT NULL DEFAULT '',
+  personalidad VARCHAR(100) NOT NULL DEFAULT '',
+  tieneanio TINYINT(1) NOT NULL DEFAULT 1,
+  tienetelefono TINYINT(1) NOT NULL DEFAULT 0,
+  tienemail TINYINT(1) NOT NULL DEFAULT 0
 );
 
 CREATE TABLE profesion (
@@ -313,17 +329,7 @@ CREATE TABLE log (
   detalle TEXT NULL
 );
 
--- Users, roles, branches of a user, self-service users, price lists, senders' mail (h5).
-ALTER TABLE usuario ADD COLUMN vNroUsuarioAdic INT NOT NULL DEFAULT 0;
-ALTER TABLE cliente ADD COLUMN lista_precio_id INT NOT NULL DEFAULT 0;
-ALTER TABLE mail
-  ADD COLUMN vServidorSMTPAdic VARCHAR(100) NOT NULL DEFAULT '',
-  ADD COLUMN vPuertoAdic INT NOT NULL DEFAULT 0,
-  ADD COLUMN vUsuarioAdic VARCHAR(100) NOT NULL DEFAULT '',
-  ADD COLUMN vPasswordAdic VARCHAR(100) NOT NULL DEFAULT '',
-  ADD COLUMN vDesdeNombreAdic VARCHAR(100) NOT NULL DEFAULT '',
-  ADD COLUMN vIsEnableSslAdic TINYINT(1) NOT NULL DEFAULT 0;
-
+-- Users: roles, branches of a user, self-service users, price lists.
 CREATE TABLE rol (
   id INT AUTO_INCREMENT PRIMARY KEY,
   nombre VARCHAR(100) NOT NULL DEFAULT '',
@@ -377,4 +383,47 @@ CREATE TABLE mail_permiso (
   id INT AUTO_INCREMENT PRIMARY KEY,
   mail_id INT NOT NULL,
   salutacion_categoria_id INT NOT NULL
+);
+
+-- Duplicate clients and credit data: client states and the credit data of FrmDatosCrediticios.
+CREATE TABLE estado (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  estado VARCHAR(50) NOT NULL DEFAULT ''
+);
+
+CREATE TABLE dato_crediticio (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  entidad_id INT NOT NULL,
+  estado_propiedad VARCHAR(100) NOT NULL DEFAULT '',
+  pago_propiedad VARCHAR(50) NOT NULL DEFAULT '',
+  habita_desde DATETIME NOT NULL DEFAULT '1900-01-01',
+  fecha_fin DATETIME NOT NULL DEFAULT '1900-01-01',
+  propietario VARCHAR(100) NOT NULL DEFAULT '',
+  lugar_trabajo VARCHAR(100) NOT NULL DEFAULT '',
+  relacion_laboral VARCHAR(50) NOT NULL DEFAULT '',
+  fecha_ingreso DATETIME NOT NULL DEFAULT '1900-01-01',
+  jubilado_caja VARCHAR(100) NOT NULL DEFAULT '',
+  nro_beneficiario VARCHAR(30) NOT NULL DEFAULT '',
+  ingresos DECIMAL(14,2) NOT NULL DEFAULT 0,
+  ingresos_demostrables DECIMAL(14,2) NOT NULL DEFAULT 0,
+  otros_ingresos DECIMAL(14,2) NOT NULL DEFAULT 0,
+  observaciones TEXT NULL,
+  tipopropiedad VARCHAR(50) NOT NULL DEFAULT '',
+  tipo_propietario VARCHAR(50) NOT NULL DEFAULT '',
+  domicilio_propiedad VARCHAR(200) NOT NULL DEFAULT '',
+  domicilio_propiedad2 VARCHAR(200) NOT NULL DEFAULT '',
+  valor_propiedad DECIMAL(14,2) NOT NULL DEFAULT 0,
+  valor_propiedad2 DECIMAL(14,2) NOT NULL DEFAULT 0,
+  renta_mensual DECIMAL(14,2) NOT NULL DEFAULT 0,
+  renta_mensual2 DECIMAL(14,2) NOT NULL DEFAULT 0,
+  gravamen DECIMAL(14,2) NOT NULL DEFAULT 0,
+  gravamen2 DECIMAL(14,2) NOT NULL DEFAULT 0,
+  ayn_acreedor_hipotecario VARCHAR(100) NOT NULL DEFAULT '',
+  rodado_marca VARCHAR(50) NOT NULL DEFAULT '',
+  rodado_modelo VARCHAR(50) NOT NULL DEFAULT '',
+  patente VARCHAR(20) NOT NULL DEFAULT '',
+  valor DECIMAL(14,2) NOT NULL DEFAULT 0,
+  tipo_propietario_rodado VARCHAR(50) NOT NULL DEFAULT '',
+  referenciascomerciales VARCHAR(270) NOT NULL DEFAULT '',
+  autoriza_referencia TINYINT(1) NOT NULL DEFAULT 0
 );

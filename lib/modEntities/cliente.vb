@@ -171,7 +171,19 @@ Public Class cliente
 
     Public Property lista_precio_id As Integer
 
-    ''' <summary>The client's person: the client itself.</summary>
+    Private _Dato_Crediticio As dato_crediticio
+    ''' <summary>The client's credit data, read on first use.</summary>
+    Public Property Dato_Crediticio As dato_crediticio
+        Get
+            If _Dato_Crediticio Is Nothing Then _Dato_Crediticio = dato_crediticio.FillByEntidad(id, ClsVariablesSesion.Instancia.getConn)
+            Return _Dato_Crediticio
+        End Get
+        Set(value As dato_crediticio)
+            _Dato_Crediticio = value
+        End Set
+    End Property
+
+    ''' <summary>The client as a person: itself.</summary>
     Public ReadOnly Property Entidad As entidad
         Get
             Return Me
