@@ -13,4 +13,9 @@ Public Class FrmAsociado
         MyBase.New()
         Cls.Cliente = cli
     End Sub
+
+    Public Sub New(cli As cliente, VariableSesion As ClsVariablesSesion)
+        Me.New(cli)
+        ClsVariablesSesion.Instancia = VariableSesion
+    End Sub
 End Class
