@@ -79,3 +79,9 @@ INSERT INTO enumerado (lista, valor, orden) VALUES
   ('RELACION_LABORAL', 'Monotributista', 3), ('RELACION_LABORAL', 'Jubilado', 4),
   ('TIPO_PROPIEDAD', 'Casa', 1), ('TIPO_PROPIEDAD', 'Departamento', 2), ('TIPO_PROPIEDAD', 'Terreno', 3), ('TIPO_PROPIEDAD', 'Local', 4),
   ('TIPO_PROPIETARIO', 'Titular', 1), ('TIPO_PROPIETARIO', 'Cotitular', 2), ('TIPO_PROPIETARIO', 'Cónyuge', 3);
+
+-- Fees and vouchers: the member categories with their fee, and a few vouchers to find by number.
+INSERT INTO cliente_categoria (categoria, descripcion, padre_id, adicionales) VALUES
+  ('ACTIVO', 'Socios activos', 0, '{"IMPORTE_CUOTA":1500.0}'), ('ADHERENTE', 'Socios adherentes', 0, '{"IMPORTE_CUOTA":800.0}');
+INSERT INTO comprobante (proceso_id, tipo, nro_comprobante) VALUES
+  (1, 'FACTURA', '0001-00000001'), (2, 'RECIBO', '0001-00000001'), (3, 'FACTURA', '0001-00000002');

@@ -427,3 +427,17 @@ CREATE TABLE dato_crediticio (
   referenciascomerciales VARCHAR(270) NOT NULL DEFAULT '',
   autoriza_referencia TINYINT(1) NOT NULL DEFAULT 0
 );
+
+-- Fees, the members' register and vouchers: extra attributes (JSON) of log lines, clients and localities
+-- (the fee, the INAES locality code), when a client row last changed, and the vouchers other modules issue.
+ALTER TABLE log ADD COLUMN adicionales TEXT NULL;
+ALTER TABLE cliente ADD COLUMN adicionales TEXT NULL,
+  ADD COLUMN update_at DATETIME NOT NULL DEFAULT CURRENT_TIMESTAMP ON UPDATE CURRENT_TIMESTAMP;
+ALTER TABLE localidad ADD COLUMN adicionales TEXT NULL;
+CREATE TABLE comprobante (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  proceso_id INT NOT NULL DEFAULT 0,
+  tipo VARCHAR(30) NOT NULL DEFAULT '',
+  nro_comprobante VARCHAR(13) NOT NULL DEFAULT '',
+  KEY (nro_comprobante)
+);

@@ -118,7 +118,7 @@ Public Class DlgComprobante
 
 	Private Sub dgv_DataBindingComplete(sender As Object, e As DataGridViewBindingCompleteEventArgs) Handles dgv.DataBindingComplete
 		If Not seleccionEnDiferido Then
-			btnConfirmar.Enabled = dgv.SelectedRows.Count > 0
+			btnConfirmar.Enabled = dgv.RowCount > 0
 		End If
 	End Sub
 

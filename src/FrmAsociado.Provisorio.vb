@@ -13,4 +13,8 @@ Public Class FrmAsociado
         MyBase.New()
         Cls.Cliente = cli
     End Sub
+
+    Public Sub New(cli As cliente, varSes As ClsVariablesSesion)
+        MyBase.New(cli, varSes)
+    End Sub
 End Class

@@ -329,4 +329,16 @@ Public Class ClsEnumerados
             Return Valores("TIPO_PROPIETARIO")
         End Get
     End Property
+
+    Private _Localidades As List(Of localidad)
+    ''' <summary>All the localities.</summary>
+    Public Property Localidades As List(Of localidad)
+        Get
+            If _Localidades Is Nothing Then _Localidades = localidad.FillList(ClsVariablesSesion.Instancia.getConn)
+            Return _Localidades
+        End Get
+        Set(value As List(Of localidad))
+            _Localidades = value
+        End Set
+    End Property
 End Class

@@ -24,4 +24,10 @@ Public Class ClsMain
             Return Now
         End Get
     End Property
+
+    ''' <summary>The last day of the current month.</summary>
+    Public Function UltimoDiaDelMes() As Date
+        Dim hoy = FechaHoy
+        Return New Date(hoy.Year, hoy.Month, Date.DaysInMonth(hoy.Year, hoy.Month))
+    End Function
 End Class

@@ -8,7 +8,7 @@ Public Class cliente
         Llenar(Me, conn, "SELECT e.*, c.* FROM cliente c JOIN entidad e ON e.id=c.entidad_id WHERE c.entidad_id=@p0", id)
     End Sub
 
-    Private Const ColumnasCliente As String = "entidad_id,id_web,legajo,fecha_alta,cupo,fecha_actualizacion,domicilio_laboral,fecha_casamiento,baja_cliente"
+    Private Const ColumnasCliente As String = "entidad_id,id_web,legajo,fecha_alta,cupo,fecha_actualizacion,domicilio_laboral,fecha_casamiento,baja_cliente,adicionales"
     Private Shared ReadOnly SinFecha As New Date(1900, 1, 1)
 
     Private _EstadoFila_cliente As String
@@ -218,5 +218,132 @@ Public Class cliente
         Set(value As List(Of usuario))
             _lstUsuarioAutogestion = value
         End Set
+    End Property
+
+    ''' <summary>Extra attributes of the client (its membership fee, ...), kept as JSON.</summary>
+    Public Property adicionales As String = "{}"
+    ''' <summary>When the cliente row last changed (kept by the database).</summary>
+    Public Property update_at As Date = SinFecha
+
+    ''' <summary>The extra attribute that holds the client's membership fee.</summary>
+    Public Shared ReadOnly Property vNombreAdicCuota As String = "IMPORTE_CUOTA"
+    Private Const SqlCuota As String = "COALESCE(CAST(JSON_VALUE(c.adicionales, '$.IMPORTE_CUOTA') AS DECIMAL(14,2)), 0)"
+
+    Public Sub setAdicional(clave As String, valor As Object)
+        Dim j = Newtonsoft.Json.Linq.JObject.Parse(If(String.IsNullOrWhiteSpace(adicionales), "{}", adicionales))
+        j(clave) = Newtonsoft.Json.Linq.JToken.FromObject(valor)
+        adicionales = j.ToString(Newtonsoft.Json.Formatting.None)
+    End Sub
+
+    ''' <summary>The client's membership fee; 0 when it has none.</summary>
+    Public ReadOnly Property vImporteCuota As Decimal
+        Get
+            Dim v = Newtonsoft.Json.Linq.JObject.Parse(If(String.IsNullOrWhiteSpace(adicionales), "{}", adicionales))(vNombreAdicCuota)
+            Return If(v Is Nothing OrElse v.Type = Newtonsoft.Json.Linq.JTokenType.Null, 0D, v.ToObject(Of Decimal))
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' The clients of the category (any when 0) whose fee is importeCuota (any when Nothing); those de baja
+    ''' only when conBajas, those with no fee (0) only when conCuotaCero.
+    ''' </summary>
+    Public Shared Function FillListByCategoriaCuota(conn As MySqlConnection, categoriaId As Integer, importeCuota As Decimal?,
+                                                    conBajas As Boolean, conCuotaCero As Boolean) As List(Of cliente)
+        Return Lista(Of cliente)(conn, "SELECT e.*, c.* FROM cliente c JOIN entidad e ON e.id=c.entidad_id WHERE (@p0 OR e.baja=0)" &
+            " AND (@p1=0 OR EXISTS (SELECT 1 FROM cliente_cliente_cat cc WHERE cc.cliente_id=c.entidad_id AND cc.cliente_categoria_id=@p1))" &
+            " AND (@p2 IS NULL OR " & SqlCuota & "=@p2) AND (@p3 OR " & SqlCuota & "<>0) ORDER BY e.apellido, e.nombre",
+            conBajas, categoriaId, importeCuota, conCuotaCero)
+    End Function
+
+    ''' <summary>The different fees the clients have, lowest first; only of those not de baja when soloActivos.</summary>
+    Public Shared Function FillListImportesCuota(conn As MySqlConnection, soloActivos As Boolean) As List(Of Decimal)
+        Return Tabla(conn, "SELECT DISTINCT " & SqlCuota & " AS cuota FROM cliente c JOIN entidad e ON e.id=c.entidad_id" &
+                     " WHERE (NOT @p0 OR e.baja=0) ORDER BY cuota", soloActivos).Rows.Cast(Of DataRow).Select(Function(r) CDec(r(0))).ToList
+    End Function
+
+    ''' <summary>
+    ''' The members' register: those who joined (altas), left (bajas) or whose row changed (modificaciones)
+    ''' between desde and hasta, both days included, as the flags ask.
+    ''' </summary>
+    Public Shared Function getPadronSocios(desde As Date, hasta As Date, altas As Boolean, bajas As Boolean, modificaciones As Boolean) As List(Of cliente)
+        Return Lista(Of cliente)(ClsVariablesSesion.Instancia.getConn, "SELECT e.*, c.* FROM cliente c JOIN entidad e ON e.id=c.entidad_id WHERE" &
+            " (@p2 AND c.fecha_alta>=@p0 AND c.fecha_alta<@p1) OR (@p3 AND e.baja=1 AND e.fecha_baja>=@p0 AND e.fecha_baja<@p1)" &
+            " OR (@p4 AND c.update_at>=@p0 AND c.update_at<@p1) ORDER BY e.apellido, e.nombre",
+            desde.Date, hasta.Date.AddDays(1), altas, bajas, modificaciones)
+    End Function
+
+    ''' <summary>The member's category in the INAES files: 2 for ADHERENTE, else 1 (activo).</summary>
+    Public ReadOnly Property vIdCategoriaSocioInnaes As Integer
+        Get
+            Dim cat = lst_ClienteClienteCat.FirstOrDefault
+            Return If(cat IsNot Nothing AndAlso cat.Cliente_categoria.categoria.ToUpper = "ADHERENTE", 2, 1)
+        End Get
+    End Property
+
+    ''' <summary>The description of the member's characteristic of that type; "" when it has none.</summary>
+    Private Function CaracteristicaDeTipo(tipo As String) As String
+        Dim car = lstEntidadCaracteristica.Find(Function(x) x.Caracteristica.tipo = tipo)
+        Return If(car Is Nothing, "", car.vCaracteristica)
+    End Function
+
+    Public ReadOnly Property vCaracteristicaJurisdiccionSocio As String
+        Get
+            Return CaracteristicaDeTipo("CLIENTE.JURISDICCION")
+        End Get
+    End Property
+
+    Public ReadOnly Property vCaracteristicaRiesgo As String
+        Get
+            Return CaracteristicaDeTipo("CLIENTE.RIESGO")
+        End Get
+    End Property
+
+    Public ReadOnly Property vCaracteristicaPEP As String
+        Get
+            Return CaracteristicaDeTipo("CLIENTE.PEP")
+        End Get
+    End Property
+
+    Public ReadOnly Property vCaracteristicaRepet As String
+        Get
+            Return CaracteristicaDeTipo("CLIENTE.REPET")
+        End Get
+    End Property
+
+    ''' <summary>The INAES code of the member's locality; "" when it has none.</summary>
+    Public ReadOnly Property vIdLocInaes As String
+        Get
+            Return If(localidad_id = 0, "", Localidad.vCodLocInaesAdic)
+        End Get
+    End Property
+
+    ''' <summary>The first phone number; "" when it has none.</summary>
+    Public ReadOnly Property v_FirstTelefono As String
+        Get
+            Dim t = lst_Telefono.FirstOrDefault(Function(x) x.EstadoFila <> "D")
+            Return If(t Is Nothing, "", Trim(t.cod_area & " " & t.numero))
+        End Get
+    End Property
+
+    Private Shared Function Fecha(d As Date) As String
+        Return If(d <= SinFecha, "", d.ToString("dd/MM/yyyy"))
+    End Function
+
+    Public ReadOnly Property vFechaIngreso As String
+        Get
+            Return Fecha(fecha_alta)
+        End Get
+    End Property
+
+    Public ReadOnly Property vFechaEgreso As String
+        Get
+            Return If(baja, Fecha(fecha_baja), "")
+        End Get
+    End Property
+
+    Public ReadOnly Property vFechaActualizacion As String
+        Get
+            Return Fecha(update_at)
+        End Get
     End Property
 End Class

@@ -72,4 +72,8 @@ Public Class cliente_categoria
             Case "D" : Ejecutar(conn, trn, "DELETE FROM cliente_categoria WHERE id=@p0", id)
         End Select
     End Sub
+
+    Public Sub Update(conn As MySqlConnection, trn As MySqlTransaction)
+        Actualizar(conn, trn, "cliente_categoria", Me, Columnas)
+    End Sub
 End Class

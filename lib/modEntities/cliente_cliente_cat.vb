@@ -31,4 +31,17 @@ Public Class cliente_cliente_cat
             Case "D" : Ejecutar(conn, trn, "DELETE FROM cliente_cliente_cat WHERE id=@p0", id)
         End Select
     End Sub
+
+    ''' <summary>The client's id (the client is keyed by its person's id).</summary>
+    Public ReadOnly Property entidad_id As Integer
+        Get
+            Return cliente_id
+        End Get
+    End Property
+
+    Public Shared Function FillListByClienteIds(ids As List(Of Integer), conn As MySqlConnection) As List(Of cliente_cliente_cat)
+        If Not ids.Any Then Return New List(Of cliente_cliente_cat)
+        Return Lista(Of cliente_cliente_cat)(conn, "SELECT * FROM cliente_cliente_cat WHERE cliente_id IN (" &
+            String.Join(",", ids.Select(Function(x, i) "@p" & i)) & ") ORDER BY id", ids.Cast(Of Object).ToArray)
+    End Function
 End Class

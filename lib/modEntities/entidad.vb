@@ -203,4 +203,10 @@ Public Class entidad
             _Usuario = value
         End Set
     End Property
+
+    Public Shared Function FillListByEntidadIds(ids As List(Of Integer), conn As MySqlConnection) As List(Of entidad)
+        If Not ids.Any Then Return New List(Of entidad)
+        Return Lista(Of entidad)(conn, "SELECT * FROM entidad WHERE id IN (" &
+            String.Join(",", ids.Select(Function(x, i) "@p" & i)) & ") ORDER BY id", ids.Cast(Of Object).ToArray)
+    End Function
 End Class

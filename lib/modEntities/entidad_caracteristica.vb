@@ -33,4 +33,17 @@ Public Class entidad_caracteristica
     Public Sub Delete(conn As MySqlConnection, trn As MySqlTransaction)
         Ejecutar(conn, trn, "DELETE FROM entidad_caracteristica WHERE id=@p0", id)
     End Sub
+
+    ''' <summary>The text of the characteristic.</summary>
+    Public ReadOnly Property vCaracteristica As String
+        Get
+            Return Caracteristica.descripcion
+        End Get
+    End Property
+
+    Public Shared Function FillListByEntidadIds(ids As List(Of Integer), conn As MySqlConnection) As List(Of entidad_caracteristica)
+        If Not ids.Any Then Return New List(Of entidad_caracteristica)
+        Return Lista(Of entidad_caracteristica)(conn, "SELECT * FROM entidad_caracteristica WHERE entidad_id IN (" &
+            String.Join(",", ids.Select(Function(x, i) "@p" & i)) & ") ORDER BY id", ids.Cast(Of Object).ToArray)
+    End Function
 End Class

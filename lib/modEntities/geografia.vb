@@ -72,4 +72,28 @@ Public Class localidad
     Public Overrides Function ToString() As String
         Return nombre
     End Function
+
+    ''' <summary>Extra attributes (the INAES locality code), kept as JSON.</summary>
+    Public Property adicionales As String = "{}"
+
+    ''' <summary>The locality's code in the files for INAES; "" when it has none.</summary>
+    Public Property vCodLocInaesAdic As String
+        Get
+            Dim v = Newtonsoft.Json.Linq.JObject.Parse(If(String.IsNullOrWhiteSpace(adicionales), "{}", adicionales))("COD_LOC_INAES")
+            Return If(v Is Nothing, "", v.ToString)
+        End Get
+        Set(value As String)
+            Dim j = Newtonsoft.Json.Linq.JObject.Parse(If(String.IsNullOrWhiteSpace(adicionales), "{}", adicionales))
+            j("COD_LOC_INAES") = value
+            adicionales = j.ToString(Newtonsoft.Json.Formatting.None)
+        End Set
+    End Property
+
+    Public Shared Function FillList(conn As MySqlConnection) As List(Of localidad)
+        Return Lista(Of localidad)(conn, "SELECT * FROM localidad ORDER BY nombre")
+    End Function
+
+    Public Sub Update(conn As MySqlConnection, trn As MySqlTransaction)
+        Actualizar(conn, trn, "localidad", Me, "adicionales")
+    End Sub
 End Class

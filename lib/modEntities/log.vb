@@ -17,6 +17,19 @@ Public Class log
     End Sub
 
     Public Sub Insert(conn As MySqlConnection, trn As MySqlTransaction)
-        id = Insertar(conn, trn, "log", Me, "fecha,usuario_id,accion,tabla,registro_id,detalle")
+        id = Insertar(conn, trn, "log", Me, "fecha,usuario_id,accion,tabla,registro_id,detalle,adicionales")
+    End Sub
+
+    ''' <summary>Extra data of the line (e.g. the id of the row it is about), kept as JSON.</summary>
+    Public Property adicionales As String = "{}"
+
+    Public Sub New(accion As String, tabla As String, detalle As String)
+        Me.New(accion, tabla, 0, detalle)
+    End Sub
+
+    Public Sub setAdicional(clave As String, valor As Object)
+        Dim j = Newtonsoft.Json.Linq.JObject.Parse(If(String.IsNullOrWhiteSpace(adicionales), "{}", adicionales))
+        j(clave) = Newtonsoft.Json.Linq.JToken.FromObject(valor)
+        adicionales = j.ToString(Newtonsoft.Json.Formatting.None)
     End Sub
 End Class

@@ -57,4 +57,16 @@ Public Class mail
             Return _lstMailPermiso
         End Get
     End Property
+
+    Private _Entidad As entidad
+    ''' <summary>The person the address belongs to, read on first use.</summary>
+    Public ReadOnly Property Entidad As entidad
+        Get
+            If _Entidad Is Nothing OrElse _Entidad.id <> entidad_id Then
+                _Entidad = New entidad
+                _Entidad.FillByentidad(entidad_id, ClsVariablesSesion.Instancia.getConn)
+            End If
+            Return _Entidad
+        End Get
+    End Property
 End Class

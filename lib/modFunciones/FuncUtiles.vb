@@ -140,4 +140,86 @@ Public Module FuncUtiles
             Return False
         End Try
     End Function
+
+    ''' <summary>A pair of a code (id) and its caption (valor), for combos.</summary>
+    Public Class datoCadena
+        Public Property id As String
+        Public Property valor As String
+
+        Public Sub New(id As String, valor As String)
+            Me.id = id
+            Me.valor = valor
+        End Sub
+    End Class
+
+    ''' <summary>The text with its accents dropped and only letters, digits and spaces kept.</summary>
+    Public Function SinCaracteresEspeciales(texto As String) As String
+        Dim sb As New StringBuilder
+        For Each c In If(texto, "").Normalize(NormalizationForm.FormD)
+            If c < ChrW(128) AndAlso (Char.IsLetterOrDigit(c) OrElse c = " "c) Then sb.Append(c)
+        Next
+        Return sb.ToString
+    End Function
+
+    ''' <summary>The folder of a file path, ending in the separator.</summary>
+    Public Function GetDirFromPath(ruta As String) As String
+        Return Path.GetDirectoryName(ruta) & Path.DirectorySeparatorChar
+    End Function
+
+    ''' <summary>A small borderless window holding the bar and the label given, not yet shown.</summary>
+    Public Function FormularioProgreso(pb As ProgressBar, lbl As Label) As Form
+        Dim frm As New Form With {.ClientSize = New Size(285, 57), .FormBorderStyle = FormBorderStyle.None, .ControlBox = False,
+                                  .StartPosition = FormStartPosition.CenterScreen, .ShowInTaskbar = False}
+        pb.Location = New Point(12, 12)
+        pb.Size = New Size(261, 23)
+        lbl.Location = New Point(12, 40)
+        lbl.AutoSize = True
+        frm.Controls.Add(pb)
+        frm.Controls.Add(lbl)
+        Return frm
+    End Function
+
+    ''' <summary>Shows a window with a running bar while a long task goes on; close it with CerrarBarraDeProgreso.</summary>
+    Public Function CargarBarraDeProgreso() As Form
+        Dim frm = FormularioProgreso(New ProgressBar With {.Style = ProgressBarStyle.Marquee}, New Label With {.Text = "Buscando..."})
+        frm.Show()
+        Return frm
+    End Function
+
+    Public Sub CerrarBarraDeProgreso(frm As Form)
+        If frm Is Nothing OrElse frm.IsDisposed Then Exit Sub
+        frm.Close()
+        frm.Dispose()
+    End Sub
+
+    ''' <summary>Writes the visible columns of the grid, headers first, to an Excel file (.xlsx) that the user names.</summary>
+    Public Sub DataGridView2Excel(dgv As DataGridView)
+        Using dlg As New SaveFileDialog With {.Filter = "Libro de Excel|*.xlsx", .DefaultExt = "xlsx", .AddExtension = True,
+                                              .InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.Desktop)}
+            If dlg.ShowDialog <> DialogResult.OK Then Exit Sub
+            Dim cols = dgv.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).OrderBy(Function(c) c.DisplayIndex).ToList
+            Using libro As New ClosedXML.Excel.XLWorkbook
+                Dim hoja = libro.Worksheets.Add("Hoja1")
+                For i = 0 To cols.Count - 1
+                    hoja.Cell(1, i + 1).SetValue(cols(i).HeaderText)
+                    hoja.Cell(1, i + 1).Style.Font.Bold = True
+                Next
+                Dim fila = 2
+                For Each r As DataGridViewRow In dgv.Rows
+                    If r.IsNewRow Then Continue For
+                    For i = 0 To cols.Count - 1
+                        Dim v = r.Cells(cols(i).Index).Value
+                        If v Is Nothing OrElse IsDBNull(v) Then Continue For
+                        If TypeOf v Is Date OrElse IsNumeric(v) AndAlso Not TypeOf v Is String Then
+                            hoja.Cell(fila, i + 1).Value = v
+                        Else
+                            hoja.Cell(fila, i + 1).SetValue(CStr(r.Cells(cols(i).Index).FormattedValue))
+                        End If
+                    Next
+                    fila += 1
+                Next
+                libro.SaveAs(dlg.FileName)
+            End Using
+        End Using
+    End Sub
 End Module
