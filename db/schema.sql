@@ -96,7 +96,8 @@ CREATE TABLE localidad (
   id INT AUTO_INCREMENT PRIMARY KEY,
   provincia_id INT NOT NULL,
   nombre VARCHAR(100) NOT NULL,
-  cp VARCHAR(10) NOT NULL DEFAULT ''
+  cp VARCHAR(10) NOT NULL DEFAULT '',
+  adicionales TEXT NULL
 );
 
 CREATE TABLE telefono (
@@ -159,7 +160,9 @@ CREATE TABLE cliente (
   personalidad VARCHAR(100) NOT NULL DEFAULT '',
   tieneanio TINYINT(1) NOT NULL DEFAULT 1,
   tienetelefono TINYINT(1) NOT NULL DEFAULT 0,
-  tienemail TINYINT(1) NOT NULL DEFAULT 0
+  tienemail TINYINT(1) NOT NULL DEFAULT 0,
+  adicionales TEXT NULL,
+  update_at DATETIME NOT NULL DEFAULT CURRENT_TIMESTAMP ON UPDATE CURRENT_TIMESTAMP
 );
 
 CREATE TABLE profesion (
@@ -326,7 +329,8 @@ CREATE TABLE log (
   accion VARCHAR(100) NOT NULL DEFAULT '',
   tabla VARCHAR(100) NOT NULL DEFAULT '',
   registro_id INT NOT NULL DEFAULT 0,
-  detalle TEXT NULL
+  detalle TEXT NULL,
+  adicionales TEXT NULL
 );
 
 -- Users: roles, branches of a user, self-service users, price lists.
@@ -426,4 +430,14 @@ CREATE TABLE dato_crediticio (
   tipo_propietario_rodado VARCHAR(50) NOT NULL DEFAULT '',
   referenciascomerciales VARCHAR(270) NOT NULL DEFAULT '',
   autoriza_referencia TINYINT(1) NOT NULL DEFAULT 0
+);
+
+-- Fees, the members' register and vouchers: extra attributes (JSON) of log lines, clients and localities
+-- (the fee, the INAES locality code), when a client row last changed, and the vouchers other modules issue.
+CREATE TABLE comprobante (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  proceso_id INT NOT NULL DEFAULT 0,
+  tipo VARCHAR(30) NOT NULL DEFAULT '',
+  nro_comprobante VARCHAR(13) NOT NULL DEFAULT '',
+  KEY (nro_comprobante)
 );
