@@ -79,3 +79,14 @@ INSERT INTO enumerado (lista, valor, orden) VALUES
   ('RELACION_LABORAL', 'Monotributista', 3), ('RELACION_LABORAL', 'Jubilado', 4),
   ('TIPO_PROPIEDAD', 'Casa', 1), ('TIPO_PROPIEDAD', 'Departamento', 2), ('TIPO_PROPIEDAD', 'Terreno', 3), ('TIPO_PROPIEDAD', 'Local', 4),
   ('TIPO_PROPIETARIO', 'Titular', 1), ('TIPO_PROPIETARIO', 'Cotitular', 2), ('TIPO_PROPIETARIO', 'Cónyuge', 3);
+
+-- Communications: campaign and template categories, the campaign editor's options and the parametro rows they read.
+INSERT INTO salutacion_categoria (id, descripcion, padre_id, adicionales) VALUES
+  (2, 'CLIENTES', 0, '{}'), (3, 'CUMPLEAÑOS', 2, '{}'), (4, 'PROMOCIONES', 2, '{}'),
+  (5, 'BIENVENIDA', 0, '{"ES_PLANTILLA":true}');
+INSERT INTO formulario_configuracion (nombre_form, adicionales) VALUES
+  ('FrmCampaniaComunicacion', '{"opciones_fecha_envio":"CUMPLEANIOS","opciones_destinatarios":"FILTRAR|BUSCAR"}');
+INSERT INTO parametro (nombre, valor, descripcion) VALUES
+  ('BUSQUEDA_INICIAL_ADMINISTRAR CAMPANIAS DE COMUNICACIÓN', '14', 'Días hacia atrás de la primera búsqueda de Administrar Campanias de Comunicación'),
+  ('PLANTILLA_UNICA_POR_CATEGORIA', '1', 'Sólo una plantilla de comunicación activa por categoría'),
+  ('SALUTACION_CONTROLAR_PERMISOS', '0', 'Enviar las salutaciones sólo a los mails con permiso para su categoría');

@@ -427,3 +427,49 @@ CREATE TABLE dato_crediticio (
   referenciascomerciales VARCHAR(270) NOT NULL DEFAULT '',
   autoriza_referencia TINYINT(1) NOT NULL DEFAULT 0
 );
+
+-- Communications: campaigns and templates (salutacion), their recipients (salutacion_linea) and attachments (foto rows
+-- with a salutacion_id), the kinds of message in a tree (salutacion_categoria) and the editor's options (formulario_configuracion).
+ALTER TABLE salutacion_categoria
+  ADD COLUMN padre_id INT NOT NULL DEFAULT 0,
+  ADD COLUMN baja TINYINT(1) NOT NULL DEFAULT 0,
+  ADD COLUMN adicionales TEXT NULL;
+
+ALTER TABLE foto
+  MODIFY entidad_id INT NOT NULL DEFAULT 0,
+  ADD COLUMN salutacion_id INT NOT NULL DEFAULT 0,
+  ADD COLUMN adicionales TEXT NULL;
+
+CREATE TABLE salutacion (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  empresa_id INT NOT NULL DEFAULT 0,
+  sucursal_id INT NOT NULL DEFAULT 0,
+  salutacion_categoria_id INT NOT NULL DEFAULT 0,
+  nombre VARCHAR(100) NOT NULL DEFAULT '',
+  observaciones TEXT NULL,
+  fecha_desde DATETIME NOT NULL DEFAULT '1900-01-01',
+  fecha_hasta DATETIME NOT NULL DEFAULT '1900-01-01',
+  mail_id INT NOT NULL DEFAULT 0,
+  asunto VARCHAR(255) NOT NULL DEFAULT '',
+  mensaje MEDIUMTEXT NULL,
+  usuario_id INT NOT NULL DEFAULT 0,
+  fechahora DATETIME NOT NULL DEFAULT '1900-01-01',
+  fechahora_confirmacion DATETIME NOT NULL DEFAULT '1900-01-01',
+  fechahora_anulacion DATETIME NOT NULL DEFAULT '1900-01-01',
+  adicionales TEXT NULL
+);
+
+CREATE TABLE salutacion_linea (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  salutacion_id INT NOT NULL,
+  cliente_id INT NOT NULL,
+  fecha_salutacion DATETIME NOT NULL DEFAULT '1900-01-01',
+  fechahora_envio DATETIME NOT NULL DEFAULT '1900-01-01',
+  KEY (salutacion_id)
+);
+
+CREATE TABLE formulario_configuracion (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  nombre_form VARCHAR(100) NOT NULL,
+  adicionales TEXT NULL
+);

@@ -141,7 +141,7 @@ Partial Public Class FrmCampaniaComunicacion
     ''' </summary>
     Private cambioFecha As Boolean = True 'Para saber que hay que actualizar los emails automaticos
 
-    Private Cls As New ClsCampaniaComunicacion
+    Protected Cls As New ClsCampaniaComunicacion
 
     Dim mostrarPreview As Boolean
 

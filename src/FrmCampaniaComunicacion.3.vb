@@ -156,7 +156,7 @@ Partial Public Class FrmCampaniaComunicacion
                 dtpEnvio.MinDate = ClsMain.FechaHoy
                 dtpEnvio.MaxDate = ClsMain.FechaHoy.AddYears(1)
                 dtpDesdeFecha.Value = Cls.FirstDay(Nothing)
-                dtpHastaFecha.Value = Cls(Nothing)
+                dtpHastaFecha.Value = Cls.LastDay(Nothing)
                 nudHora.Value = 8
                 .empresa_id = Instancia.Empresa.id
 

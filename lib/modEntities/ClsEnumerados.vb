@@ -329,4 +329,40 @@ Public Class ClsEnumerados
             Return Valores("TIPO_PROPIETARIO")
         End Get
     End Property
+
+    Private _lst_Salutacion_categoria As List(Of salutacion_categoria)
+    ''' <summary>The kinds of message; Nothing reloads them.</summary>
+    Public Property lst_Salutacion_categoria As List(Of salutacion_categoria)
+        Get
+            If _lst_Salutacion_categoria Is Nothing Then _lst_Salutacion_categoria = salutacion_categoria.FillList(ClsVariablesSesion.Instancia.getConn)
+            Return _lst_Salutacion_categoria
+        End Get
+        Set(value As List(Of salutacion_categoria))
+            _lst_Salutacion_categoria = value
+        End Set
+    End Property
+
+    Private _lstSalutacionPlantillaActiva As List(Of salutacion)
+    ''' <summary>The active templates; Nothing reloads them.</summary>
+    Public Property lstSalutacionPlantillaActiva As List(Of salutacion)
+        Get
+            If _lstSalutacionPlantillaActiva Is Nothing Then _lstSalutacionPlantillaActiva = salutacion.FillListPlantillasActivas(ClsVariablesSesion.Instancia.getConn)
+            Return _lstSalutacionPlantillaActiva
+        End Get
+        Set(value As List(Of salutacion))
+            _lstSalutacionPlantillaActiva = value
+        End Set
+    End Property
+
+    Private _lstFormularioConfiguracion As List(Of formulario_configuracion)
+    ''' <summary>The options of the screens; Nothing reloads them.</summary>
+    Public Property lstFormularioConfiguracion As List(Of formulario_configuracion)
+        Get
+            If _lstFormularioConfiguracion Is Nothing Then _lstFormularioConfiguracion = formulario_configuracion.FillList(ClsVariablesSesion.Instancia.getConn)
+            Return _lstFormularioConfiguracion
+        End Get
+        Set(value As List(Of formulario_configuracion))
+            _lstFormularioConfiguracion = value
+        End Set
+    End Property
 End Class

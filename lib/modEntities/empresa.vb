@@ -28,4 +28,16 @@ Public Class empresa
     Public Sub Delete(conn As MySqlConnection, trn As MySqlTransaction)
         Ejecutar(conn, trn, "DELETE FROM empresa WHERE id=@p0", id)
     End Sub
+
+    Private _lstSucursal As List(Of sucursal)
+    ''' <summary>The company's branches, read on first use; Nothing reloads them.</summary>
+    Public Property lstSucursal As List(Of sucursal)
+        Get
+            If _lstSucursal Is Nothing Then _lstSucursal = Lista(Of sucursal)(ClsVariablesSesion.Instancia.getConn, "SELECT * FROM sucursal WHERE empresa_id=@p0 ORDER BY nombre", id)
+            Return _lstSucursal
+        End Get
+        Set(value As List(Of sucursal))
+            _lstSucursal = value
+        End Set
+    End Property
 End Class

@@ -203,4 +203,9 @@ Public Class entidad
             _Usuario = value
         End Set
     End Property
+
+    ''' <summary>Those people (ids separated by commas).</summary>
+    Public Shared Function FillListByEntidadIds(ids As String, conn As MySqlConnection) As List(Of entidad)
+        Return Lista(Of entidad)(conn, "SELECT * FROM entidad WHERE FIND_IN_SET(id, @p0)", ids)
+    End Function
 End Class

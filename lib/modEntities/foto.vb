@@ -12,13 +12,45 @@ Public Class foto
     ''' <summary>Inserts a new photo, updates a stored one.</summary>
     Public Sub InsertUpdate(conn As MySqlConnection, trn As MySqlTransaction)
         If id = 0 Then
-            id = Insertar(conn, trn, "foto", Me, "entidad_id,foto")
+            id = Insertar(conn, trn, "foto", Me, Columnas)
         Else
-            Actualizar(conn, trn, "foto", Me, "entidad_id,foto")
+            Actualizar(conn, trn, "foto", Me, Columnas)
         End If
     End Sub
 
     Public Sub Delete(conn As MySqlConnection, trn As MySqlTransaction)
         Ejecutar(conn, trn, "DELETE FROM foto WHERE id=@p0", id)
     End Sub
+
+    Private Const Columnas As String = "entidad_id,foto,salutacion_id,adicionales"
+
+    ''' <summary>The campaign the file is attached to; 0 for a person's photo.</summary>
+    Public Property salutacion_id As Integer
+    ''' <summary>The extra attributes as JSON: NOMBRE_ARCHIVO.</summary>
+    Public Property adicionales As String = "{}"
+
+    ''' <summary>The attached file's name.</summary>
+    Public Property vAdicNombreArchivo As String
+        Get
+            Return AdicionalTexto(adicionales, "NOMBRE_ARCHIVO")
+        End Get
+        Set(value As String)
+            adicionales = EscribirAdicional(adicionales, "NOMBRE_ARCHIVO", value)
+        End Set
+    End Property
+
+    ''' <summary>Whether the file is an image, by its extension.</summary>
+    Public ReadOnly Property vEsImagen As Boolean
+        Get
+            Return {".jpg", ".jpeg", ".png", ".gif", ".bmp"}.Contains(IO.Path.GetExtension(vAdicNombreArchivo).ToLowerInvariant)
+        End Get
+    End Property
+
+    Public Function Clone() As foto
+        Return CType(MemberwiseClone(), foto)
+    End Function
+
+    Public Shared Function FillListBySalutacion(salutacionId As Integer, conn As MySqlConnection) As List(Of foto)
+        Return Lista(Of foto)(conn, "SELECT * FROM foto WHERE salutacion_id=@p0 ORDER BY id", salutacionId)
+    End Function
 End Class

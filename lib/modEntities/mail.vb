@@ -57,4 +57,24 @@ Public Class mail
             Return _lstMailPermiso
         End Get
     End Property
+
+    ''' <summary>Whether mails can be sent from it: it has an SMTP server.</summary>
+    Public ReadOnly Property isConfiguradaEnvio As Boolean
+        Get
+            Return vServidorSMTPAdic <> ""
+        End Get
+    End Property
+
+    ''' <summary>The contact and the address, e.g. "Ventas &lt;ventas@empresa.com&gt;"; only the contact when it has no address.</summary>
+    Public ReadOnly Property vContactoMail As String
+        Get
+            If direccion = "" Then Return contacto
+            Return If(contacto = "", v_email, contacto & " <" & v_email & ">")
+        End Get
+    End Property
+
+    ''' <summary>The mails of those people (ids separated by commas).</summary>
+    Public Shared Function FillListByEntidadIds(ids As String, conn As MySqlConnection) As List(Of mail)
+        Return Lista(Of mail)(conn, "SELECT * FROM mail WHERE FIND_IN_SET(entidad_id, @p0) ORDER BY id", ids)
+    End Function
 End Class

@@ -17,4 +17,14 @@ Public Class parametro
                  nombre, valorPorDefecto, descripcion, CInt(acceso), modulo)
         Return valorPorDefecto
     End Function
+
+    ''' <summary>
+    ''' The start of a screen's first search: from the number of days back kept in the parametro row
+    ''' BUSQUEDA_INICIAL_ + clave (dias when it is missing) up to today.
+    ''' </summary>
+    Public Shared Sub GetBusquedaInicialDesdeHasta(ByRef desde As Date, ByRef hasta As Date, clave As String, dias As Integer)
+        Dim n = CInt(Val(GetValor("BUSQUEDA_INICIAL_" & clave.ToUpper, CStr(dias), "Días hacia atrás de la primera búsqueda de " & clave)))
+        hasta = ClsVariablesSesion.Instancia.FechaHoy
+        desde = hasta.AddDays(-n)
+    End Sub
 End Class

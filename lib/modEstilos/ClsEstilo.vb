@@ -32,4 +32,19 @@ Public Class ClsEstilo
     Public Shared Function PresionoPrueba(e As KeyEventArgs) As Boolean
         Return e.KeyCode = Keys.P AndAlso e.Control AndAlso e.Shift
     End Function
+
+    ''' <summary>Leaves the form for reading only: its text boxes, lists, buttons and pickers are disabled and its grids read-only.</summary>
+    Public Shared Sub HacerSoloLectura(frm As Form)
+        For Each c In Controles(frm).ToList
+            If TypeOf c Is DataGridView Then
+                CType(c, DataGridView).ReadOnly = True
+            ElseIf TypeOf c Is TextBoxBase OrElse TypeOf c Is ComboBox OrElse TypeOf c Is ButtonBase OrElse TypeOf c Is DateTimePicker OrElse
+                   TypeOf c Is NumericUpDown OrElse TypeOf c Is ToolStrip OrElse TypeOf c Is LinkLabel Then
+                c.Enabled = False
+            End If
+        Next
+        For Each c In Controles(frm).Where(Function(x) x.ContextMenuStrip IsNot Nothing).ToList
+            c.ContextMenuStrip.Enabled = False
+        Next
+    End Sub
 End Class

@@ -125,13 +125,19 @@ Public Module FuncUtiles
     End Function
 
     ''' <summary>Sends a mail from the account of envio through its SMTP server; False when it could not be sent.</summary>
-    Public Function EnviarMail(envio As ClsEnvioMail, destinatario As String, asunto As String, cuerpo As String, esHtml As Boolean) As Boolean
+    Public Function EnviarMail(envio As ClsEnvioMail, destinatario As String, asunto As String, cuerpo As String, esHtml As Boolean,
+                               Optional adjuntos As Dictionary(Of String, Byte()) = Nothing) As Boolean
         Try
             Using msg As New Net.Mail.MailMessage With {.From = New Net.Mail.MailAddress(envio.Email, envio.DesdeNombre),
                                                         .Subject = asunto, .Body = cuerpo, .IsBodyHtml = esHtml,
                                                         .SubjectEncoding = Encoding.UTF8, .BodyEncoding = Encoding.UTF8},
                   smtp As New Net.Mail.SmtpClient(envio.ServidorSMTP, envio.Puerto) With {.EnableSsl = envio.EnableSsl}
                 msg.To.Add(destinatario)
+                If adjuntos IsNot Nothing Then
+                    For Each a In adjuntos
+                        msg.Attachments.Add(New Net.Mail.Attachment(New MemoryStream(a.Value), a.Key))
+                    Next
+                End If
                 If envio.Usuario <> "" Then smtp.Credentials = New Net.NetworkCredential(envio.Usuario, envio.Password)
                 smtp.Send(msg)
             End Using
@@ -139,5 +145,41 @@ Public Module FuncUtiles
         Catch ex As Exception
             Return False
         End Try
+    End Function
+
+    ''' <summary>An item of a list with a text key and the text shown.</summary>
+    Public Class datoCadena
+        Public Property id As String
+        Public Property valor As String
+
+        Public Sub New(id As String, valor As String)
+            Me.id = id
+            Me.valor = valor
+        End Sub
+    End Class
+
+    ''' <summary>An item of a list with a yes/no/any key (Nothing) and the text shown.</summary>
+    Public Class datoBooleano
+        Public Property id As Boolean?
+        Public Property valor As String
+
+        Public Sub New(id As Boolean?, valor As String)
+            Me.id = id
+            Me.valor = valor
+        End Sub
+    End Class
+
+    ''' <summary>The images side by side, left to right, with separacion pixels between them.</summary>
+    Public Function UnirImagenes(imagenes As List(Of Image), separacion As Integer) As Image
+        Dim ancho = imagenes.Sum(Function(i) i.Width) + separacion * (imagenes.Count - 1)
+        Dim bmp As New Bitmap(Math.Max(ancho, 1), Math.Max(imagenes.Max(Function(i) i.Height), 1))
+        Using g = Graphics.FromImage(bmp)
+            Dim x = 0
+            For Each i In imagenes
+                g.DrawImage(i, x, 0, i.Width, i.Height)
+                x += i.Width + separacion
+            Next
+        End Using
+        Return bmp
     End Function
 End Module

@@ -4,7 +4,7 @@ Imports System.Net.Sockets
 Imports System.Text
 Imports System.Threading
 
-''' <summary>An SMTP receiver on 127.0.0.1 at a free port that takes one message and keeps its recipient and text.</summary>
+''' <summary>An SMTP receiver on 127.0.0.1 at a free port that takes messages and keeps their recipients and texts (the last in Destinatario and Datos).</summary>
 Public Class ReceptorSmtp
     Implements IDisposable
 
@@ -13,6 +13,8 @@ Public Class ReceptorSmtp
     Public ReadOnly Property Puerto As Integer
     Public Property Destinatario As String
     Public Property Datos As String
+    ''' <summary>Each message received: its recipient and text.</summary>
+    Public ReadOnly Property Mensajes As New List(Of (Destinatario As String, Datos As String))
 
     Public Sub New()
         escucha.Start()
@@ -22,7 +24,16 @@ Public Class ReceptorSmtp
 
     Private Sub Atender()
         Try
-            Using cliente = escucha.AcceptTcpClient(), s = cliente.GetStream(),
+            Do
+                AtenderConexion(escucha.AcceptTcpClient())
+            Loop
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Sub AtenderConexion(conexion As TcpClient)
+        Try
+            Using cliente = conexion, s = cliente.GetStream(),
                   r As New StreamReader(s, Encoding.ASCII), w As New StreamWriter(s, Encoding.ASCII) With {.AutoFlush = True, .NewLine = vbCrLf}
                 w.WriteLine("220 localhost")
                 Do
@@ -39,13 +50,18 @@ Public Class ReceptorSmtp
                             If l Is Nothing OrElse l = "." Then Exit Do
                             sb.Append(If(l.StartsWith(".."), l.Substring(1), l) & vbCrLf)
                         Loop
-                        Datos = sb.ToString
+                        SyncLock Mensajes
+                            Datos = sb.ToString
+                            Mensajes.Add((Destinatario, Datos))
+                        End SyncLock
+                        w.WriteLine("250 OK")
                         recibido.Set()
+                        Continue Do
                     ElseIf orden.StartsWith("QUIT") Then
                         w.WriteLine("221 Adios")
                         Exit Do
                     End If
-                    If orden <> "DATA" OrElse Datos IsNot Nothing Then w.WriteLine("250 OK")
+                    w.WriteLine("250 OK")
                 Loop
             End Using
         Catch ex As Exception
@@ -55,6 +71,15 @@ Public Class ReceptorSmtp
     ''' <summary>Whether a message arrived within 10 seconds.</summary>
     Public Function Llego() As Boolean
         Return recibido.WaitOne(10000)
+    End Function
+
+    ''' <summary>Whether n messages arrived within 10 seconds.</summary>
+    Public Function Llegaron(n As Integer) As Boolean
+        Dim hasta = Now.AddSeconds(10)
+        Do While Mensajes.Count < n AndAlso Now < hasta
+            Thread.Sleep(50)
+        Loop
+        Return Mensajes.Count >= n
     End Function
 
     ''' <summary>The text of the message, decoded from base64 or quoted-printable.</summary>
