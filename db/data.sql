@@ -85,3 +85,14 @@ INSERT INTO cliente_categoria (categoria, descripcion, padre_id, adicionales) VA
   ('ACTIVO', 'Socios activos', 0, '{"IMPORTE_CUOTA":1500.0}'), ('ADHERENTE', 'Socios adherentes', 0, '{"IMPORTE_CUOTA":800.0}');
 INSERT INTO comprobante (proceso_id, tipo, nro_comprobante) VALUES
   (1, 'FACTURA', '0001-00000001'), (2, 'RECIBO', '0001-00000001'), (3, 'FACTURA', '0001-00000002');
+
+-- Communications: campaign and template categories, the campaign editor's options and the parametro rows they read.
+INSERT INTO salutacion_categoria (id, descripcion, padre_id, adicionales) VALUES
+  (2, 'CLIENTES', 0, '{}'), (3, 'CUMPLEAÑOS', 2, '{}'), (4, 'PROMOCIONES', 2, '{}'),
+  (5, 'BIENVENIDA', 0, '{"ES_PLANTILLA":true}');
+INSERT INTO formulario_configuracion (nombre_form, adicionales) VALUES
+  ('FrmCampaniaComunicacion', '{"opciones_fecha_envio":"CUMPLEANIOS","opciones_destinatarios":"FILTRAR|BUSCAR"}');
+INSERT INTO parametro (nombre, valor, descripcion) VALUES
+  ('BUSQUEDA_INICIAL_ADMINISTRAR CAMPANIAS DE COMUNICACIÓN', '14', 'Días hacia atrás de la primera búsqueda de Administrar Campanias de Comunicación'),
+  ('PLANTILLA_UNICA_POR_CATEGORIA', '1', 'Sólo una plantilla de comunicación activa por categoría'),
+  ('SALUTACION_CONTROLAR_PERMISOS', '0', 'Enviar las salutaciones sólo a los mails con permiso para su categoría');

@@ -311,8 +311,10 @@ CREATE TABLE pago_prov_cuenta (
 
 CREATE TABLE foto (
   id INT AUTO_INCREMENT PRIMARY KEY,
-  entidad_id INT NOT NULL,
-  foto MEDIUMBLOB NULL
+  entidad_id INT NOT NULL DEFAULT 0,
+  foto MEDIUMBLOB NULL,
+  salutacion_id INT NOT NULL DEFAULT 0,
+  adicionales TEXT NULL
 );
 
 CREATE TABLE deposito_entidad (
@@ -380,7 +382,10 @@ CREATE TABLE usuario_vehiculo (
 
 CREATE TABLE salutacion_categoria (
   id INT AUTO_INCREMENT PRIMARY KEY,
-  descripcion VARCHAR(100) NOT NULL DEFAULT ''
+  descripcion VARCHAR(100) NOT NULL DEFAULT '',
+  padre_id INT NOT NULL DEFAULT 0,
+  baja TINYINT(1) NOT NULL DEFAULT 0,
+  adicionales TEXT NULL
 );
 
 CREATE TABLE mail_permiso (
@@ -432,12 +437,47 @@ CREATE TABLE dato_crediticio (
   autoriza_referencia TINYINT(1) NOT NULL DEFAULT 0
 );
 
--- Fees, the members' register and vouchers: extra attributes (JSON) of log lines, clients and localities
--- (the fee, the INAES locality code), when a client row last changed, and the vouchers other modules issue.
+-- Fees, the members' register and vouchers: the vouchers other modules issue.
 CREATE TABLE comprobante (
   id INT AUTO_INCREMENT PRIMARY KEY,
   proceso_id INT NOT NULL DEFAULT 0,
   tipo VARCHAR(30) NOT NULL DEFAULT '',
   nro_comprobante VARCHAR(13) NOT NULL DEFAULT '',
   KEY (nro_comprobante)
+);
+
+-- Communications: campaigns and templates (salutacion), their recipients (salutacion_linea) and attachments (foto rows
+-- with a salutacion_id), the kinds of message in a tree (salutacion_categoria) and the editor's options (formulario_configuracion).
+CREATE TABLE salutacion (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  empresa_id INT NOT NULL DEFAULT 0,
+  sucursal_id INT NOT NULL DEFAULT 0,
+  salutacion_categoria_id INT NOT NULL DEFAULT 0,
+  nombre VARCHAR(100) NOT NULL DEFAULT '',
+  observaciones TEXT NULL,
+  fecha_desde DATETIME NOT NULL DEFAULT '1900-01-01',
+  fecha_hasta DATETIME NOT NULL DEFAULT '1900-01-01',
+  mail_id INT NOT NULL DEFAULT 0,
+  asunto VARCHAR(255) NOT NULL DEFAULT '',
+  mensaje MEDIUMTEXT NULL,
+  usuario_id INT NOT NULL DEFAULT 0,
+  fechahora DATETIME NOT NULL DEFAULT '1900-01-01',
+  fechahora_confirmacion DATETIME NOT NULL DEFAULT '1900-01-01',
+  fechahora_anulacion DATETIME NOT NULL DEFAULT '1900-01-01',
+  adicionales TEXT NULL
+);
+
+CREATE TABLE salutacion_linea (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  salutacion_id INT NOT NULL,
+  cliente_id INT NOT NULL,
+  fecha_salutacion DATETIME NOT NULL DEFAULT '1900-01-01',
+  fechahora_envio DATETIME NOT NULL DEFAULT '1900-01-01',
+  KEY (salutacion_id)
+);
+
+CREATE TABLE formulario_configuracion (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  nombre_form VARCHAR(100) NOT NULL,
+  adicionales TEXT NULL
 );

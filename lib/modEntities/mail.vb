@@ -69,4 +69,26 @@ Public Class mail
             Return _Entidad
         End Get
     End Property
+
+    ''' <summary>Whether mails can be sent from it: it has an SMTP server.</summary>
+    Public ReadOnly Property isConfiguradaEnvio As Boolean
+        Get
+            Return vServidorSMTPAdic <> ""
+        End Get
+    End Property
+
+    ''' <summary>The contact and the address, e.g. "Ventas &lt;ventas@empresa.com&gt;"; only the contact when it has no address.</summary>
+    Public ReadOnly Property vContactoMail As String
+        Get
+            If direccion = "" Then Return contacto
+            Return If(contacto = "", v_email, contacto & " <" & v_email & ">")
+        End Get
+    End Property
+
+    ''' <summary>The mails of those people.</summary>
+    Public Shared Function FillListByEntidadIds(ids As List(Of Integer), conn As MySqlConnection) As List(Of mail)
+        If Not ids.Any Then Return New List(Of mail)
+        Return Lista(Of mail)(conn, "SELECT * FROM mail WHERE entidad_id IN (" &
+            String.Join(",", ids.Select(Function(x, i) "@p" & i)) & ") ORDER BY id", ids.Cast(Of Object).ToArray)
+    End Function
 End Class
