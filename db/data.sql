@@ -79,3 +79,22 @@ INSERT INTO enumerado (lista, valor, orden) VALUES
   ('RELACION_LABORAL', 'Monotributista', 3), ('RELACION_LABORAL', 'Jubilado', 4),
   ('TIPO_PROPIEDAD', 'Casa', 1), ('TIPO_PROPIEDAD', 'Departamento', 2), ('TIPO_PROPIEDAD', 'Terreno', 3), ('TIPO_PROPIEDAD', 'Local', 4),
   ('TIPO_PROPIETARIO', 'Titular', 1), ('TIPO_PROPIETARIO', 'Cotitular', 2), ('TIPO_PROPIETARIO', 'Cónyuge', 3);
+
+-- Products: categories (1 is the RUBRO_PLATOS default), products with stock at branch 1, and a combo.
+INSERT INTO rubro (id, descripcion, rubro_padre_id, orden) VALUES
+  (1, 'PLATOS', 0, 1), (2, 'ALIMENTOS', 0, 2), (3, 'LACTEOS', 2, 3), (4, 'ALMACEN', 2, 4), (5, 'BEBIDAS', 0, 5);
+INSERT INTO producto (id, descripcion, marca, cod_bar, cod_bar_proveedor, rubro_id, magnitud, costo, margen, alicuota_iva) VALUES
+  (1, 'LECHE ENTERA 1L', 'LA SERENISIMA', '7790001000011', 'LS-100', 3, 'u', 800, 30, 21),
+  (2, 'QUESO CREMOSO', 'LA PAULINA', '7790002000028', 'LP-200', 3, 'kg', 5000, 40, 21),
+  (3, 'HARINA 000 1KG', 'BLANCAFLOR', '7790003000035', 'BF-300', 4, 'u', 600, 30, 21),
+  (4, 'AGUA MINERAL 2L', 'VILLAVICENCIO', '7790004000042', 'VV-400', 5, 'u', 500, 50, 21),
+  (5, 'COMBO DESAYUNO', 'CASA', '7790005000059', '', 1, 'u', 0, 0, 21);
+INSERT INTO producto_stock (producto_id, sucursal_id, cantidad) VALUES (1, 1, 24), (2, 1, 3.5), (3, 1, 10), (4, 1, 0);
+INSERT INTO combo (id, producto_id, nombre, descripcion) VALUES (1, 5, 'COMBO DESAYUNO', 'Leche y harina para el desayuno');
+INSERT INTO combo_producto (combo_id, producto_id, cantidad) VALUES (1, 1, 2), (1, 3, 1);
+
+-- Client tabs: the taxes of withholdings and perceptions, and the document types of the client's images.
+INSERT INTO enumerado (lista, valor, orden) VALUES
+  ('IMPUESTO_RETENCION', 'IVA', 1), ('IMPUESTO_RETENCION', 'INGRESOS BRUTOS', 2), ('IMPUESTO_RETENCION', 'GANANCIAS', 3);
+INSERT INTO caracteristica (tipo, descripcion) VALUES
+  ('DOCUMENTO CLIENTE', 'DNI FRENTE'), ('DOCUMENTO CLIENTE', 'DNI DORSO'), ('DOCUMENTO CLIENTE', 'RECIBO DE SUELDO');

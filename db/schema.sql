@@ -427,3 +427,67 @@ CREATE TABLE dato_crediticio (
   referenciascomerciales VARCHAR(270) NOT NULL DEFAULT '',
   autoriza_referencia TINYINT(1) NOT NULL DEFAULT 0
 );
+
+-- Products (DlgProducto, AboutCombo): the category tree, products with their stock per branch, and combos.
+CREATE TABLE rubro (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  descripcion VARCHAR(100) NOT NULL,
+  rubro_padre_id INT NOT NULL DEFAULT 0,
+  orden INT NOT NULL DEFAULT 0
+);
+
+CREATE TABLE producto (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  descripcion VARCHAR(150) NOT NULL,
+  marca VARCHAR(100) NOT NULL DEFAULT '',
+  cod_bar VARCHAR(50) NOT NULL DEFAULT '',
+  cod_bar_proveedor VARCHAR(50) NOT NULL DEFAULT '',
+  rubro_id INT NOT NULL DEFAULT 0,
+  magnitud VARCHAR(10) NOT NULL DEFAULT 'u',
+  costo DECIMAL(15,4) NOT NULL DEFAULT 0,
+  margen DECIMAL(7,2) NOT NULL DEFAULT 0,
+  alicuota_iva DECIMAL(5,2) NOT NULL DEFAULT 21
+);
+
+CREATE TABLE producto_stock (
+  producto_id INT NOT NULL,
+  sucursal_id INT NOT NULL,
+  cantidad DECIMAL(15,4) NOT NULL DEFAULT 0,
+  PRIMARY KEY (producto_id, sucursal_id)
+);
+
+CREATE TABLE combo (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  producto_id INT NOT NULL,
+  nombre VARCHAR(100) NOT NULL DEFAULT '',
+  descripcion VARCHAR(255) NOT NULL DEFAULT ''
+);
+
+CREATE TABLE combo_producto (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  combo_id INT NOT NULL,
+  producto_id INT NOT NULL,
+  cantidad DECIMAL(15,4) NOT NULL DEFAULT 1
+);
+
+-- FrmAsociado's companion tabs: the client's users by role and branch, the withholdings' kind and rate,
+-- the branch's locality, and the name and document types of a photo.
+CREATE TABLE cliente_usuario_sucursal (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  cliente_id INT NOT NULL,
+  usuario_id INT NOT NULL DEFAULT 0,
+  sucursal_id INT NOT NULL DEFAULT 0,
+  permiso VARCHAR(100) NOT NULL DEFAULT ''
+);
+
+ALTER TABLE entidad_retencion_percepcion
+  ADD COLUMN tipo VARCHAR(20) NOT NULL DEFAULT 'PERCEPCION',
+  ADD COLUMN impuesto VARCHAR(100) NOT NULL DEFAULT '',
+  ADD COLUMN alicuota DECIMAL(7,4) NOT NULL DEFAULT 0;
+ALTER TABLE cliente_sucursal ADD COLUMN localidad_id INT NOT NULL DEFAULT 0;
+ALTER TABLE foto ADD COLUMN nombre VARCHAR(255) NOT NULL DEFAULT '';
+CREATE TABLE foto_caracteristica (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  foto_id INT NOT NULL,
+  caracteristica_id INT NOT NULL
+);

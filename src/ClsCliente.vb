@@ -252,4 +252,55 @@ Public Class ClsCliente
             Return False
         End Try
     End Function
+
+    ''' <summary>Runs escribir within a transaction; True when it was saved.</summary>
+    Private Function EnTransaccion(escribir As Action) As Boolean
+        IniciarTrn()
+        Try
+            escribir()
+            gettrn.Commit()
+            Return True
+        Catch ex As Exception
+            gettrn.Rollback()
+            MessageBox.Show(My.Resources.Resources.ERROR_GUARDAR & vbNewLine & ex.Message, "Atención", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Return False
+        End Try
+    End Function
+
+    ''' <summary>Writes the branches of Cliente as their EstadoFila says; True when they were saved.</summary>
+    Public Function PersistirSucursalesCliente() As Boolean
+        Return EnTransaccion(Sub()
+                                 For Each cs In Cliente.lst_Cliente_sucursal.ToList
+                                     cs.cliente_id = Cliente.id
+                                     cs.InsertUpdate(getConn, gettrn)
+                                     If cs.EstadoFila = "D" Then Cliente.lst_Cliente_sucursal.Remove(cs) Else cs.EstadoFila = ""
+                                 Next
+                             End Sub)
+    End Function
+
+    ''' <summary>Writes the users of Cliente by branch and role as their EstadoFila says; True when they were saved.</summary>
+    Public Function PersistirUsuariosCliente() As Boolean
+        Return EnTransaccion(Sub()
+                                 For Each cu In Cliente.lst_ClienteUsuarioSucursal.ToList
+                                     cu.cliente_id = Cliente.id
+                                     cu.InsertUpdate(getConn, gettrn)
+                                     If cu.EstadoFila = "D" Then Cliente.lst_ClienteUsuarioSucursal.Remove(cu) Else cu.EstadoFila = ""
+                                 Next
+                             End Sub)
+    End Function
+
+    ''' <summary>Writes the withholdings and perceptions of Cliente as their EstadoFila says; True when they were saved.</summary>
+    Public Function PersistirRetencionesCliente() As Boolean
+        Return EnTransaccion(Sub()
+                                 For Each r In Cliente.lstEntidadRetencionPercepcion.ToList
+                                     r.entidad_id = Cliente.id
+                                     Select Case r.EstadoFila
+                                         Case "N" : r.Insert(getConn, gettrn)
+                                         Case "U" : r.Update(getConn, gettrn)
+                                         Case "D" : r.Delete(getConn, gettrn) : Cliente.lstEntidadRetencionPercepcion.Remove(r)
+                                     End Select
+                                     r.EstadoFila = ""
+                                 Next
+                             End Sub)
+    End Function
 End Class

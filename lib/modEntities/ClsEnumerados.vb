@@ -329,4 +329,23 @@ Public Class ClsEnumerados
             Return Valores("TIPO_PROPIETARIO")
         End Get
     End Property
+
+    Private _lst_Rubro As List(Of rubro)
+    ''' <summary>The product categories, by order.</summary>
+    Public Property lst_Rubro As List(Of rubro)
+        Get
+            If _lst_Rubro Is Nothing Then _lst_Rubro = rubro.FillList(ClsVariablesSesion.Instancia.getConn)
+            Return _lst_Rubro
+        End Get
+        Set(value As List(Of rubro))
+            _lst_Rubro = value
+        End Set
+    End Property
+
+    ''' <summary>The taxes that withholdings and perceptions are of.</summary>
+    Public ReadOnly Property lst_Impuesto_Retencion As List(Of String)
+        Get
+            Return Valores("IMPUESTO_RETENCION")
+        End Get
+    End Property
 End Class

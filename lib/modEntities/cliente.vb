@@ -219,4 +219,16 @@ Public Class cliente
             _lstUsuarioAutogestion = value
         End Set
     End Property
+
+    Private _lst_ClienteUsuarioSucursal As List(Of cliente_usuario_sucursal)
+    ''' <summary>The users who serve the client, by branch and role.</summary>
+    Public Property lst_ClienteUsuarioSucursal As List(Of cliente_usuario_sucursal)
+        Get
+            If _lst_ClienteUsuarioSucursal Is Nothing Then _lst_ClienteUsuarioSucursal = cliente_usuario_sucursal.FillListByCliente(id, ClsVariablesSesion.Instancia.getConn)
+            Return _lst_ClienteUsuarioSucursal
+        End Get
+        Set(value As List(Of cliente_usuario_sucursal))
+            _lst_ClienteUsuarioSucursal = value
+        End Set
+    End Property
 End Class

@@ -1,6 +1,6 @@
 ''' <summary>A branch of a client or supplier (table cliente_sucursal): where it receives, with its delivery zone.</summary>
 Public Class cliente_sucursal
-    Private Const Columnas As String = "cliente_id,nombre,direccion,zona_id,proveedor_id"
+    Private Const Columnas As String = "cliente_id,nombre,direccion,zona_id,proveedor_id,localidad_id"
 
     Public Property EstadoFila As String = "N"
     Public Property id As Integer
@@ -9,6 +9,16 @@ Public Class cliente_sucursal
     Public Property direccion As String = ""
     Public Property zona_id As Integer
     Public Property proveedor_id As Integer
+    Public Property localidad_id As Integer
+
+    Public ReadOnly Property vLocalidad As String
+        Get
+            If localidad_id = 0 Then Return ""
+            Dim l As New localidad
+            l.FillBylocalidad(localidad_id, ClsVariablesSesion.Instancia.getConn)
+            Return l.nombre
+        End Get
+    End Property
 
     Public ReadOnly Property vZonaNombre As String
         Get

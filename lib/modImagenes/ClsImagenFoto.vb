@@ -17,4 +17,9 @@ Public Class ClsImagenFoto
             End If
         Next
     End Sub
+
+    ''' <summary>A new photo (not yet stored) of the image, under that file name.</summary>
+    Public Function CargarRegistroFoto(nombre As String, imagen As Image) As foto
+        Return New foto With {.nombre = nombre, .foto = modFunciones.FuncUtiles.Image2Bytes(imagen)}
+    End Function
 End Class
