@@ -22,11 +22,11 @@ Public Class FrmEntidadSucursal
     Public Sub FrmEntidadSucursal_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         modEstilos.ClsEstilo.AplicarEstilo(Me, ClsVariablesSesion.Instancia)
         dgvSucursales.AutoGenerateColumns = False
-        dgvSucursales.DataSource = bgsSucursales
         cbxZona.DisplayMember = "nombre"
         cbxZona.ValueMember = "id"
         cbxZona.DataSource = ClsEnumerados.Instancia.lstZona
         RefrescarGrilla()
+        dgvSucursales.DataSource = bgsSucursales
     End Sub
 
     Private ReadOnly Property Actual As cliente_sucursal

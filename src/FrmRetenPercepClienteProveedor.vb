@@ -16,10 +16,10 @@ Public Class FrmRetenPercepClienteProveedor
     Public Sub FrmRetencionesClienteProveedor_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         modEstilos.ClsEstilo.AplicarEstilo(Me, ClsVariablesSesion.Instancia)
         dgvRetenciones.AutoGenerateColumns = False
-        dgvRetenciones.DataSource = bgsRetenciones
         cbxTipo.DataSource = New List(Of String) From {"PERCEPCION", "RETENCION"}
         cbxImpuesto.DataSource = ClsEnumerados.Instancia.lst_Impuesto_Retencion
         RefrescarGrilla()
+        dgvRetenciones.DataSource = bgsRetenciones
     End Sub
 
     Private Sub RefrescarGrilla()

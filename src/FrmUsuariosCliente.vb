@@ -16,13 +16,13 @@ Public Class FrmUsuariosCliente
     Public Sub FrmUsuariosCliente_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         modEstilos.ClsEstilo.AplicarEstilo(Me, ClsVariablesSesion.Instancia)
         dgvUsuarios.AutoGenerateColumns = False
-        dgvUsuarios.DataSource = bgsUsuarios
         cbxPermiso.DataSource = parametro.GetValor("PERMISOS ROLES CON CLIENTES", "", "Conjunto de nombres de PERMISOS que permiten vincular a un usuario con un cliente. Ej: VENDEDOR,COBRADOR, etc.", ClsEnumerados.Acceso.SISTEMA, "SISTEMA").
             Split(","c).Select(Function(x) x.Trim).Where(Function(x) x <> "").ToList
         cbxUsuario.DisplayMember = "AyN"
         cbxUsuario.ValueMember = "id"
         cbxUsuario.DataSource = ClsEnumerados.Instancia.lst_Usuario.FindAll(Function(x) x.activo)
         RefrescarGrilla()
+        dgvUsuarios.DataSource = bgsUsuarios
     End Sub
 
     Private Sub RefrescarGrilla()

@@ -32,7 +32,7 @@ Public Class combo
     End Property
 
     ''' <summary>How many products the combo holds, adding up their quantities.</summary>
-    Public ReadOnly Property v_CantidadTotalProductos As Decimal
+    Public ReadOnly Property v_CantidadTotalProductos As Double
         Get
             Return lstComboProducto.Sum(Function(x) x.cantidad)
         End Get
@@ -48,7 +48,7 @@ Public Class combo_producto
     Public Property id As Integer
     Public Property combo_id As Integer
     Public Property producto_id As Integer
-    Public Property cantidad As Decimal
+    Public Property cantidad As Double
 
     Private _Producto As producto
     Public ReadOnly Property Producto As producto

@@ -11,7 +11,7 @@ Public Class producto
     Public Property margen As Decimal
     Public Property alicuota_iva As Decimal
     ''' <summary>The stock at the branch the search was made for.</summary>
-    Public Property vSucursalStock As Decimal
+    Public Property vSucursalStock As Double
     ''' <summary>The quantity the user chose of it.</summary>
     Public Property v_CantidadSeleccionada As Decimal
 
@@ -33,7 +33,7 @@ Public Class producto
         End Get
     End Property
 
-    Public ReadOnly Property vProductoCantidadSucursalStock As Decimal
+    Public ReadOnly Property vProductoCantidadSucursalStock As Double
         Get
             Return vSucursalStock
         End Get

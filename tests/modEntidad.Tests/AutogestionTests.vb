@@ -76,4 +76,27 @@ Public Class AutogestionTests
             Assert.Equal(modFunciones.FuncUtiles.generarMD5(clave), Usuarios.Sql("SELECT clave FROM usuario_online WHERE entidad_id=@p0 AND usuario=@p1", cli.id, receptor.Destinatario))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub FrmUsuarioAutogestionNuevoGuardaElUsuarioElegidoYQuedaSinCambiosPendientes()
+        Using receptor As New ReceptorSmtp
+            Usuarios.Sesion()
+            RemitenteEn(receptor)
+            Dim suf = Usuarios.Sufijo()
+            Dim direccion = "nuevo" & suf & "@example.com"
+            Dim cli = Usuarios.NuevoCliente("Nuevo" & suf, direccion)
+            Using frm As New FrmUsuarioAutogestionNuevo(cli)
+                frm.Show()
+                Assert.False(frm.btnGuardarUsuarioAutogestion.Enabled)
+                frm.cbxMails.SelectedIndex = 1
+                frm.cbxRolesWeb.SelectedIndex = frm.cbxRolesWeb.FindStringExact("CLIENTE AUTOGESTION")
+                Assert.True(frm.btnGuardarUsuarioAutogestion.Enabled)
+                Usuarios.ResponderEnOrden(DialogResult.Yes, DialogResult.OK)
+                frm.btnGuardarUsuarioAutogestion.PerformClick()
+                Assert.False(frm.btnGuardarUsuarioAutogestion.Enabled)
+            End Using
+            Assert.True(receptor.Llego())
+            Assert.Equal(direccion, Usuarios.Sql("SELECT usuario FROM usuario WHERE entidad_id=@p0", cli.id))
+        End Using
+    End Sub
 End Class
