@@ -225,7 +225,8 @@ CREATE TABLE cliente_sucursal (
   nombre VARCHAR(100) NOT NULL DEFAULT '',
   direccion VARCHAR(200) NOT NULL DEFAULT '',
   zona_id INT NOT NULL DEFAULT 0,
-  proveedor_id INT NOT NULL DEFAULT 0
+  proveedor_id INT NOT NULL DEFAULT 0,
+  localidad_id INT NOT NULL DEFAULT 0
 );
 
 CREATE TABLE cliente_categoria (
@@ -301,7 +302,10 @@ CREATE TABLE proveedor_moneda (
 
 CREATE TABLE entidad_retencion_percepcion (
   id INT AUTO_INCREMENT PRIMARY KEY,
-  entidad_id INT NOT NULL
+  entidad_id INT NOT NULL,
+  tipo VARCHAR(20) NOT NULL DEFAULT 'PERCEPCION',
+  impuesto VARCHAR(100) NOT NULL DEFAULT '',
+  alicuota DECIMAL(7,4) NOT NULL DEFAULT 0
 );
 
 CREATE TABLE pago_prov_cuenta (
@@ -314,7 +318,8 @@ CREATE TABLE foto (
   entidad_id INT NOT NULL DEFAULT 0,
   foto MEDIUMBLOB NULL,
   salutacion_id INT NOT NULL DEFAULT 0,
-  adicionales TEXT NULL
+  adicionales TEXT NULL,
+  nombre VARCHAR(255) NOT NULL DEFAULT ''
 );
 
 CREATE TABLE deposito_entidad (
@@ -480,4 +485,61 @@ CREATE TABLE formulario_configuracion (
   id INT AUTO_INCREMENT PRIMARY KEY,
   nombre_form VARCHAR(100) NOT NULL,
   adicionales TEXT NULL
+);
+
+-- Products (DlgProducto, AboutCombo): the category tree, products with their stock per branch, and combos.
+CREATE TABLE rubro (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  descripcion VARCHAR(100) NOT NULL,
+  rubro_padre_id INT NOT NULL DEFAULT 0,
+  orden INT NOT NULL DEFAULT 0
+);
+
+CREATE TABLE producto (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  descripcion VARCHAR(150) NOT NULL,
+  marca VARCHAR(100) NOT NULL DEFAULT '',
+  cod_bar VARCHAR(50) NOT NULL DEFAULT '',
+  cod_bar_proveedor VARCHAR(50) NOT NULL DEFAULT '',
+  rubro_id INT NOT NULL DEFAULT 0,
+  magnitud VARCHAR(10) NOT NULL DEFAULT 'u',
+  costo DECIMAL(15,4) NOT NULL DEFAULT 0,
+  margen DECIMAL(7,2) NOT NULL DEFAULT 0,
+  alicuota_iva DECIMAL(5,2) NOT NULL DEFAULT 21
+);
+
+CREATE TABLE producto_stock (
+  producto_id INT NOT NULL,
+  sucursal_id INT NOT NULL,
+  cantidad DECIMAL(15,4) NOT NULL DEFAULT 0,
+  PRIMARY KEY (producto_id, sucursal_id)
+);
+
+CREATE TABLE combo (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  producto_id INT NOT NULL,
+  nombre VARCHAR(100) NOT NULL DEFAULT '',
+  descripcion VARCHAR(255) NOT NULL DEFAULT ''
+);
+
+CREATE TABLE combo_producto (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  combo_id INT NOT NULL,
+  producto_id INT NOT NULL,
+  cantidad DECIMAL(15,4) NOT NULL DEFAULT 1
+);
+
+-- FrmAsociado's companion tabs: the client's users by role and branch, and the document types of a photo.
+CREATE TABLE cliente_usuario_sucursal (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  cliente_id INT NOT NULL,
+  usuario_id INT NOT NULL DEFAULT 0,
+  sucursal_id INT NOT NULL DEFAULT 0,
+  permiso VARCHAR(100) NOT NULL DEFAULT ''
+);
+
+CREATE TABLE foto_caracteristica (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  foto_id INT NOT NULL,
+  caracteristica_id INT NOT NULL
 );
