@@ -91,7 +91,7 @@ INSERT INTO salutacion_categoria (id, descripcion, padre_id, adicionales) VALUES
   (2, 'CLIENTES', 0, '{}'), (3, 'CUMPLEAÑOS', 2, '{}'), (4, 'PROMOCIONES', 2, '{}'),
   (5, 'BIENVENIDA', 0, '{"ES_PLANTILLA":true}');
 INSERT INTO formulario_configuracion (nombre_form, adicionales) VALUES
-  ('FrmCampaniaComunicacion', '{"opciones_fecha_envio":"CUMPLEANIOS","opciones_destinatarios":"FILTRAR|BUSCAR"}');
+  ('FrmCampaniaComunicacion', '{"opciones_fecha_envio":"CUMPLEANIOS","opciones_destinatarios":"FILTRAR|EXCEL|BUSCAR|DEUDORES"}');
 INSERT INTO parametro (nombre, valor, descripcion) VALUES
   ('BUSQUEDA_INICIAL_ADMINISTRAR CAMPANIAS DE COMUNICACIÓN', '14', 'Días hacia atrás de la primera búsqueda de Administrar Campanias de Comunicación'),
   ('PLANTILLA_UNICA_POR_CATEGORIA', '1', 'Sólo una plantilla de comunicación activa por categoría'),

@@ -543,3 +543,6 @@ CREATE TABLE foto_caracteristica (
   foto_id INT NOT NULL,
   caracteristica_id INT NOT NULL
 );
+
+-- Communications, part 2: the client and amount of each voucher, whose balance tells the campaign editor's debtors and account statement.
+ALTER TABLE comprobante ADD COLUMN entidad_id INT NOT NULL DEFAULT 0, ADD COLUMN importe DECIMAL(14,2) NOT NULL DEFAULT 0, ADD KEY (entidad_id);

@@ -230,4 +230,81 @@ Public Class ClsCampaniaComunicacion
             End If
         Next
     End Sub
+
+    ''' <summary>
+    ''' The day and hour the campaign's message goes to the client by its rule: the fixed date, or the client's date
+    ''' (birthday, anniversary, profession or occupation day) that falls in the period; Nothing when none does.
+    ''' </summary>
+    Private Function FechasEnvio(ids As List(Of Integer)) As Dictionary(Of Integer, Date)
+        Dim s = Salutacion
+        Dim hora = TimeSpan.FromHours(s.vHoraEnvioAdic)
+        If s.vEnvioAdic = "FIJA" Then Return ids.Distinct.ToDictionary(Function(id) id, Function(id) s.vFechaFijaEnvioAdic.Date + hora)
+        Dim fechas As New Dictionary(Of Integer, Date)
+        For Each par In cliente.FillFechasCelebracion(ids, s.vEnvioAdic, getConn)
+            For anio = s.fecha_desde.Year To s.fecha_hasta.Year
+                Dim dia = New Date(anio, par.Value.Month, Math.Min(par.Value.Day, Date.DaysInMonth(anio, par.Value.Month)))
+                If dia >= s.fecha_desde.Date AndAlso dia <= s.fecha_hasta.Date Then
+                    fechas(par.Key) = dia + hora
+                    Exit For
+                End If
+            Next
+        Next
+        Return fechas
+    End Function
+
+    ''' <summary>Adds a recipient line for each of those clients not yet in the campaign that has a sending date; returns how many.</summary>
+    Public Function AgregarDestinatarios(ids As List(Of Integer)) As Integer
+        Dim actuales = Salutacion.lst_SalutacionLinea.Where(Function(l) l.EstadoFila <> "D").Select(Function(l) l.cliente_id).ToList
+        Dim fechas = FechasEnvio(ids.Except(actuales).ToList)
+        For Each par In fechas
+            Salutacion.lst_SalutacionLinea.Add(New salutacion_linea With {.cliente_id = par.Key, .fecha_salutacion = par.Value, .Salutacion = Salutacion})
+        Next
+        OptimizarSalutacion()
+        Return fechas.Count
+    End Function
+
+    ''' <summary>Sets each recipient's sending date anew by the campaign's rule and period, drops those left without one and reads their data again.</summary>
+    Public Sub ActualizarDestinatarios()
+        Dim lineas = Salutacion.lst_SalutacionLinea.Where(Function(l) l.EstadoFila <> "D").ToList
+        Dim fechas = FechasEnvio(lineas.Select(Function(l) l.cliente_id).ToList)
+        For Each l In lineas
+            If Not fechas.ContainsKey(l.cliente_id) Then
+                If l.id > 0 Then l.EstadoFila = "D" Else Salutacion.lst_SalutacionLinea.Remove(l)
+            ElseIf l.fecha_salutacion <> fechas(l.cliente_id) Then
+                l.fecha_salutacion = fechas(l.cliente_id)
+                If l.id > 0 Then l.EstadoFila = "U"
+            End If
+        Next
+        OptimizarSalutacion()
+    End Sub
+
+    ''' <summary>The clients not de baja.</summary>
+    Public Function ClientesActivos() As List(Of Integer)
+        Return cliente.FillListIdsActivos(getConn)
+    End Function
+
+    ''' <summary>The clients whose document number is in the first column of the first sheet of the Excel file.</summary>
+    Public Function ClientesDeExcel(ruta As String) As List(Of Integer)
+        Dim documentos As New List(Of Long)
+        Using libro As New ClosedXML.Excel.XLWorkbook(ruta)
+            For Each fila In libro.Worksheet(1).RowsUsed
+                Dim nro As Long
+                If Long.TryParse(fila.Cell(1).GetString.Trim, nro) AndAlso nro > 0 Then documentos.Add(nro)
+            Next
+        End Using
+        Return If(documentos.Count = 0, New List(Of Integer), cliente.FillListIdsByDocumentos(documentos, getConn))
+    End Function
+
+    ''' <summary>The clients whose vouchers leave a debt.</summary>
+    Public Function ClientesDeudores() As List(Of Integer)
+        Return ComprobanteAux.FillListIdsDeudores()
+    End Function
+
+    ''' <summary>The client's account statement: each voucher with its amount, and the balance.</summary>
+    Public Function EstadoCuenta(clienteId As Integer) As String
+        Dim comprobantes = ComprobanteAux.FillListByEntidad(clienteId)
+        Dim lineas = comprobantes.Select(Function(c) c.vComprobante & vbTab & c.vImporteSaldo.ToString("N2")).ToList
+        lineas.Add("Saldo: " & comprobantes.Sum(Function(c) c.vImporteSaldo).ToString("N2"))
+        Return String.Join(vbCrLf, lineas)
+    End Function
 End Class

@@ -18,4 +18,9 @@ Public Class FrmAsociado
         Me.New(cli)
         ClsVariablesSesion.Instancia = VariableSesion
     End Sub
+
+    Public Sub New(cli As cliente, soloLectura As Boolean)
+        Me.New(cli)
+        If soloLectura Then AddHandler Shown, Sub() modEstilos.ClsEstilo.HacerSoloLectura(Me)
+    End Sub
 End Class

@@ -358,4 +358,29 @@ Public Class cliente
             _lst_ClienteUsuarioSucursal = value
         End Set
     End Property
+
+    ''' <summary>The ids of the clients not de baja.</summary>
+    Public Shared Function FillListIdsActivos(conn As MySqlConnection) As List(Of Integer)
+        Return Tabla(conn, "SELECT c.entidad_id FROM cliente c JOIN entidad e ON e.id=c.entidad_id WHERE e.baja=0 ORDER BY e.apellido, e.nombre").
+            Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))).ToList
+    End Function
+
+    ''' <summary>The ids of the clients whose document number is one of those.</summary>
+    Public Shared Function FillListIdsByDocumentos(documentos As List(Of Long), conn As MySqlConnection) As List(Of Integer)
+        Return Tabla(conn, "SELECT c.entidad_id FROM cliente c JOIN entidad e ON e.id=c.entidad_id WHERE e.nro_documento > 0 AND FIND_IN_SET(e.nro_documento, @p0)" &
+                     " ORDER BY e.apellido, e.nombre", String.Join(",", documentos)).Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))).ToList
+    End Function
+
+    ''' <summary>
+    ''' The date each of those clients (ids) celebrates by the rule: CUMPLEANIOS (birth), ANIVERSARIO (wedding),
+    ''' PROFESION or OCUPACION (the day of their profession or occupation); only those who have one.
+    ''' </summary>
+    Public Shared Function FillFechasCelebracion(ids As List(Of Integer), regla As String, conn As MySqlConnection) As Dictionary(Of Integer, Date)
+        Dim columna = New Dictionary(Of String, String) From {{"CUMPLEANIOS", "e.fecha_nacimiento"}, {"ANIVERSARIO", "c.fecha_casamiento"},
+                                                             {"PROFESION", "p.fecha_celebracion"}, {"OCUPACION", "o.fecha_celebracion"}}(regla)
+        Return Tabla(conn, "SELECT c.entidad_id, " & columna & " FROM cliente c JOIN entidad e ON e.id=c.entidad_id" &
+                     " LEFT JOIN profesion p ON p.id=c.profesion_id LEFT JOIN ocupacion o ON o.id=c.ocupacion_id" &
+                     " WHERE FIND_IN_SET(c.entidad_id, @p0) AND " & columna & " > @p1", String.Join(",", ids), SinFecha).
+            Rows.Cast(Of DataRow).ToDictionary(Function(r) CInt(r(0)), Function(r) CDate(r(1)))
+    End Function
 End Class
