@@ -448,7 +448,10 @@ CREATE TABLE comprobante (
   proceso_id INT NOT NULL DEFAULT 0,
   tipo VARCHAR(30) NOT NULL DEFAULT '',
   nro_comprobante VARCHAR(13) NOT NULL DEFAULT '',
-  KEY (nro_comprobante)
+  entidad_id INT NOT NULL DEFAULT 0,
+  importe DECIMAL(14,2) NOT NULL DEFAULT 0,
+  KEY (nro_comprobante),
+  KEY (entidad_id)
 );
 
 -- Communications: campaigns and templates (salutacion), their recipients (salutacion_linea) and attachments (foto rows
@@ -545,4 +548,3 @@ CREATE TABLE foto_caracteristica (
 );
 
 -- Communications, part 2: the client and amount of each voucher, whose balance tells the campaign editor's debtors and account statement.
-ALTER TABLE comprobante ADD COLUMN entidad_id INT NOT NULL DEFAULT 0, ADD COLUMN importe DECIMAL(14,2) NOT NULL DEFAULT 0, ADD KEY (entidad_id);
