@@ -115,3 +115,17 @@ INSERT INTO enumerado (lista, valor, orden) VALUES
   ('IMPUESTO_RETENCION', 'IVA', 1), ('IMPUESTO_RETENCION', 'INGRESOS BRUTOS', 2), ('IMPUESTO_RETENCION', 'GANANCIAS', 3);
 INSERT INTO caracteristica (tipo, descripcion) VALUES
   ('DOCUMENTO CLIENTE', 'DNI FRENTE'), ('DOCUMENTO CLIENTE', 'DNI DORSO'), ('DOCUMENTO CLIENTE', 'RECIBO DE SUELDO');
+
+-- The associate card (FrmAsociado): IVA conditions with AFIP's ids, the lists of its combos, professions,
+-- occupations and states, the provinces' capitals, and client 2 ready to save (profession, occupation, IVA, branch).
+INSERT INTO condicion_iva (id, nombre, afip_id) VALUES
+  (1, 'CONSUMIDOR FINAL', 5), (2, 'RESPONSABLE INSCRIPTO', 1), (3, 'MONOTRIBUTO', 6), (4, 'EXENTO', 4);
+INSERT INTO enumerado (lista, valor, orden) VALUES
+  ('CLIENTE_IIBB', 'Inscripto', 1), ('CLIENTE_IIBB', 'Convenio Multilateral', 2), ('CLIENTE_IIBB', 'No inscripto', 3), ('CLIENTE_IIBB', 'Exento', 4),
+  ('INGESTA_ALIMENTARIA_ACTUAL', 'Adecuada', 1), ('INGESTA_ALIMENTARIA_ACTUAL', 'Insuficiente', 2), ('INGESTA_ALIMENTARIA_ACTUAL', 'Excesiva', 3);
+INSERT INTO profesion (id, profesion) VALUES (1, 'SIN ESPECIFICAR'), (2, 'COMERCIANTE'), (3, 'DOCENTE');
+INSERT INTO ocupacion (id, ocupacion) VALUES (1, 'SIN ESPECIFICAR'), (2, 'EMPLEADO/A'), (3, 'INDEPENDIENTE');
+INSERT INTO estado (id, estado) VALUES (1, 'ACTIVO'), (2, 'INACTIVO');
+UPDATE localidad SET capital = 1 WHERE id IN (1, 3, 4);
+UPDATE cliente SET profesion_id = 1, ocupacion_id = 1, estado_id = 1, condicion_iva_id = 1, sucursal_id = 1 WHERE entidad_id = 2;
+UPDATE entidad SET iva = 'CONSUMIDOR FINAL' WHERE id = 2;

@@ -50,7 +50,9 @@ CREATE TABLE sucursal (
   celular VARCHAR(50) NOT NULL DEFAULT '',
   marca VARCHAR(100) NOT NULL DEFAULT '',
   activa TINYINT(1) NOT NULL DEFAULT 1,
-  pic_icon MEDIUMBLOB NULL
+  pic_icon MEDIUMBLOB NULL,
+  latitud DECIMAL(10,6) NOT NULL DEFAULT 0,
+  longitud DECIMAL(10,6) NOT NULL DEFAULT 0
 );
 
 CREATE TABLE parametro (
@@ -97,7 +99,8 @@ CREATE TABLE localidad (
   provincia_id INT NOT NULL,
   nombre VARCHAR(100) NOT NULL,
   cp VARCHAR(10) NOT NULL DEFAULT '',
-  adicionales TEXT NULL
+  adicionales TEXT NULL,
+  capital TINYINT(1) NOT NULL DEFAULT 0
 );
 
 CREATE TABLE telefono (
@@ -108,7 +111,8 @@ CREATE TABLE telefono (
   numero VARCHAR(30) NOT NULL DEFAULT '',
   horario_manana VARCHAR(30) NOT NULL DEFAULT '',
   horario_tarde VARCHAR(30) NOT NULL DEFAULT '',
-  observaciones VARCHAR(255) NOT NULL DEFAULT ''
+  observaciones VARCHAR(255) NOT NULL DEFAULT '',
+  adicionales TEXT NULL
 );
 
 CREATE TABLE mail (
@@ -122,7 +126,8 @@ CREATE TABLE mail (
   vUsuarioAdic VARCHAR(100) NOT NULL DEFAULT '',
   vPasswordAdic VARCHAR(100) NOT NULL DEFAULT '',
   vDesdeNombreAdic VARCHAR(100) NOT NULL DEFAULT '',
-  vIsEnableSslAdic TINYINT(1) NOT NULL DEFAULT 0
+  vIsEnableSslAdic TINYINT(1) NOT NULL DEFAULT 0,
+  vOrdenAdic INT NOT NULL DEFAULT 0
 );
 
 CREATE TABLE relacion (
@@ -162,7 +167,12 @@ CREATE TABLE cliente (
   tienetelefono TINYINT(1) NOT NULL DEFAULT 0,
   tienemail TINYINT(1) NOT NULL DEFAULT 0,
   adicionales TEXT NULL,
-  update_at DATETIME NOT NULL DEFAULT CURRENT_TIMESTAMP ON UPDATE CURRENT_TIMESTAMP
+  update_at DATETIME NOT NULL DEFAULT CURRENT_TIMESTAMP ON UPDATE CURRENT_TIMESTAMP,
+  fecha_bloqueo DATETIME NOT NULL DEFAULT '1900-01-01',
+  condicion_iva_id INT NOT NULL DEFAULT 0,
+  iibb VARCHAR(50) NOT NULL DEFAULT '',
+  sucursal_id INT NOT NULL DEFAULT 0,
+  valora VARCHAR(255) NOT NULL DEFAULT ''
 );
 
 CREATE TABLE profesion (
@@ -226,7 +236,11 @@ CREATE TABLE cliente_sucursal (
   direccion VARCHAR(200) NOT NULL DEFAULT '',
   zona_id INT NOT NULL DEFAULT 0,
   proveedor_id INT NOT NULL DEFAULT 0,
-  localidad_id INT NOT NULL DEFAULT 0
+  localidad_id INT NOT NULL DEFAULT 0,
+  latitud DECIMAL(10,6) NOT NULL DEFAULT 0,
+  longitud DECIMAL(10,6) NOT NULL DEFAULT 0,
+  orden_reparto INT NOT NULL DEFAULT 0,
+  orden_preventa INT NOT NULL DEFAULT 0
 );
 
 CREATE TABLE cliente_categoria (
@@ -319,7 +333,8 @@ CREATE TABLE foto (
   foto MEDIUMBLOB NULL,
   salutacion_id INT NOT NULL DEFAULT 0,
   adicionales TEXT NULL,
-  nombre VARCHAR(255) NOT NULL DEFAULT ''
+  nombre VARCHAR(255) NOT NULL DEFAULT '',
+  nro_orden INT NOT NULL DEFAULT 0
 );
 
 CREATE TABLE deposito_entidad (
@@ -439,7 +454,8 @@ CREATE TABLE dato_crediticio (
   valor DECIMAL(14,2) NOT NULL DEFAULT 0,
   tipo_propietario_rodado VARCHAR(50) NOT NULL DEFAULT '',
   referenciascomerciales VARCHAR(270) NOT NULL DEFAULT '',
-  autoriza_referencia TINYINT(1) NOT NULL DEFAULT 0
+  autoriza_referencia TINYINT(1) NOT NULL DEFAULT 0,
+  adicionales TEXT NULL
 );
 
 -- Fees, the members' register and vouchers: the vouchers other modules issue.
@@ -542,4 +558,48 @@ CREATE TABLE foto_caracteristica (
   id INT AUTO_INCREMENT PRIMARY KEY,
   foto_id INT NOT NULL,
   caracteristica_id INT NOT NULL
+);
+
+-- The associate card (FrmAsociado): IVA conditions with AFIP's ids, nutrition data and intolerances,
+-- the sources a person came through, and the client's hobbies.
+CREATE TABLE condicion_iva (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  nombre VARCHAR(60) NOT NULL,
+  afip_id INT NOT NULL DEFAULT 0
+);
+
+CREATE TABLE cliente_nutricional (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  cliente_id INT NOT NULL,
+  peso DECIMAL(6,2) NOT NULL DEFAULT 0,
+  estatura DECIMAL(4,2) NOT NULL DEFAULT 0,
+  diagnostico_nutricional VARCHAR(100) NOT NULL DEFAULT '',
+  diagnostico_medico VARCHAR(255) NOT NULL DEFAULT '',
+  medico_tratante VARCHAR(100) NOT NULL DEFAULT '',
+  observaciones VARCHAR(255) NOT NULL DEFAULT '',
+  experiencia_dietas VARCHAR(255) NOT NULL DEFAULT '',
+  ingesta_alimentos_actual VARCHAR(100) NOT NULL DEFAULT '',
+  tipo_dieta VARCHAR(100) NOT NULL DEFAULT '',
+  alimentos_restringidos VARCHAR(255) NOT NULL DEFAULT '',
+  intolerancias_alimentarias VARCHAR(255) NOT NULL DEFAULT ''
+);
+
+CREATE TABLE cliente_intolerancias (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  cliente_id INT NOT NULL,
+  cliente_intolerancia_producto_id INT NOT NULL DEFAULT 0,
+  cliente_intolerancia_rubro_id INT NOT NULL DEFAULT 0
+);
+
+CREATE TABLE motivacion (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  entidad_id INT NOT NULL,
+  fuente_id INT NOT NULL,
+  fecha_alta DATETIME NOT NULL DEFAULT '1900-01-01'
+);
+
+CREATE TABLE cliente_hobbie (
+  id INT AUTO_INCREMENT PRIMARY KEY,
+  cliente_id INT NOT NULL,
+  hobbie_id INT NOT NULL
 );

@@ -106,7 +106,7 @@ Public Class ClsCliente
         End With
     End Sub
 
-    ''' <summary>Saves Cliente (the person and its cliente row) with its phones, mails, branches and categories in one transaction.</summary>
+    ''' <summary>Saves Cliente (the person and its cliente row) with its phones, mails, branches, categories and what the associate card changes, in one transaction.</summary>
     Public Function SaveCliente() As Boolean
         IniciarTrn()
         Try
@@ -125,6 +125,7 @@ Public Class ClsCliente
                 cc.InsertUpdate(getConn, gettrn)
                 If cc.EstadoFila = "D" Then Cliente.lst_ClienteClienteCat.Remove(cc) Else cc.EstadoFila = ""
             Next
+            PersistirDatosAsociado()
             gettrn.Commit()
             Return True
         Catch ex As Exception

@@ -11,6 +11,14 @@ Partial Public Class FrmAsociado
     'Requerido por el Diseñador de Windows Forms
     Private components As System.ComponentModel.IContainer
 
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then components.Dispose()
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
     ''' <summary>
     ''' These column fields are Friend WithEvents like the controls above. Other code in the
     ''' assembly can reach them, and Handles clauses follow whichever instance the field holds.

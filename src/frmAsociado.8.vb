@@ -142,7 +142,7 @@ Partial Public Class FrmAsociado
             ' 1, 2 and 4 give 5; with no live photos it stays 1.
             xFoto.nro_orden = vLstFoto.FindAll(Function(x) x.EstadoFila <> "D").Max(Function(x) x.nro_orden) + 1
         End If
-        Cliente.lstFoto.Add(xFoto)
+        Cls.Cliente.lstFoto.Add(xFoto)
 
         nroFoto = vLstFoto.FindAll(Function(x) x.EstadoFila <> "D").Count
         nroFoto = xFoto.nro_orden
@@ -155,7 +155,7 @@ Partial Public Class FrmAsociado
         ' This is the profile gallery: photos not marked deleted and not tagged with the document
         ' characteristic type, compared trimmed and case-insensitive, sorted by nro_orden. nroFoto
         ' is a 1-based position in this list.
-        Return Cliente.lstFoto.FindAll(Function(x) x.EstadoFila <> "D" AndAlso Not x.lstFotoCaracteristica.Exists(Function(y) y.Caracteristica.tipo.Trim.ToUpper = tipoCarDocumentoCli.Trim.ToUpper)).OrderBy(Function(x) x.nro_orden).ToList
+        Return Cls.Cliente.lstFoto.FindAll(Function(x) x.EstadoFila <> "D" AndAlso Not x.lstFotoCaracteristica.Exists(Function(y) y.Caracteristica.tipo.Trim.ToUpper = tipoCarDocumentoCli.Trim.ToUpper)).OrderBy(Function(x) x.nro_orden).ToList
     End Function
 
     Private Sub MostrarFoto()
@@ -209,12 +209,12 @@ Partial Public Class FrmAsociado
             vRelacion.entidad_id_Destino = vRelacion.Entidad_destino.id
             vRelacion.EstadoFila = "N"
             vRelacion.relacion = cbxTipoRelacion.Text
-            Cliente.lst_Relacion.Add(vRelacion)
+            Cls.Cliente.lst_Relacion.Add(vRelacion)
         Else
             ' In edit mode the relation is matched by reference to the chosen entity, not by id.
-            If Cliente.lst_Relacion.Find(Function(r) r.Entidad_destino Is vEntidadBuscada) IsNot Nothing Then
-                Cliente.lst_Relacion.First(Function(r) r.Entidad_destino Is vEntidadBuscada).relacion = cbxTipoRelacion.Text
-                Cliente.lst_Relacion.First(Function(r) r.Entidad_destino Is vEntidadBuscada).EstadoFila = "U"
+            If Cls.Cliente.lst_Relacion.Find(Function(r) r.Entidad_destino Is vEntidadBuscada) IsNot Nothing Then
+                Cls.Cliente.lst_Relacion.First(Function(r) r.Entidad_destino Is vEntidadBuscada).relacion = cbxTipoRelacion.Text
+                Cls.Cliente.lst_Relacion.First(Function(r) r.Entidad_destino Is vEntidadBuscada).EstadoFila = "U"
             End If
         End If
 
@@ -233,9 +233,9 @@ Partial Public Class FrmAsociado
     Private Sub ReiniciarGrid()
         ' The grid is bound to a filtered copy, so every change to lst_Relacion needs this rebind
         ' to become visible.
-        dgvPersonasRelacionadas.DataSource = Cliente.lst_Relacion.Where(Function(r) r.EstadoFila <> "D").ToList()
+        dgvPersonasRelacionadas.DataSource = Cls.Cliente.lst_Relacion.Where(Function(r) r.EstadoFila <> "D").ToList()
         lblEntidadBuscada.Text = "Apellido y Nombre"
-        If Cliente.lst_Relacion.Count > 0 Then
+        If Cls.Cliente.lst_Relacion.Count > 0 Then
             btnCancelarRelacion.Enabled = True
         Else
             btnCancelarRelacion.Enabled = False
@@ -255,10 +255,10 @@ Partial Public Class FrmAsociado
         Dim lstEntidadExclida As New List(Of entidad)
         ' The client's own entity is excluded only once it has been saved. Relations marked
         ' deleted are excluded as well, since the loop does not filter on EstadoFila.
-        If Cliente.id > 0 Then
-            lstEntidadExclida.Add(Cliente.Entidad)
+        If Cls.Cliente.id > 0 Then
+            lstEntidadExclida.Add(Cls.Cliente.Entidad)
         End If
-        For Each r In Cliente.lst_Relacion
+        For Each r In Cls.Cliente.lst_Relacion
             If Not lstEntidadExclida.Exists(Function(x) x Is r.Entidad_destino) Then
                 lstEntidadExclida.Add(r.Entidad_destino)
             End If
@@ -360,10 +360,10 @@ Partial Public Class FrmAsociado
     Private Sub btnCtaBancNueva_Click(sender As Object, e As EventArgs) Handles btnCtaBancNueva.Click
         Dim vFrmCuentaEnt = New FrmCuentaEnt()
         If vFrmCuentaEnt.ShowDialog() = DialogResult.OK Then
-            Cliente.Entidad.lstEntidadCuenta.Add(DirectCast(vFrmCuentaEnt.Tag, entidad_cuenta))
+            Cls.Cliente.Entidad.lstEntidadCuenta.Add(DirectCast(vFrmCuentaEnt.Tag, entidad_cuenta))
             ' The list is re-filtered on every change because the binding source holds a copy
             ' without deleted accounts.
-            bgsEntidadCuenta.DataSource = Cliente.Entidad.lstEntidadCuenta.Where(Function(ec) ec.EstadoFila <> "D").ToList()
+            bgsEntidadCuenta.DataSource = Cls.Cliente.Entidad.lstEntidadCuenta.Where(Function(ec) ec.EstadoFila <> "D").ToList()
             bgsEntidadCuenta.ResetBindings(False)
         End If
     End Sub
@@ -371,7 +371,7 @@ Partial Public Class FrmAsociado
     Private Sub btnCtaBancModificar_Click(sender As Object, e As EventArgs) Handles btnCtaBancModificar.Click
         Dim vFrmCuentaEnt = New FrmCuentaEnt(DirectCast(bgsEntidadCuenta.Item(bgsEntidadCuenta.Position), entidad_cuenta))
         If vFrmCuentaEnt.ShowDialog() = DialogResult.OK Then
-            bgsEntidadCuenta.DataSource = Cliente.Entidad.lstEntidadCuenta.Where(Function(ec) ec.EstadoFila <> "D").ToList
+            bgsEntidadCuenta.DataSource = Cls.Cliente.Entidad.lstEntidadCuenta.Where(Function(ec) ec.EstadoFila <> "D").ToList
             bgsEntidadCuenta.ResetBindings(False)
         End If
     End Sub
@@ -382,11 +382,11 @@ Partial Public Class FrmAsociado
             ' An account that was never saved (id 0) is simply dropped. A saved one is flagged "D"
             ' so the deletion can be persisted.
             If vPagoProvCuenta.id = 0 Then
-                Cliente.Entidad.lstEntidadCuenta.Remove(vPagoProvCuenta)
+                Cls.Cliente.Entidad.lstEntidadCuenta.Remove(vPagoProvCuenta)
             Else
                 vPagoProvCuenta.EstadoFila = "D"
             End If
-            bgsEntidadCuenta.DataSource = Cliente.Entidad.lstEntidadCuenta.Where(Function(ec) ec.EstadoFila <> "D").ToList
+            bgsEntidadCuenta.DataSource = Cls.Cliente.Entidad.lstEntidadCuenta.Where(Function(ec) ec.EstadoFila <> "D").ToList
             bgsEntidadCuenta.ResetBindings(False)
         End If
         vPagoProvCuenta = Nothing
@@ -397,12 +397,12 @@ Partial Public Class FrmAsociado
     Private Sub chkTrabIngreso_CheckedChanged(sender As Object, e As EventArgs) Handles chkTrabIngreso.CheckedChanged
         If chkTrabIngreso.Checked Then
             dtpFechaIngreso.Enabled = True
-            Cliente.Dato_Crediticio.fecha_ingreso = dtpFechaIngreso.Value
+            Cls.Cliente.Dato_Crediticio.fecha_ingreso = dtpFechaIngreso.Value
         Else
             dtpFechaIngreso.Enabled = False
             ' Without a start date, fecha_ingreso falls back to the default that dbCOLUMNS reports
             ' for its type.
-            Cliente.Dato_Crediticio.fecha_ingreso = CDate(dbCOLUMNS.getDefaultValue(Cliente.Dato_Crediticio.fecha_ingreso.GetType))
+            Cls.Cliente.Dato_Crediticio.fecha_ingreso = CDate(dbCOLUMNS.getDefaultValue(Cls.Cliente.Dato_Crediticio.fecha_ingreso.GetType))
         End If
         MostrarAntiguedad()
     End Sub
@@ -412,7 +412,7 @@ Partial Public Class FrmAsociado
         If Not chkTrabAntiguedad.Checked Then
             ' Unchecking manual seniority clears the stored value so the computed seniority
             ' applies again.
-            Cliente.setAdicional(modEntities.cliente.vNombreAdicAntiguedad, "")
+            Cls.Cliente.setAdicional(modEntities.cliente.vNombreAdicAntiguedad, "")
         End If
         MostrarAntiguedad()
     End Sub
@@ -421,7 +421,7 @@ Partial Public Class FrmAsociado
         ' The date is stored only when a start date is in use and seniority is not entered by
         ' hand.
         If chkTrabIngreso.Checked And Not chkTrabAntiguedad.Checked Then
-            Cliente.Dato_Crediticio.fecha_ingreso = dtpFechaIngreso.Value
+            Cls.Cliente.Dato_Crediticio.fecha_ingreso = dtpFechaIngreso.Value
             MostrarAntiguedad()
         End If
     End Sub
@@ -435,7 +435,7 @@ Partial Public Class FrmAsociado
         Else
             txtTrabAntiguedad.Enabled = False
             If chkTrabIngreso.Checked Then
-                txtTrabAntiguedad.Text = Cliente.vAntiguedadLaboral
+                txtTrabAntiguedad.Text = Cls.Cliente.vAntiguedadLaboral
             End If
         End If
     End Sub
@@ -446,20 +446,20 @@ Partial Public Class FrmAsociado
     Private Sub btnTrabLocalidad_Click(sender As Object, e As EventArgs) Handles btnTrabLocalidad.Click
         ' The button toggles: with no locality (id 0) it opens the picker, otherwise it clears the
         ' locality back to 0.
-        If Cliente.vAdicTrabajoLocalidadId = 0 Then
+        If Cls.Cliente.vAdicTrabajoLocalidadId = 0 Then
             Dim vDlgLocalidad = New DlgLocalidad()
             If vDlgLocalidad.ShowDialog() = DialogResult.OK Then
-                Cliente.setAdicional(modEntities.cliente.vNombreAdicTrabajoLocalidadId, CDec(DirectCast(vDlgLocalidad.Tag, localidad).id))
+                Cls.Cliente.setAdicional(modEntities.cliente.vNombreAdicTrabajoLocalidadId, CDec(DirectCast(vDlgLocalidad.Tag, localidad).id))
             End If
         Else
-            Cliente.setAdicional(modEntities.cliente.vNombreAdicTrabajoLocalidadId, 0D)
+            Cls.Cliente.setAdicional(modEntities.cliente.vNombreAdicTrabajoLocalidadId, 0D)
         End If
         MostrarLocalidadTrabajo()
     End Sub
 
     Private Sub MostrarLocalidadTrabajo()
-        If Cliente.vAdicTrabajoLocalidadId > 0 Then
-            lblTrabLocalidad.Text = Cliente.vAdicTrabajoLocalidad.vLocalidadProvincia
+        If Cls.Cliente.vAdicTrabajoLocalidadId > 0 Then
+            lblTrabLocalidad.Text = Cls.Cliente.vAdicTrabajoLocalidad.vLocalidadProvincia
             btnTrabLocalidad.Image = cross
         Else
             lblTrabLocalidad.Text = "(Seleccionar Localidad...)"
@@ -507,20 +507,20 @@ Partial Public Class FrmAsociado
                 ' Characteristics are looked up by id, so choosing one again never adds a
                 ' duplicate. An existing link has its EstadoFila cleared, which also restores a
                 ' tag previously marked "D".
-                Dim vEntidadCaracteristica As entidad_caracteristica = Cliente.Entidad.lstEntidadCaracteristica.Find(Function(ec) ec.caracteristica_id = vCaracteristica.id)
+                Dim vEntidadCaracteristica As entidad_caracteristica = Cls.Cliente.Entidad.lstEntidadCaracteristica.Find(Function(ec) ec.caracteristica_id = vCaracteristica.id)
                 If vEntidadCaracteristica IsNot Nothing Then
                     vEntidadCaracteristica.EstadoFila = Nothing
                 Else
                     vEntidadCaracteristica = New entidad_caracteristica
-                    vEntidadCaracteristica.Entidad = Cliente.Entidad
+                    vEntidadCaracteristica.Entidad = Cls.Cliente.Entidad
                     vEntidadCaracteristica.caracteristica_id = vCaracteristica.id
-                    Cliente.Entidad.lstEntidadCaracteristica.Add(vEntidadCaracteristica)
+                    Cls.Cliente.Entidad.lstEntidadCaracteristica.Add(vEntidadCaracteristica)
                 End If
             Next
 
             ' Only DIAGNOSTICO characteristics that are not deleted are shown. Other
             ' characteristic types stay in the list but out of this grid.
-            Me.dgvEntidadCaracteristicas.DataSource = Cliente.Entidad.lstEntidadCaracteristica.FindAll(Function(x) x.Caracteristica.tipo.Trim.ToUpper = "DIAGNOSTICO" AndAlso x.EstadoFila <> "D").ToList()
+            Me.dgvEntidadCaracteristicas.DataSource = Cls.Cliente.Entidad.lstEntidadCaracteristica.FindAll(Function(x) x.Caracteristica.tipo.Trim.ToUpper = "DIAGNOSTICO" AndAlso x.EstadoFila <> "D").ToList()
 
         End If
 
@@ -529,9 +529,9 @@ Partial Public Class FrmAsociado
     Private Sub dgvEntidadCaracteristicas_SelectionChanged(sender As Object, e As EventArgs) Handles dgvEntidadCaracteristicas.SelectionChanged
         ' EntidadCaracteristica follows the selected row and is Nothing when no row is current.
         If dgvEntidadCaracteristicas.CurrentRow IsNot Nothing Then
-            EntidadCaracteristica = CType(dgvEntidadCaracteristicas.CurrentRow.DataBoundItem, entidad_caracteristica)
+            Cls.EntidadCaracteristica = CType(dgvEntidadCaracteristicas.CurrentRow.DataBoundItem, entidad_caracteristica)
         Else
-            EntidadCaracteristica = Nothing
+            Cls.EntidadCaracteristica = Nothing
         End If
     End Sub
 

@@ -6,6 +6,7 @@ Public Class ClsEnumerados
         Publico
         Pertenece
         Sistema
+        BaseDeDatos
     End Enum
 
     Private Shared _Instancia As ClsEnumerados
@@ -395,4 +396,87 @@ Public Class ClsEnumerados
             Return Valores("IMPUESTO_RETENCION")
         End Get
     End Property
+
+    Private _lstCondicionIva As List(Of condicion_iva)
+    Public Property lstCondicionIva As List(Of condicion_iva)
+        Get
+            If _lstCondicionIva Is Nothing Then _lstCondicionIva = condicion_iva.FillList(ClsVariablesSesion.Instancia.getConn)
+            Return _lstCondicionIva
+        End Get
+        Set(value As List(Of condicion_iva))
+            _lstCondicionIva = value
+        End Set
+    End Property
+
+    ''' <summary>The conditions of a client in Ingresos Brutos.</summary>
+    Public ReadOnly Property lstClienteIIBB As List(Of String)
+        Get
+            Return Valores("CLIENTE_IIBB")
+        End Get
+    End Property
+
+    Public ReadOnly Property lst_ingesta_alimentaria_actual As List(Of String)
+        Get
+            Return Valores("INGESTA_ALIMENTARIA_ACTUAL")
+        End Get
+    End Property
+
+    Private _lstCaracteristica As List(Of caracteristica)
+    ''' <summary>Every row of caracteristica, those that only keep a type included.</summary>
+    Public Property lstCaracteristica As List(Of caracteristica)
+        Get
+            If _lstCaracteristica Is Nothing Then _lstCaracteristica = Lista(Of caracteristica)(ClsVariablesSesion.Instancia.getConn, "SELECT * FROM caracteristica ORDER BY tipo, descripcion")
+            Return _lstCaracteristica
+        End Get
+        Set(value As List(Of caracteristica))
+            _lstCaracteristica = value
+        End Set
+    End Property
+
+    Private _Estados As List(Of estado)
+    Public Property Estados As List(Of estado)
+        Get
+            If _Estados Is Nothing Then _Estados = Lista(Of estado)(ClsVariablesSesion.Instancia.getConn, "SELECT * FROM estado ORDER BY estado")
+            Return _Estados
+        End Get
+        Set(value As List(Of estado))
+            _Estados = value
+        End Set
+    End Property
+
+    Private _Provincias As List(Of provincia)
+    Public Property Provincias As List(Of provincia)
+        Get
+            If _Provincias Is Nothing Then _Provincias = Lista(Of provincia)(ClsVariablesSesion.Instancia.getConn, "SELECT * FROM provincia ORDER BY nombre")
+            Return _Provincias
+        End Get
+        Set(value As List(Of provincia))
+            _Provincias = value
+        End Set
+    End Property
+
+    Private ReadOnly definiciones As New Dictionary(Of String, DataRow)
+
+    ''' <summary>The definition of a column of the database (information_schema.columns).</summary>
+    Private Function Columna(tabla As String, nombre As String) As DataRow
+        Dim clave = tabla & "." & nombre
+        If Not definiciones.ContainsKey(clave) Then
+            Dim dt = Datos.Tabla(ClsVariablesSesion.Instancia.getConn, "SELECT CHARACTER_MAXIMUM_LENGTH, NUMERIC_PRECISION FROM information_schema.columns" &
+                           " WHERE table_schema=DATABASE() AND table_name=@p0 AND column_name=@p1", tabla, nombre)
+            definiciones(clave) = If(dt.Rows.Count = 0, Nothing, dt.Rows(0))
+        End If
+        Return definiciones(clave)
+    End Function
+
+    ''' <summary>How many characters the text column holds; 0 when it is not one.</summary>
+    Public Function getLengthColumn(tabla As String, columna As String) As Integer
+        Dim r = Me.Columna(tabla, columna)
+        Return If(r Is Nothing OrElse IsDBNull(r(0)), 0, CInt(Math.Min(CLng(r(0)), Integer.MaxValue)))
+    End Function
+
+    ''' <summary>How many digits the numeric column holds; 0 when it is not one.</summary>
+    Public Function getPrecisionColumn(tabla As String, columna As String) As Integer
+        Dim r = Me.Columna(tabla, columna)
+        Return If(r Is Nothing OrElse IsDBNull(r(1)), 0, CInt(r(1)))
+    End Function
 End Class

@@ -76,4 +76,11 @@ Public Class caracteristica
     Public Shared Function getCaracteristicaId(descripcion As String, tipo As String) As Integer
         Return CInt(If(Escalar(ClsVariablesSesion.Instancia.getConn, "SELECT id FROM caracteristica WHERE descripcion=@p0 AND tipo=@p1", descripcion, tipo), 0))
     End Function
+
+    ''' <summary>The prefix of its type, e.g. "CLIENTE." for "CLIENTE.RUBRO".</summary>
+    Public ReadOnly Property vPrefijoTipo As String
+        Get
+            Return getPrefijo(tipo)
+        End Get
+    End Property
 End Class

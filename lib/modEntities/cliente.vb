@@ -8,7 +8,8 @@ Public Class cliente
         Llenar(Me, conn, "SELECT e.*, c.* FROM cliente c JOIN entidad e ON e.id=c.entidad_id WHERE c.entidad_id=@p0", id)
     End Sub
 
-    Private Const ColumnasCliente As String = "entidad_id,id_web,legajo,fecha_alta,cupo,fecha_actualizacion,domicilio_laboral,fecha_casamiento,baja_cliente,adicionales"
+    Private Const ColumnasCliente As String = "entidad_id,id_web,legajo,fecha_alta,cupo,fecha_actualizacion,domicilio_laboral,fecha_casamiento,baja_cliente,adicionales," &
+        "profesion_id,ocupacion_id,estado_id,exdomicilio,tieneanio,tienetelefono,tienemail,fecha_bloqueo,condicion_iva_id,iibb,sucursal_id,valora"
     Private Shared ReadOnly SinFecha As New Date(1900, 1, 1)
 
     Private _EstadoFila_cliente As String
@@ -32,12 +33,6 @@ Public Class cliente
     Public Property fecha_casamiento As Date = SinFecha
     ''' <summary>When the client was given de baja; 1900-01-01 while active.</summary>
     Public Property baja_cliente As Date = SinFecha
-
-    Public ReadOnly Property ApeyNom As String
-        Get
-            Return AyN
-        End Get
-    End Property
 
     Public ReadOnly Property v_Baja As Boolean
         Get
@@ -358,4 +353,163 @@ Public Class cliente
             _lst_ClienteUsuarioSucursal = value
         End Set
     End Property
+
+    ' The associate card (FrmAsociado).
+    Public Property profesion_id As Integer
+    Public Property ocupacion_id As Integer
+    Public Property estado_id As Integer
+    Public Property exdomicilio As String = ""
+    ''' <summary>False when the year of fecha_nacimiento is not known (only the birthday is).</summary>
+    Public Property tieneanio As Boolean = True
+    Public Property tienetelefono As Boolean
+    Public Property tienemail As Boolean
+    ''' <summary>From when the client is blocked; 1900-01-01 when it is not.</summary>
+    Public Property fecha_bloqueo As Date = SinFecha
+    Public Property condicion_iva_id As Integer
+    ''' <summary>Its condition in Ingresos Brutos.</summary>
+    Public Property iibb As String = ""
+    ''' <summary>The branch the client belongs to.</summary>
+    Public Property sucursal_id As Integer
+    ''' <summary>What the client values (loyalty tab).</summary>
+    Public Property valora As String = ""
+
+    Public ReadOnly Property vTieneFechaBloqueo As Boolean
+        Get
+            Return fecha_bloqueo > SinFecha
+        End Get
+    End Property
+
+    ''' <summary>The client's first category link (not to delete); a new one with no category when it has none.</summary>
+    Public ReadOnly Property vPrimerCliCategoria As cliente_cliente_cat
+        Get
+            Return If(lst_ClienteClienteCat.FirstOrDefault(Function(c) c.EstadoFila <> "D"), New cliente_cliente_cat)
+        End Get
+    End Property
+
+    ''' <summary>The properties a client must have, named in the parametro row CLIENTE CAMPOS OBLIGATORIOS (comma separated).</summary>
+    Public Shared Function ValidaPropiedadObligatoria(nombre As String) As Boolean
+        Dim lista = parametro.GetValor("CLIENTE CAMPOS OBLIGATORIOS", "apellido,nombre",
+            "Datos obligatorios del cliente, separados por coma: apellido, nombre, cuitOdni, domicilio, fecha_nacimiento, v_cumpleanios, v_telefonos, v_emails, Categoria")
+        Return lista.Split(","c).Any(Function(x) String.Equals(x.Trim, nombre, StringComparison.OrdinalIgnoreCase))
+    End Function
+
+    ''' <summary>Whether another client (not id) has that legajo.</summary>
+    Public Shared Function NroLegajoRepetido(legajo As String, id As Integer) As Boolean
+        Return CInt(Escalar(ClsVariablesSesion.Instancia.getConn, "SELECT COUNT(*) FROM cliente WHERE legajo=@p0 AND entidad_id<>@p1", legajo, id)) > 0
+    End Function
+
+    ''' <summary>The number after the highest legajo number of the clients whose legajo starts with prefijo (its first largoPrefijo characters).</summary>
+    Public Function ReturnLastNroLegajo(largoPrefijo As Integer, prefijo As String) As Integer
+        Dim ultimo = Escalar(ClsVariablesSesion.Instancia.getConn, "SELECT MAX(CAST(SUBSTRING(legajo, @p0 + 1) AS UNSIGNED)) FROM cliente" &
+                             " WHERE LEFT(legajo, @p0)=@p1 AND SUBSTRING(legajo, @p0 + 1) REGEXP '^[0-9]+$'", largoPrefijo, If(prefijo, ""))
+        Return If(ultimo Is Nothing OrElse IsDBNull(ultimo), 0, CInt(ultimo)) + 1
+    End Function
+
+    ' Work data, kept in adicionales.
+    Public Shared ReadOnly Property vNombreAdicAntiguedad As String = "TRABAJO_ANTIGUEDAD"
+    Public Shared ReadOnly Property vNombreAdicTrabajoSector As String = "TRABAJO_SECTOR"
+    Public Shared ReadOnly Property vNombreAdicTrabajoOficina As String = "TRABAJO_OFICINA"
+    Public Shared ReadOnly Property vNombreAdicTrabajoLocalidadId As String = "TRABAJO_LOCALIDAD_ID"
+
+    Public ReadOnly Property vAdicTrabajoSector As String
+        Get
+            Return AdicionalTexto(adicionales, vNombreAdicTrabajoSector)
+        End Get
+    End Property
+
+    Public ReadOnly Property vAdicTrabajoOficina As String
+        Get
+            Return AdicionalTexto(adicionales, vNombreAdicTrabajoOficina)
+        End Get
+    End Property
+
+    ''' <summary>The years at work the user typed; 0 when none.</summary>
+    Public ReadOnly Property vAdicTrabajoAntiguedad As Integer
+        Get
+            Return CInt(Val(AdicionalTexto(adicionales, vNombreAdicAntiguedad)))
+        End Get
+    End Property
+
+    ''' <summary>The years at work: those typed, else those since the date of hire (0 without one).</summary>
+    Public ReadOnly Property vAntiguedadLaboral As Integer
+        Get
+            If vAdicTrabajoAntiguedad > 0 Then Return vAdicTrabajoAntiguedad
+            Dim desde = Dato_Crediticio.fecha_ingreso
+            If desde <= SinFecha Then Return 0
+            Dim hoy = ClsVariablesSesion.Instancia.FechaHoy
+            Return Math.Max(0, hoy.Year - desde.Year - If(hoy.DayOfYear < desde.DayOfYear, 1, 0))
+        End Get
+    End Property
+
+    Public ReadOnly Property vAdicTrabajoLocalidadId As Integer
+        Get
+            Return CInt(Val(AdicionalTexto(adicionales, vNombreAdicTrabajoLocalidadId)))
+        End Get
+    End Property
+
+    Public ReadOnly Property vAdicTrabajoLocalidad As localidad
+        Get
+            Dim l As New localidad
+            l.FillBylocalidad(vAdicTrabajoLocalidadId, ClsVariablesSesion.Instancia.getConn)
+            Return l
+        End Get
+    End Property
+
+    Private _ClienteNutricional As cliente_nutricional
+    ''' <summary>The client's nutrition data, read on first use; a new one when it has none.</summary>
+    Public Property ClienteNutricional As cliente_nutricional
+        Get
+            If _ClienteNutricional Is Nothing Then _ClienteNutricional = cliente_nutricional.FillByCliente(Me, ClsVariablesSesion.Instancia.getConn)
+            Return _ClienteNutricional
+        End Get
+        Set(value As cliente_nutricional)
+            _ClienteNutricional = value
+        End Set
+    End Property
+
+    Private _lst_Intolerancias As List(Of cliente_intolerancias)
+    Public Property lst_Intolerancias As List(Of cliente_intolerancias)
+        Get
+            If _lst_Intolerancias Is Nothing Then _lst_Intolerancias = cliente_intolerancias.FillListByCliente(id, ClsVariablesSesion.Instancia.getConn)
+            Return _lst_Intolerancias
+        End Get
+        Set(value As List(Of cliente_intolerancias))
+            _lst_Intolerancias = value
+        End Set
+    End Property
+
+    Private _lst_Motivacion As List(Of motivacion)
+    ''' <summary>The sources through which the client came (loyalty tab).</summary>
+    Public Property lst_Motivacion As List(Of motivacion)
+        Get
+            If _lst_Motivacion Is Nothing Then _lst_Motivacion = motivacion.FillListByEntidad(id, ClsVariablesSesion.Instancia.getConn)
+            Return _lst_Motivacion
+        End Get
+        Set(value As List(Of motivacion))
+            _lst_Motivacion = value
+        End Set
+    End Property
+
+    Private _lst_ClienteHobbie As List(Of cliente_hobbie)
+    Public Property lst_ClienteHobbie As List(Of cliente_hobbie)
+        Get
+            If _lst_ClienteHobbie Is Nothing Then _lst_ClienteHobbie = cliente_hobbie.FillListByCliente(id, ClsVariablesSesion.Instancia.getConn)
+            Return _lst_ClienteHobbie
+        End Get
+        Set(value As List(Of cliente_hobbie))
+            _lst_ClienteHobbie = value
+        End Set
+    End Property
+
+    ''' <summary>Writes, within trn, the credit and nutrition data when they were read (a screen showed them).</summary>
+    Public Sub PersistirDatosLeidos(conn As MySqlConnection, trn As MySqlTransaction)
+        If _Dato_Crediticio IsNot Nothing Then
+            _Dato_Crediticio.entidad_id = id
+            _Dato_Crediticio.InsertUpdate(conn, trn)
+        End If
+        If _ClienteNutricional IsNot Nothing Then
+            _ClienteNutricional.cliente_id = id
+            _ClienteNutricional.InsertUpdate(conn, trn)
+        End If
+    End Sub
 End Class

@@ -30,15 +30,7 @@ Public Class cliente_duplicado
     ''' <summary>The client's operations; counted once communications exist, 0 until then.</summary>
     Public Property v_cant_comunicaciones As Integer
 
-    Public Property profesion_id As Integer
-    Public Property ocupacion_id As Integer
-    Public Property estado_id As Integer
-    Public Property exdomicilio As String = ""
     Public Property personalidad As String = ""
-    ''' <summary>Whether fecha_nacimiento holds the year.</summary>
-    Public Property tieneanio As Boolean = True
-    Public Property tienetelefono As Boolean
-    Public Property tienemail As Boolean
 
     Private _Profesion As profesion
     Public Property Profesion As profesion

@@ -1,6 +1,6 @@
 ''' <summary>A branch of a client or supplier (table cliente_sucursal): where it receives, with its delivery zone.</summary>
 Public Class cliente_sucursal
-    Private Const Columnas As String = "cliente_id,nombre,direccion,zona_id,proveedor_id,localidad_id"
+    Private Const Columnas As String = "cliente_id,nombre,direccion,zona_id,proveedor_id,localidad_id,latitud,longitud,orden_reparto,orden_preventa"
 
     Public Property EstadoFila As String = "N"
     Public Property id As Integer
@@ -56,4 +56,20 @@ Public Class cliente_sucursal
             Case "D" : Delete(conn, trn)
         End Select
     End Sub
+
+    Public Property latitud As Decimal
+    Public Property longitud As Decimal
+    Public Property orden_reparto As Integer
+    Public Property orden_preventa As Integer
+
+    ''' <summary>Where the branch is.</summary>
+    Public Property punto As punto
+        Get
+            Return New punto(latitud, longitud)
+        End Get
+        Set(value As punto)
+            latitud = value.latitud
+            longitud = value.longitud
+        End Set
+    End Property
 End Class

@@ -22,10 +22,24 @@ Public Class cliente_usuario_sucursal
 
     ''' <summary>Writes the row as EstadoFila says: insert, update or delete.</summary>
     Public Sub InsertUpdate(conn As MySqlConnection, trn As MySqlTransaction)
-        Select Case EstadoFila
+        Select Case If(id = 0 AndAlso EstadoFila = "U", "N", EstadoFila)
             Case "N" : id = Insertar(conn, trn, "cliente_usuario_sucursal", Me, Columnas)
             Case "U" : Actualizar(conn, trn, "cliente_usuario_sucursal", Me, Columnas)
             Case "D" : Ejecutar(conn, trn, "DELETE FROM cliente_usuario_sucursal WHERE id=@p0", id)
         End Select
     End Sub
+
+    ''' <summary>The client served.</summary>
+    Public WriteOnly Property Cliente As cliente
+        Set(value As cliente)
+            cliente_id = value.id
+        End Set
+    End Property
+
+    ''' <summary>Whether the user is the client's seller: a link with no role or the VENDEDOR role.</summary>
+    Public ReadOnly Property esVendedor As Boolean
+        Get
+            Return permiso = "" OrElse permiso.ToUpper = "VENDEDOR"
+        End Get
+    End Property
 End Class

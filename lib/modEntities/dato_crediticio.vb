@@ -45,4 +45,59 @@ Public Class dato_crediticio
         Llenar(d, conn, "SELECT * FROM dato_crediticio WHERE entidad_id=@p0 ORDER BY id LIMIT 1", entidadId)
         Return d
     End Function
+
+    Private Const Columnas As String = "entidad_id,estado_propiedad,pago_propiedad,habita_desde,fecha_fin,propietario,lugar_trabajo,relacion_laboral," &
+        "fecha_ingreso,jubilado_caja,nro_beneficiario,ingresos,ingresos_demostrables,otros_ingresos,observaciones,tipopropiedad,tipo_propietario," &
+        "domicilio_propiedad,domicilio_propiedad2,valor_propiedad,valor_propiedad2,renta_mensual,renta_mensual2,gravamen,gravamen2," &
+        "ayn_acreedor_hipotecario,rodado_marca,rodado_modelo,patente,valor,tipo_propietario_rodado,referenciascomerciales,autoriza_referencia,adicionales"
+
+    ''' <summary>Inserts the row when it has none yet, else updates it.</summary>
+    Public Sub InsertUpdate(conn As MySqlConnection, trn As MySqlTransaction)
+        If id = 0 Then id = Insertar(conn, trn, "dato_crediticio", Me, Columnas) Else Actualizar(conn, trn, "dato_crediticio", Me, Columnas)
+        EstadoFila = ""
+    End Sub
+
+    ''' <summary>The extra attributes as JSON: the commercial references (CASA_CREDITICIO1, ...).</summary>
+    Public Property adicionales As String = "{}"
+
+    Public Sub setAdicional(clave As String, valor As Object)
+        adicionales = EscribirAdicional(adicionales, clave, valor)
+    End Sub
+
+    ' The commercial references, 1 to 3: the shop, its address, its phone and the contact there.
+    Public Shared ReadOnly Property vNombreAdicCasaCrediticio As String = "CASA_CREDITICIO"
+    Public Shared ReadOnly Property vNombreAdicDomicilioCrediticio As String = "DOMICILIO_CREDITICIO"
+    Public Shared ReadOnly Property vNombreAdicTelCrediticio As String = "TEL_CREDITICIO"
+    Public Shared ReadOnly Property vNombreAdicContactoCrediticio As String = "CONTACTO_CREDITICIO"
+
+    Public ReadOnly Property vCasaCrediticio(i As Integer) As String
+        Get
+            Return AdicionalTexto(adicionales, vNombreAdicCasaCrediticio & i)
+        End Get
+    End Property
+
+    Public ReadOnly Property vDomicilioCrediticio(i As Integer) As String
+        Get
+            Return AdicionalTexto(adicionales, vNombreAdicDomicilioCrediticio & i)
+        End Get
+    End Property
+
+    Public ReadOnly Property vTelCrediticio(i As Integer) As String
+        Get
+            Return AdicionalTexto(adicionales, vNombreAdicTelCrediticio & i)
+        End Get
+    End Property
+
+    Public ReadOnly Property vContactoCrediticio(i As Integer) As String
+        Get
+            Return AdicionalTexto(adicionales, vNombreAdicContactoCrediticio & i)
+        End Get
+    End Property
+
+    ''' <summary>Whether the references are kept as extra attributes (not in the old referenciascomerciales block).</summary>
+    Public ReadOnly Property vTieneDatosCrediticiosAdic As Boolean
+        Get
+            Return LeerAdicional(adicionales, vNombreAdicCasaCrediticio & "1") IsNot Nothing
+        End Get
+    End Property
 End Class

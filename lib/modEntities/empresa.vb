@@ -40,4 +40,11 @@ Public Class empresa
             _lstSucursal = value
         End Set
     End Property
+
+    ''' <summary>The company's active branches, those a user can log in to.</summary>
+    Public ReadOnly Property SucursalesConLogin As List(Of sucursal)
+        Get
+            Return lstSucursal.FindAll(Function(s) s.activa)
+        End Get
+    End Property
 End Class

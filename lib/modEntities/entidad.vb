@@ -209,4 +209,30 @@ Public Class entidad
         Return Lista(Of entidad)(conn, "SELECT * FROM entidad WHERE id IN (" &
             String.Join(",", ids.Select(Function(x, i) "@p" & i)) & ") ORDER BY id", ids.Cast(Of Object).ToArray)
     End Function
+
+    Public ReadOnly Property ApeyNom As String
+        Get
+            Return AyN
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Whether the IVA condition fits the tax id: Consumidor Final (or none) asks for nothing; any other
+    ''' condition asks for a valid CUIT/CUIL, or a valid RUC when esRUC.
+    ''' </summary>
+    Public Shared Function CondicionIvaValida(iva As String, cuit As String, esRUC As Boolean) As Boolean
+        If String.IsNullOrWhiteSpace(iva) OrElse iva.ToUpper.Contains("CONSUMIDOR FINAL") Then Return True
+        Return If(esRUC, modFunciones.FuncUtiles.RUCValido(cuit), modFunciones.FuncUtiles.CuitValido(cuit))
+    End Function
+
+    ''' <summary>The people whose CUIT/CUIL/RUC, without hyphens, is cuit (given without them).</summary>
+    Public Shared Function FillListByCuil(cuit As String, conn As MySqlConnection) As List(Of entidad)
+        Return Lista(Of entidad)(conn, "SELECT * FROM entidad WHERE REPLACE(cuil,'-','')=@p0 ORDER BY id", cuit.Replace("-", ""))
+    End Function
+
+    ''' <summary>Whether a person other than exceptoId has that document number (when not 0) or that CUIT/CUIL (when not "").</summary>
+    Public Shared Function ExisteDocumento(nroDocumento As Long, cuil As String, exceptoId As Integer, conn As MySqlConnection) As Boolean
+        Return CInt(Escalar(conn, "SELECT COUNT(*) FROM entidad WHERE id<>@p0 AND ((@p1<>0 AND nro_documento=@p1) OR (@p2<>'' AND cuil=@p2))",
+                            exceptoId, nroDocumento, If(cuil, "").Trim)) > 0
+    End Function
 End Class

@@ -19,6 +19,7 @@ Public Class foto
     End Property
 
     Public Shared Function FillListByEntidad(entidadId As Integer, conn As MySqlConnection) As List(Of foto)
+        If entidadId = 0 Then Return New List(Of foto)
         Return Lista(Of foto)(conn, "SELECT * FROM foto WHERE entidad_id=@p0 ORDER BY id", entidadId)
     End Function
 
@@ -40,7 +41,7 @@ Public Class foto
         Ejecutar(conn, trn, "DELETE FROM foto WHERE id=@p0", id)
     End Sub
 
-    Private Const Columnas As String = "entidad_id,foto,salutacion_id,adicionales,nombre"
+    Private Const Columnas As String = "entidad_id,foto,salutacion_id,adicionales,nombre,nro_orden"
 
     ''' <summary>The campaign the file is attached to; 0 for a person's photo.</summary>
     Public Property salutacion_id As Integer
@@ -71,4 +72,7 @@ Public Class foto
     Public Shared Function FillListBySalutacion(salutacionId As Integer, conn As MySqlConnection) As List(Of foto)
         Return Lista(Of foto)(conn, "SELECT * FROM foto WHERE salutacion_id=@p0 ORDER BY id", salutacionId)
     End Function
+
+    ''' <summary>Its place among the person's photos.</summary>
+    Public Property nro_orden As Integer
 End Class

@@ -96,4 +96,13 @@ Public Class localidad
     Public Sub Update(conn As MySqlConnection, trn As MySqlTransaction)
         Actualizar(conn, trn, "localidad", Me, "adicionales")
     End Sub
+
+    ''' <summary>Whether it is its province's capital.</summary>
+    Public Property capital As Boolean
+
+    Public ReadOnly Property vLocalidadProvincia As String
+        Get
+            Return nombre & ", " & Provincia.nombre
+        End Get
+    End Property
 End Class

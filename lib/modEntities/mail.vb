@@ -1,6 +1,6 @@
 ''' <summary>A mail address of a person (table mail): direccion@dominio.</summary>
 Public Class mail
-    Private Const Columnas As String = "entidad_id,direccion,dominio,contacto"
+    Private Const Columnas As String = "entidad_id,direccion,dominio,contacto,vOrdenAdic"
 
     Public Property EstadoFila As String = "N"
     Public Property id As Integer
@@ -91,4 +91,7 @@ Public Class mail
         Return Lista(Of mail)(conn, "SELECT * FROM mail WHERE entidad_id IN (" &
             String.Join(",", ids.Select(Function(x, i) "@p" & i)) & ") ORDER BY id", ids.Cast(Of Object).ToArray)
     End Function
+
+    ''' <summary>Its place among the person's mails.</summary>
+    Public Property vOrdenAdic As Integer
 End Class

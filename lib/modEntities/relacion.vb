@@ -58,4 +58,11 @@ Public Class relacion
             Case "D" : Ejecutar(conn, trn, "DELETE FROM relacion WHERE id=@p0", id)
         End Select
     End Sub
+
+    ''' <summary>The name of the person at the other end (the grid of FrmAsociado).</summary>
+    Public ReadOnly Property AyN As String
+        Get
+            Return AyNDestino
+        End Get
+    End Property
 End Class

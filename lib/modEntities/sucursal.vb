@@ -136,4 +136,13 @@ Public Class sucursal
             Next
         Next
     End Sub
+
+    Public Property latitud As Decimal
+    Public Property longitud As Decimal
+
+    Public ReadOnly Property v_EmpresaSucursal As String
+        Get
+            Return v_EmpresaNombre & " - " & nombre
+        End Get
+    End Property
 End Class

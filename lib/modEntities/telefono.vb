@@ -1,6 +1,6 @@
 ''' <summary>A phone number of a person (table telefono).</summary>
 Public Class telefono
-    Private Const Columnas As String = "entidad_id,tipo,cod_area,numero,horario_manana,horario_tarde,observaciones"
+    Private Const Columnas As String = "entidad_id,tipo,cod_area,numero,horario_manana,horario_tarde,observaciones,adicionales"
 
     Public Property EstadoFila As String = "N"
     Public Property id As Integer
@@ -37,4 +37,17 @@ Public Class telefono
             Case "D" : Delete(conn, trn)
         End Select
     End Sub
+
+    ''' <summary>The extra attributes as JSON: PREDETERMINADO.</summary>
+    Public Property adicionales As String = "{}"
+
+    ''' <summary>Whether it is the person's default phone.</summary>
+    Public Property vAdicPredeterminado As Boolean
+        Get
+            Return AdicionalTexto(adicionales, "PREDETERMINADO") = "True"
+        End Get
+        Set(value As Boolean)
+            adicionales = EscribirAdicional(adicionales, "PREDETERMINADO", value)
+        End Set
+    End Property
 End Class

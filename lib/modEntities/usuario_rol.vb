@@ -20,4 +20,12 @@ Public Class usuario_rol
     Public Sub Delete(conn As MySqlConnection, trn As MySqlTransaction)
         Ejecutar(conn, trn, "DELETE FROM usuario_rol WHERE usuario_id=@p0 AND rol_id=@p1", usuario_id, rol_id)
     End Sub
+
+    Public ReadOnly Property Rol As rol
+        Get
+            Dim r As New rol
+            Llenar(r, ClsVariablesSesion.Instancia.getConn, "SELECT * FROM rol WHERE id=@p0", rol_id)
+            Return r
+        End Get
+    End Property
 End Class

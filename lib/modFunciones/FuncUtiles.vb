@@ -53,7 +53,7 @@ Public Module FuncUtiles
     End Function
 
     ''' <summary>texto filled with relleno up to largo characters, on the left when izquierda, else on the right.</summary>
-    Public Function CerosAIzq(texto As String, largo As Integer, relleno As String, izquierda As Boolean) As String
+    Public Function CerosAIzq(texto As String, largo As Integer, Optional relleno As String = "0", Optional izquierda As Boolean = True) As String
         texto = If(texto, "")
         Return If(izquierda, texto.PadLeft(largo, relleno(0)), texto.PadRight(largo, relleno(0)))
     End Function

@@ -1,6 +1,7 @@
-' Stand-in for the camera device (not available here): it holds no device and captures nothing.
-''' <summary>The camera of the older photo capture; a stand-in with no device.</summary>
+''' <summary>The camera of the older photo capture.</summary>
 Public Class WebCam
+    Protected ReadOnly Dispositivo As New Camara.DispositivoVideo
+
     Public Sub New()
     End Sub
 End Class

@@ -195,5 +195,17 @@ Namespace My.Resources
                 Return ResourceManager.GetString("EXITO_GUARDAR", resourceCulture)
             End Get
         End Property
+
+        Friend ReadOnly Property persona() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("persona", resourceCulture), System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property tilde_negra() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("tilde_negra", resourceCulture), System.Drawing.Bitmap)
+            End Get
+        End Property
     End Module
 End Namespace

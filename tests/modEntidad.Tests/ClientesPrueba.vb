@@ -86,4 +86,11 @@ Public MustInherit Class ClientesPrueba
     Protected Shared Function Apellidos(frm As Form) As List(Of String)
         Return Grilla(frm).Rows.Cast(Of DataGridViewRow).Select(Function(r) CType(r.DataBoundItem, cliente).apellido).ToList
     End Function
+
+    ''' <summary>Saves the client card as its Guardar button does, answering Yes to its question and OK to its notice.</summary>
+    Protected Shared Sub Guardar(f As FrmAsociado)
+        Dialogos.Responder(DialogResult.Yes)
+        Dialogos.Responder(DialogResult.OK)
+        f.btnGuardarCliente.PerformClick()
+    End Sub
 End Class

@@ -40,7 +40,7 @@ Public Class DlgClienteOldTests
             Dialogos.AlAbrir(Of FrmAsociado)(Sub(f)
                                                  f.txtApellido.Text = apellido
                                                  f.txtNombre.Text = "Rosa"
-                                                 f.BtnGuardar.PerformClick()
+                                                 Guardar(f)
                                              End Sub)
             Menu(d, "btnNuevo").PerformClick()
             Assert.Equal({apellido}, Apellidos(d))
@@ -48,7 +48,7 @@ Public Class DlgClienteOldTests
             Dialogos.AlAbrir(Of FrmAsociado)(Sub(f)
                                                  Assert.Equal("Rosa", f.txtNombre.Text)
                                                  f.txtDomicilio.Text = "Calle 8 800"
-                                                 f.BtnGuardar.PerformClick()
+                                                 Guardar(f)
                                              End Sub)
             Menu(d, "btnModificar").PerformClick()
             Assert.Equal("Calle 8 800", CType(Grilla(d).Rows(0).DataBoundItem, cliente).domicilio)

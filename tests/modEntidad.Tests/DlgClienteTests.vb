@@ -82,8 +82,8 @@ Public Class DlgClienteTests
             d.Show()
             Dialogos.AlAbrir(Of FrmAsociado)(Sub(f)
                                                  f.txtApellido.Text = apellido
-                                                 f.txtDni.Text = dni.ToString
-                                                 f.BtnGuardar.PerformClick()
+                                                 f.txtDocumento.Text = dni.ToString
+                                                 Guardar(f)
                                              End Sub)
             Menu(d, "btnNuevo").PerformClick()
             Assert.Contains(apellido, Apellidos(d))
