@@ -388,7 +388,7 @@ Public Class cliente
 
     ''' <summary>The properties a client must have, named in the parametro row CLIENTE CAMPOS OBLIGATORIOS (comma separated).</summary>
     Public Shared Function ValidaPropiedadObligatoria(nombre As String) As Boolean
-        Dim lista = parametro.GetValor("CLIENTE CAMPOS OBLIGATORIOS", "apellido,nombre",
+        Dim lista = parametro.GetValor("CLIENTE CAMPOS OBLIGATORIOS", "apellido",
             "Datos obligatorios del cliente, separados por coma: apellido, nombre, cuitOdni, domicilio, fecha_nacimiento, v_cumpleanios, v_telefonos, v_emails, Categoria")
         Return lista.Split(","c).Any(Function(x) String.Equals(x.Trim, nombre, StringComparison.OrdinalIgnoreCase))
     End Function

@@ -8,6 +8,13 @@ Public MustInherit Class ClientesPrueba
 
     Protected Sub New()
         BaseDatos.Conectar()
+        ' The client card (FrmAsociado) needs the session's branch and company, as Form1's Connect loads them.
+        With ClsVariablesSesion.Instancia
+            If .Sucursal.id = 0 Then
+                .Sucursal.FillBysucursal(1, .getConn)
+                .Empresa.FillByempresa(.Sucursal.empresa_id, .getConn)
+            End If
+        End With
         anterior = ClsVariablesSesion.Instancia.Usuario
         Dim u = Unico("Usu")
         Dim id = CInt(Ejecutar("INSERT INTO entidad (apellido) VALUES (@p0)", u))

@@ -34,7 +34,7 @@ Public Class DlgClienteOldTests
 
     <Fact>
     Public Sub NuevoYModificarAbrenLaFichaYBuscanElClienteGuardado()
-        Dim apellido = Unico("OldNuevo")
+        Dim apellido = Unico("Oldnuevo")
         Using d As New DlgClienteOld
             d.Show()
             Dialogos.AlAbrir(Of FrmAsociado)(Sub(f)

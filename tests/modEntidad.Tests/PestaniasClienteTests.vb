@@ -120,7 +120,7 @@ Public Class PestaniasClienteTests
     End Sub
 
     ''' <summary>Picks that file in the next file dialog (Mono's own dialog form).</summary>
-    Private Shared Sub ElegirArchivo(ruta As String)
+    Friend Shared Sub ElegirArchivo(ruta As String)
         Dim reloj As New Timer With {.Interval = 50}
         AddHandler reloj.Tick, Sub()
                                    Dim f = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Visible AndAlso x.GetType.Name = "DialogForm")
