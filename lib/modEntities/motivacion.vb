@@ -18,6 +18,7 @@ Public Class motivacion
         End Get
         Set(value As fuente)
             _Fuente = value
+            fuente_id = value.id
         End Set
     End Property
 
