@@ -290,7 +290,7 @@ Partial Public Class FrmAsociado
             ' For category intolerances, the list item whose category id equals the product's
             ' producterubro_id is checked. Rows with no matching item are skipped.
             For Each itm In From x As modEntities.cliente_intolerancias In Cls.lstClienteIntolerancias Where x.cliente_intolerancia_rubro_id > 0
-                Dim lst = From c In clbIntolerancia.Items Where CType(c, modEntities.rubro).id = itm.Producto.producterubro_id
+                Dim lst = From c In clbIntolerancia.Items Where CStr(c) = modEntities.ClsEnumerados.Instancia.lst_Rubro.Find(Function(r) r.id = itm.cliente_intolerancia_rubro_id).descripcion
                 If lst.Count > 0 Then
                     clbIntolerancia.SetItemChecked(clbIntolerancia.Items.IndexOf(lst.First), True)
                 End If

@@ -22,7 +22,7 @@ Public Class cliente_duplicado
         {"VEHICULOS", {"vehiculo", "cliente_id"}}, {"PRESUPUESTOS", {"presupuesto", "cliente_id"}}, {"TRAMITES", {"tramite", "cliente_id"}},
         {"CATEGORIAS_DE_CLIENTE", {"cliente_cliente_cat", "cliente_id"}}, {"PROMOCION_LINEAS", {"promocion_linea", "cliente_id"}},
         {"CLIENTE_HOBBIES", {"cliente_hobbie", "cliente_id"}}, {"DATOS_CREDITICIOS", {"dato_crediticio", "entidad_id"}},
-        {"MOTIVACIONES", {"motivacion", "cliente_id"}}, {"PUNTOS", {"punto", "cliente_id"}}, {"AUDITORIAS", {"auditoria", "entidad_id"}},
+        {"MOTIVACIONES", {"motivacion", "entidad_id"}}, {"PUNTOS", {"punto", "cliente_id"}}, {"AUDITORIAS", {"auditoria", "entidad_id"}},
         {"FUENTES", {"fuente", "entidad_id"}}}
 
     Public Property v_dupl_preferido As Boolean

@@ -32,9 +32,9 @@ Public Class cliente_intolerancias
         Return Lista(Of cliente_intolerancias)(conn, "SELECT * FROM cliente_intolerancias WHERE cliente_id=@p0 ORDER BY id", clienteId)
     End Function
 
-    ''' <summary>Writes the row as EstadoFila says: insert, update or delete.</summary>
+    ''' <summary>Writes the row as EstadoFila says: insert (update when it is stored already), update or delete.</summary>
     Public Sub InsertUpdate(conn As MySqlConnection, trn As MySqlTransaction)
-        Select Case EstadoFila
+        Select Case If(EstadoFila = "N" AndAlso id > 0, "U", EstadoFila)
             Case "N" : id = Insertar(conn, trn, "cliente_intolerancias", Me, Columnas)
             Case "U" : Actualizar(conn, trn, "cliente_intolerancias", Me, Columnas)
             Case "D" : Ejecutar(conn, trn, "DELETE FROM cliente_intolerancias WHERE id=@p0", id)

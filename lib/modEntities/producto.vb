@@ -109,13 +109,6 @@ Public Class producto
         If excluir.Any Then sql &= " AND p.id NOT IN (" & String.Join(",", excluir.Select(Function(x) p(x))) & ")"
         Return Lista(Of producto)(conn, sql & " ORDER BY p.descripcion", valores.ToArray)
     End Function
-
-    ''' <summary>The product's category (rubro_id).</summary>
-    Public ReadOnly Property producterubro_id As Integer
-        Get
-            Return rubro_id
-        End Get
-    End Property
 End Class
 
 ''' <summary>A step of a product's sale price: a percentage over the price so far (the VAT one marked esIva).</summary>

@@ -267,10 +267,13 @@ Public Class AsociadoTests
     End Sub
 
     <Fact>
-    Public Sub LosDatosNutricionalesCalculanElImcYAgreganUnAlimento()
-        Dim cli As Integer
+    Public Sub LosDatosNutricionalesCalculanElImcYGuardanUnAlimentoYUnaCategoria()
+        Dim categoria = Unico("PASTAS")
+        Ejecutar("INSERT INTO rubro (descripcion, rubro_padre_id) VALUES (@p0, 1)", categoria)
+        ClsEnumerados.Instancia.lst_Rubro = Nothing
         ConParametro("TABS_CLIENTE", "NUTRICIONALES",
             Sub()
+                Dim cli As Integer
                 Using f = Ficha()
                     f.tbcAsociado.SelectedTab = f.TabDatosNutricionales
                     f.txtPeso.Text = "80"
@@ -284,13 +287,20 @@ Public Class AsociadoTests
                                                      End Sub)
                     f.btnBuscarProducto.PerformClick()
                     Assert.Equal(1, f.dgvProductos.Rows.Count)
+                    f.clbIntolerancia.SetItemChecked(f.clbIntolerancia.Items.IndexOf(categoria), True)
                     Guardar(f)
                     cli = Id(f)
                 End Using
+                Dim c = Leer(cli)
+                Assert.Equal((80D, 1.6D, "Obesidad grado I"), (c.ClienteNutricional.peso, c.ClienteNutricional.estatura, c.ClienteNutricional.diagnostico_nutricional))
+                Assert.Equal(2, c.lst_Intolerancias.Single(Function(i) i.cliente_intolerancia_producto_id > 0).cliente_intolerancia_producto_id)
+                Using f As New FrmAsociado(c)
+                    f.Show()
+                    Assert.Equal({categoria}, f.clbIntolerancia.CheckedItems.Cast(Of String))
+                    Guardar(f)
+                End Using
+                Assert.Equal(2L, CLng(Escalar("SELECT COUNT(*) FROM cliente_intolerancias WHERE cliente_id=@p0", cli)))
             End Sub)
-        Dim c = Leer(cli)
-        Assert.Equal((80D, 1.6D, "Obesidad grado I"), (c.ClienteNutricional.peso, c.ClienteNutricional.estatura, c.ClienteNutricional.diagnostico_nutricional))
-        Assert.Equal(2, c.lst_Intolerancias.Single.cliente_intolerancia_producto_id)
     End Sub
 
     <Fact>
