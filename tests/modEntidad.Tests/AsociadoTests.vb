@@ -3,7 +3,7 @@ Imports WebServices
 
 ''' <summary>
 ''' FrmAsociado, the associate card, opened as its callers open it: Form1 on cliente 2 with the session,
-''' DlgCliente with no client (a new one) or with the one chosen, FrmPadronAsociados read-only.
+''' DlgCliente with no client (a new one) or with the one chosen; read-only with (cliente, True).
 ''' </summary>
 Public Class AsociadoTests
     Inherits ClientesPrueba
@@ -22,19 +22,18 @@ Public Class AsociadoTests
         Return d.Substring(0, 2) & "-" & d.Substring(2) & "-" & If(v = 11, 0, If(v = 10, 9, v))
     End Function
 
-    Private Shared Function ConParametro(nombre As String, valor As String, accion As Action) As Boolean
+    Private Shared Sub ConParametro(nombre As String, valor As String, accion As Action)
         Dim antes = FijarParametro(nombre, valor)
         Try
             accion()
         Finally
             PonerParametro(nombre, antes)
         End Try
-        Return True
-    End Function
+    End Sub
 
     <Fact>
     Public Sub ModificaElCliente2YLoLeeDeNuevo()
-        Dim nombre = "Prueba" & Chr(65 + New Random().Next(26)).ToString.ToLower & "x"
+        Dim nombre = "Rosaura"
         Dim calle = "Calle " & New Random().Next(1000, 9999)
         Dim numero = New Random().Next(1000000, 9999999).ToString
         Dim correo = Unico("socio").ToLower
@@ -70,8 +69,8 @@ Public Class AsociadoTests
     End Sub
 
     ''' <summary>A stored client of its own (surname unique, name Ana) and the card opened on it, as DlgCliente opens it.</summary>
-    Private Shared Function Ficha(Optional dni As Long = 0) As FrmAsociado
-        Dim c = NuevoCliente(Unico("Ficha"), dni)
+    Private Shared Function Ficha() As FrmAsociado
+        Dim c = NuevoCliente(Unico("Ficha"))
         Ejecutar("UPDATE cliente SET profesion_id=1, ocupacion_id=1 WHERE entidad_id=@p0", c.id)
         Dim f As New FrmAsociado(Leer(c.id))
         f.Show()
