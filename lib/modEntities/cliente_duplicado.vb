@@ -22,7 +22,7 @@ Public Class cliente_duplicado
         {"VEHICULOS", {"vehiculo", "cliente_id"}}, {"PRESUPUESTOS", {"presupuesto", "cliente_id"}}, {"TRAMITES", {"tramite", "cliente_id"}},
         {"CATEGORIAS_DE_CLIENTE", {"cliente_cliente_cat", "cliente_id"}}, {"PROMOCION_LINEAS", {"promocion_linea", "cliente_id"}},
         {"CLIENTE_HOBBIES", {"cliente_hobbie", "cliente_id"}}, {"DATOS_CREDITICIOS", {"dato_crediticio", "entidad_id"}},
-        {"MOTIVACIONES", {"motivacion", "cliente_id"}}, {"PUNTOS", {"punto", "cliente_id"}}, {"AUDITORIAS", {"auditoria", "entidad_id"}},
+        {"MOTIVACIONES", {"motivacion", "entidad_id"}}, {"PUNTOS", {"punto", "cliente_id"}}, {"AUDITORIAS", {"auditoria", "entidad_id"}},
         {"FUENTES", {"fuente", "entidad_id"}}}
 
     Public Property v_dupl_preferido As Boolean
@@ -30,15 +30,7 @@ Public Class cliente_duplicado
     ''' <summary>The client's operations; counted once communications exist, 0 until then.</summary>
     Public Property v_cant_comunicaciones As Integer
 
-    Public Property profesion_id As Integer
-    Public Property ocupacion_id As Integer
-    Public Property estado_id As Integer
-    Public Property exdomicilio As String = ""
     Public Property personalidad As String = ""
-    ''' <summary>Whether fecha_nacimiento holds the year.</summary>
-    Public Property tieneanio As Boolean = True
-    Public Property tienetelefono As Boolean
-    Public Property tienemail As Boolean
 
     Private _Profesion As profesion
     Public Property Profesion As profesion

@@ -249,7 +249,8 @@ Public Class CampaniaEditorTests
             Elegir(f.dgvClientes, Destinatarios(f).IndexOf(uno.id))
             Dim visto = ("", True)
             AlAbrir(Of FrmAsociado)(Sub(a)
-                                        visto = (a.txtApellido.Text, a.BtnGuardar.Enabled)
+                                        visto = (a.txtApellido.Text, a.btnGuardarCliente.Enabled)
+                                        Dialogos.Responder(DialogResult.Yes)
                                         a.Close()
                                     End Sub)
             f.btnCliVer.PerformClick()
@@ -257,7 +258,9 @@ Public Class CampaniaEditorTests
 
             AlAbrir(Of FrmAsociado)(Sub(a)
                                         a.txtApellido.Text = "Cambiado" & suf
-                                        a.BtnGuardar.PerformClick()
+                                        Dialogos.Responder(DialogResult.Yes)
+                                        Dialogos.Responder(DialogResult.OK)
+                                        a.btnGuardarCliente.PerformClick()
                                     End Sub)
             f.btnCliModificar.PerformClick()
             Assert.Contains(f.dgvClientes.Rows.Cast(Of DataGridViewRow), Function(r) CType(r.DataBoundItem, salutacion_linea).AyN.Contains("Cambiado" & suf))

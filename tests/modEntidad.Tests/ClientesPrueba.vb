@@ -8,6 +8,13 @@ Public MustInherit Class ClientesPrueba
 
     Protected Sub New()
         BaseDatos.Conectar()
+        ' The client card (FrmAsociado) needs the session's branch and company, as Form1's Connect loads them.
+        With ClsVariablesSesion.Instancia
+            If .Sucursal.id = 0 Then
+                .Sucursal.FillBysucursal(1, .getConn)
+                .Empresa.FillByempresa(.Sucursal.empresa_id, .getConn)
+            End If
+        End With
         anterior = ClsVariablesSesion.Instancia.Usuario
         Dim u = Unico("Usu")
         Dim id = CInt(Ejecutar("INSERT INTO entidad (apellido) VALUES (@p0)", u))
@@ -86,4 +93,11 @@ Public MustInherit Class ClientesPrueba
     Protected Shared Function Apellidos(frm As Form) As List(Of String)
         Return Grilla(frm).Rows.Cast(Of DataGridViewRow).Select(Function(r) CType(r.DataBoundItem, cliente).apellido).ToList
     End Function
+
+    ''' <summary>Saves the client card as its Guardar button does, answering Yes to its question and OK to its notice.</summary>
+    Protected Shared Sub Guardar(f As FrmAsociado)
+        Dialogos.Responder(DialogResult.Yes)
+        Dialogos.Responder(DialogResult.OK)
+        f.btnGuardarCliente.PerformClick()
+    End Sub
 End Class
