@@ -63,6 +63,17 @@ Friend Module Datos
         Ejecutar(conn, trn, sql, cols.Select(Function(c) Valor(obj, c)).ToArray)
     End Sub
 
+    ''' <summary>Writes obj to tabla as estado says: "N" inserts it, "U" updates it, "D" deletes the row id; returns its id.</summary>
+    Public Function Persistir(conn As MySqlConnection, trn As MySqlTransaction, tabla As String, obj As Object, columnas As String,
+                              estado As String, id As Integer) As Integer
+        Select Case estado
+            Case "N" : Return CInt(Insertar(conn, trn, tabla, obj, columnas))
+            Case "U" : Actualizar(conn, trn, tabla, obj, columnas)
+            Case "D" : Ejecutar(conn, trn, "DELETE FROM " & tabla & " WHERE id=@p0", id)
+        End Select
+        Return id
+    End Function
+
     Public Sub Cargar(obj As Object, r As DataRow)
         For Each c As DataColumn In r.Table.Columns
             Dim p = Propiedad(obj, c.ColumnName)

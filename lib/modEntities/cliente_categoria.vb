@@ -66,11 +66,7 @@ Public Class cliente_categoria
 
     ''' <summary>Writes the row as EstadoFila says: insert, update or delete.</summary>
     Public Sub InsertUpdate(conn As MySqlConnection, trn As MySqlTransaction)
-        Select Case EstadoFila
-            Case "N" : id = Insertar(conn, trn, "cliente_categoria", Me, Columnas)
-            Case "U" : Actualizar(conn, trn, "cliente_categoria", Me, Columnas)
-            Case "D" : Ejecutar(conn, trn, "DELETE FROM cliente_categoria WHERE id=@p0", id)
-        End Select
+        id = Persistir(conn, trn, "cliente_categoria", Me, Columnas, EstadoFila, id)
     End Sub
 
     Public Sub Update(conn As MySqlConnection, trn As MySqlTransaction)

@@ -25,11 +25,7 @@ Public Class cliente_cliente_cat
 
     ''' <summary>Writes the row as EstadoFila says: insert, update or delete.</summary>
     Public Sub InsertUpdate(conn As MySqlConnection, trn As MySqlTransaction)
-        Select Case EstadoFila
-            Case "N" : id = Insertar(conn, trn, "cliente_cliente_cat", Me, Columnas)
-            Case "U" : Actualizar(conn, trn, "cliente_cliente_cat", Me, Columnas)
-            Case "D" : Ejecutar(conn, trn, "DELETE FROM cliente_cliente_cat WHERE id=@p0", id)
-        End Select
+        id = Persistir(conn, trn, "cliente_cliente_cat", Me, Columnas, EstadoFila, id)
     End Sub
 
     ''' <summary>The client's id (the client is keyed by its person's id).</summary>

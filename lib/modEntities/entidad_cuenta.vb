@@ -50,11 +50,7 @@ Public Class entidad_cuenta
 
     ''' <summary>Writes the row as EstadoFila says: insert, update or delete.</summary>
     Public Sub InsertUpdate(conn As MySqlConnection, trn As MySqlTransaction)
-        Select Case EstadoFila
-            Case "N" : id = Insertar(conn, trn, "entidad_cuenta", Me, Columnas)
-            Case "U" : Actualizar(conn, trn, "entidad_cuenta", Me, Columnas)
-            Case "D" : Ejecutar(conn, trn, "DELETE FROM entidad_cuenta WHERE id=@p0", id)
-        End Select
+        id = Persistir(conn, trn, "entidad_cuenta", Me, Columnas, EstadoFila, id)
     End Sub
 
     Private _lstPagoProvCuenta As List(Of pago_prov_cuenta)

@@ -14,10 +14,6 @@ Public Class hobbie
 
     ''' <summary>Writes the row as EstadoFila says: insert, update or delete.</summary>
     Public Sub InsertUpdate(conn As MySqlConnection, trn As MySqlTransaction)
-        Select Case EstadoFila
-            Case "N" : id = Insertar(conn, trn, "hobbie", Me, Columnas)
-            Case "U" : Actualizar(conn, trn, "hobbie", Me, Columnas)
-            Case "D" : Ejecutar(conn, trn, "DELETE FROM hobbie WHERE id=@p0", id)
-        End Select
+        id = Persistir(conn, trn, "hobbie", Me, Columnas, EstadoFila, id)
     End Sub
 End Class

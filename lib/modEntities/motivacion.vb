@@ -40,10 +40,6 @@ Public Class motivacion
 
     ''' <summary>Writes the row as EstadoFila says: insert, update or delete.</summary>
     Public Sub InsertUpdate(conn As MySqlConnection, trn As MySqlTransaction)
-        Select Case EstadoFila
-            Case "N" : id = Insertar(conn, trn, "motivacion", Me, Columnas)
-            Case "U" : Actualizar(conn, trn, "motivacion", Me, Columnas)
-            Case "D" : Ejecutar(conn, trn, "DELETE FROM motivacion WHERE id=@p0", id)
-        End Select
+        id = Persistir(conn, trn, "motivacion", Me, Columnas, EstadoFila, id)
     End Sub
 End Class

@@ -14,10 +14,6 @@ Public Class profesion
 
     ''' <summary>Writes the row as EstadoFila says: insert, update or delete.</summary>
     Public Sub InsertUpdate(conn As MySqlConnection, trn As MySqlTransaction)
-        Select Case EstadoFila
-            Case "N" : id = Insertar(conn, trn, "profesion", Me, Columnas)
-            Case "U" : Actualizar(conn, trn, "profesion", Me, Columnas)
-            Case "D" : Ejecutar(conn, trn, "DELETE FROM profesion WHERE id=@p0", id)
-        End Select
+        id = Persistir(conn, trn, "profesion", Me, Columnas, EstadoFila, id)
     End Sub
 End Class

@@ -52,11 +52,7 @@ Public Class relacion
 
     ''' <summary>Writes the row as EstadoFila says: insert, update or delete.</summary>
     Public Sub InsertUpdate(conn As MySqlConnection, trn As MySqlTransaction)
-        Select Case EstadoFila
-            Case "N" : id = Insertar(conn, trn, "relacion", Me, Columnas)
-            Case "U" : Actualizar(conn, trn, "relacion", Me, Columnas)
-            Case "D" : Ejecutar(conn, trn, "DELETE FROM relacion WHERE id=@p0", id)
-        End Select
+        id = Persistir(conn, trn, "relacion", Me, Columnas, EstadoFila, id)
     End Sub
 
     ''' <summary>The name of the person at the other end (the grid of FrmAsociado).</summary>
