@@ -199,7 +199,7 @@ Public Class AsociadoTests
         Dim cli As Integer
         Try
             Using f = Ficha()
-                PestaniasClienteTests.ElegirArchivo(ruta)
+                Dialogos.ElegirArchivo(ruta)
                 Clic(f.pbFoto)
                 Assert.Equal("1 de 1", f.lblNumImg.Text)
                 f.btnFotoIniciar.PerformClick()

@@ -59,28 +59,6 @@ Public Class CampaniaEditorTests
         Return f.dgvClientes.Rows.Cast(Of DataGridViewRow).Select(Function(r) CType(r.DataBoundItem, salutacion_linea).cliente_id).ToList
     End Function
 
-    ''' <summary>Chooses the file in the next open-file dialog.</summary>
-    Private Shared Sub ElegirArchivo(ruta As String)
-        Dim reloj As New Timer With {.Interval = 50}
-        AddHandler reloj.Tick, Sub()
-                                   Dim dlg = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Visible AndAlso x.GetType.Name = "DialogForm")
-                                   If dlg Is Nothing Then Return
-                                   reloj.Stop()
-                                   reloj.Dispose()
-                                   Dim todos As New List(Of Control)
-                                   Dim juntar As Action(Of Control) = Sub(p)
-                                                                          For Each c As Control In p.Controls
-                                                                              todos.Add(c)
-                                                                              juntar(c)
-                                                                          Next
-                                                                      End Sub
-                                   juntar(dlg)
-                                   todos.OfType(Of ComboBox).First(Function(c) c.GetType Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = ruta
-                                   todos.OfType(Of Button).First(Function(b) b.Text = "Open").PerformClick()
-                               End Sub
-        reloj.Start()
-    End Sub
-
     <Fact>
     Public Sub NuevaCampaniaConDestinatariosDeCadaModoSeGuardaYSeLista()
         Sesion()
@@ -115,7 +93,7 @@ Public Class CampaniaEditorTests
                     Try
                         Encabezado(f, cat, "Modos" & suf)
                         f.cbxAgregarDest.SelectedValue = "EXCEL"
-                        ElegirArchivo(excel)
+                        Dialogos.ElegirArchivo(excel)
                         f.btnBuscarClientes.PerformClick()
                         f.cbxAgregarDest.SelectedValue = "BUSCAR"
                         AlAbrir(Of DlgCliente)(Sub(d)
@@ -307,9 +285,9 @@ Public Class CampaniaEditorTests
         Dim texto = IO.Path.Combine(carpeta, "lista.txt")
         IO.File.WriteAllText(texto, "precios")
         Using f = Modificar(s)
-            ElegirArchivo(imagen)
+            Dialogos.ElegirArchivo(imagen)
             f.btnAdjuntar.PerformClick()
-            ElegirArchivo(texto)
+            Dialogos.ElegirArchivo(texto)
             f.btnAdjuntar.PerformClick()
             Assert.Equal("Adjuntos: 2", f.gbxAdjuntos.Text)
             Assert.Contains(f.cmsMensaje.Items.Cast(Of ToolStripItem), Function(i) i.Text = "foto.png")

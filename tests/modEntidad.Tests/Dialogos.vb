@@ -13,6 +13,27 @@ Public Module Dialogos
                 Sub(f As Form) f.DialogResult = respuesta)
     End Sub
 
+    ''' <summary>Answers the next file dialog (Mono's own form) with that path, through its file-name box and its button boton ("Open", "Save").</summary>
+    Public Sub ElegirArchivo(ruta As String, Optional boton As String = "Open")
+        ' Mono's file dialogs open at the Desktop folder and stop on a message when it is missing.
+        IO.Directory.CreateDirectory(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "Desktop"))
+        Esperar(Function() Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Visible AndAlso x.GetType.Name = "DialogForm"),
+                Sub(f As Form)
+                    Dim todos = Controles(f).ToList
+                    todos.OfType(Of ComboBox).First(Function(c) c.GetType Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = ruta
+                    todos.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = boton).PerformClick()
+                End Sub)
+    End Sub
+
+    Private Iterator Function Controles(padre As Control) As IEnumerable(Of Control)
+        For Each c As Control In padre.Controls
+            Yield c
+            For Each h In Controles(c)
+                Yield h
+            Next
+        Next
+    End Function
+
     Private Sub Esperar(Of T As Form)(buscar As Func(Of T), accion As Action(Of T))
         Dim reloj As New Timer With {.Interval = 50}
         AddHandler reloj.Tick, Sub()

@@ -14,21 +14,6 @@ Public Class PadronAsociadosTests
         Return t.GetField(nombre, Flags Or BindingFlags.DeclaredOnly).GetValue(obj)
     End Function
 
-    ''' <summary>Types ruta as the file name in the next file dialog (Mono's) and presses its Save button.</summary>
-    Private Shared Sub GuardarComo(ruta As String)
-        Dim reloj As New Timer With {.Interval = 50}
-        AddHandler reloj.Tick, Sub()
-                                   Dim f = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Visible AndAlso x.GetType.Name = "DialogForm")
-                                   If f Is Nothing Then Return
-                                   reloj.Stop()
-                                   reloj.Dispose()
-                                   Dim dlg = Campo(f, "owner")
-                                   CType(Campo(dlg, "fileNameComboBox"), ComboBox).Text = ruta
-                                   CType(Campo(dlg, "openSaveButton"), Button).PerformClick()
-                               End Sub
-        reloj.Start()
-    End Sub
-
     Private ReadOnly dia As Date = New Date(1950, 1, 1).AddDays(New Random().Next(0, 14000))
     Private ReadOnly carpeta As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath, Unico("padron"))).FullName
 
@@ -61,7 +46,7 @@ Public Class PadronAsociadosTests
             Assert.Equal(dia.ToString("dd/MM/yyyy"), filas(s.baja.id).Cells(f.EgresoDataGridView.Index).Value)
 
             Dim archivo = Path.Combine(carpeta, "padron.xlsx")
-            GuardarComo(archivo)
+            Dialogos.ElegirArchivo(archivo, "Save")
             f.btnExportarExcel.PerformClick()
             Using libro As New ClosedXML.Excel.XLWorkbook(archivo)
                 Dim hoja = libro.Worksheet(1)
@@ -78,9 +63,9 @@ Public Class PadronAsociadosTests
         Using f As New FrmPadronAsociados, mensajes As New RespondeMensajes(DialogResult.OK)
             f.Show()
             Buscar(f)
-            GuardarComo(Path.Combine(carpeta, "asociados.csv"))
+            Dialogos.ElegirArchivo(Path.Combine(carpeta, "asociados.csv"), "Save")
             f.btnArchAltas.PerformClick()
-            GuardarComo(Path.Combine(carpeta, "bajas.txt"))
+            Dialogos.ElegirArchivo(Path.Combine(carpeta, "bajas.txt"), "Save")
             f.btnArchBajas.PerformClick()
         End Using
         Dim altas = File.ReadAllLines(Directory.GetFiles(carpeta, "0-asociados-*.csv").Single)

@@ -119,30 +119,6 @@ Public Class PestaniasClienteTests
         End Using
     End Sub
 
-    ''' <summary>Picks that file in the next file dialog (Mono's own dialog form).</summary>
-    Friend Shared Sub ElegirArchivo(ruta As String)
-        Dim reloj As New Timer With {.Interval = 50}
-        AddHandler reloj.Tick, Sub()
-                                   Dim f = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Visible AndAlso x.GetType.Name = "DialogForm")
-                                   If f Is Nothing Then Return
-                                   reloj.Stop()
-                                   reloj.Dispose()
-                                   Dim todos = Controles(f).ToList
-                                   todos.OfType(Of ComboBox).First(Function(c) c.GetType Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = ruta
-                                   todos.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "Open").PerformClick()
-                               End Sub
-        reloj.Start()
-    End Sub
-
-    Private Shared Iterator Function Controles(padre As Control) As IEnumerable(Of Control)
-        For Each c As Control In padre.Controls
-            Yield c
-            For Each h In Controles(c)
-                Yield h
-            Next
-        Next
-    End Function
-
     <Fact>
     Public Sub FrmImagenesEntidadAdmAgregaUnDocumentoLoMuestraYLoQuita()
         Usuarios.Sesion()
@@ -158,7 +134,7 @@ Public Class PestaniasClienteTests
                 Dim lista = CType(pagina.Controls.Find("lvwImagenes", True)(0), ListView)
                 Dim tipo = CType(pagina.Controls.Find("cbxTipo", True)(0), ComboBox)
                 tipo.SelectedIndex = tipo.FindStringExact("DNI FRENTE")
-                ElegirArchivo(ruta)
+                Dialogos.ElegirArchivo(ruta)
                 CType(pagina.Controls.Find("btnAgregar", True)(0), Button).PerformClick()
                 Assert.Equal("DNI FRENTE", Usuarios.Sql("SELECT c.descripcion FROM foto f JOIN foto_caracteristica fc ON fc.foto_id=f.id JOIN caracteristica c ON c.id=fc.caracteristica_id WHERE f.entidad_id=190 AND f.nombre=@p0", nombre))
 
