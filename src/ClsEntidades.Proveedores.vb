@@ -98,7 +98,6 @@ Partial Public Class ClsEntidades
     Public Sub UpdateCuentas()
         For Each c In Entidad.lstEntidadCuenta.ToList
             c.entidad_id = Entidad.id
-            If c.EstadoFila = "" AndAlso c.id > 0 Then c.EstadoFila = "U"
             c.InsertUpdate(getConn, gettrn)
             If c.EstadoFila = "D" Then Entidad.lstEntidadCuenta.Remove(c) Else c.EstadoFila = ""
         Next

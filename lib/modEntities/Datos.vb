@@ -63,10 +63,15 @@ Friend Module Datos
         Ejecutar(conn, trn, sql, cols.Select(Function(c) Valor(obj, c)).ToArray)
     End Sub
 
-    ''' <summary>Writes obj to tabla as estado says: "N" inserts it, "U" updates it, "D" deletes the row id; returns its id.</summary>
+    ''' <summary>The mark a row is written by: its EstadoFila, or with none, "U" for a row with an id and "N" for one without.</summary>
+    Public Function Marca(estado As String, id As Integer) As String
+        Return If(estado <> "", estado, If(id = 0, "N", "U"))
+    End Function
+
+    ''' <summary>Writes obj to tabla as Marca(estado, id) says: "N" inserts it, "U" updates it, "D" deletes the row id; returns its id.</summary>
     Public Function Persistir(conn As MySqlConnection, trn As MySqlTransaction, tabla As String, obj As Object, columnas As String,
                               estado As String, id As Integer) As Integer
-        Select Case estado
+        Select Case Marca(estado, id)
             Case "N" : Return CInt(Insertar(conn, trn, tabla, obj, columnas))
             Case "U" : Actualizar(conn, trn, tabla, obj, columnas)
             Case "D" : Ejecutar(conn, trn, "DELETE FROM " & tabla & " WHERE id=@p0", id)

@@ -15,7 +15,7 @@ Public Class cliente_duplicado
 
     ''' <summary>The table and client column of the rows each key of Traspasar moves; a table not in the database is skipped.</summary>
     Private Shared ReadOnly Traspasos As New Dictionary(Of String, String()) From {
-        {"FACTURAS", {"factura", "cliente_id"}}, {"ORDENES", {"orden", "cliente_id"}}, {"RECIBOS", {"recibo", "cliente_id"}},
+        {"FACTURAS", {"comprobante", "entidad_id"}}, {"ORDENES", {"orden", "cliente_id"}}, {"RECIBOS", {"comprobante", "entidad_id"}},
         {"SALUTACION_LINEAS", {"salutacion_linea", "cliente_id"}}, {"COMUNICACIONES", {"comunicacion", "cliente_id"}},
         {"COMUNICACION_LINEAS", {"comunicacion_linea", "cliente_id"}}, {"LIBROS_DIARIOS", {"libro_diario", "cliente_id"}},
         {"REMITOS", {"remito", "cliente_id"}}, {"SUCURSALES", {"cliente_sucursal", "cliente_id"}}, {"TAREAS", {"tarea", "cliente_id"}},

@@ -34,10 +34,6 @@ Public Class cliente_intolerancias
 
     ''' <summary>Writes the row as EstadoFila says: insert (update when it is stored already), update or delete.</summary>
     Public Sub InsertUpdate(conn As MySqlConnection, trn As MySqlTransaction)
-        Select Case If(EstadoFila = "N" AndAlso id > 0, "U", EstadoFila)
-            Case "N" : id = Insertar(conn, trn, "cliente_intolerancias", Me, Columnas)
-            Case "U" : Actualizar(conn, trn, "cliente_intolerancias", Me, Columnas)
-            Case "D" : Ejecutar(conn, trn, "DELETE FROM cliente_intolerancias WHERE id=@p0", id)
-        End Select
+        id = Persistir(conn, trn, "cliente_intolerancias", Me, Columnas, If(EstadoFila = "N" AndAlso id > 0, "U", EstadoFila), id)
     End Sub
 End Class

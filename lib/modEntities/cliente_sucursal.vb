@@ -50,11 +50,7 @@ Public Class cliente_sucursal
 
     ''' <summary>Writes the row as EstadoFila says: insert, update or delete.</summary>
     Public Sub InsertUpdate(conn As MySqlConnection, trn As MySqlTransaction)
-        Select Case EstadoFila
-            Case "N" : Insert(conn, trn)
-            Case "U" : Update(conn, trn)
-            Case "D" : Delete(conn, trn)
-        End Select
+        id = Persistir(conn, trn, "cliente_sucursal", Me, Columnas, EstadoFila, id)
     End Sub
 
     Public Property latitud As Decimal

@@ -22,11 +22,7 @@ Public Class cliente_usuario_sucursal
 
     ''' <summary>Writes the row as EstadoFila says: insert, update or delete.</summary>
     Public Sub InsertUpdate(conn As MySqlConnection, trn As MySqlTransaction)
-        Select Case If(id = 0 AndAlso EstadoFila = "U", "N", EstadoFila)
-            Case "N" : id = Insertar(conn, trn, "cliente_usuario_sucursal", Me, Columnas)
-            Case "U" : Actualizar(conn, trn, "cliente_usuario_sucursal", Me, Columnas)
-            Case "D" : Ejecutar(conn, trn, "DELETE FROM cliente_usuario_sucursal WHERE id=@p0", id)
-        End Select
+        id = Persistir(conn, trn, "cliente_usuario_sucursal", Me, Columnas, If(id = 0 AndAlso EstadoFila = "U", "N", EstadoFila), id)
     End Sub
 
     ''' <summary>The client served.</summary>

@@ -34,11 +34,7 @@ Public Class mail
 
     ''' <summary>Writes the row as EstadoFila says: insert, update or delete.</summary>
     Public Sub InsertUpdate(conn As MySqlConnection, trn As MySqlTransaction)
-        Select Case EstadoFila
-            Case "N" : Insert(conn, trn)
-            Case "U" : Update(conn, trn)
-            Case "D" : Delete(conn, trn)
-        End Select
+        id = Persistir(conn, trn, "mail", Me, Columnas, EstadoFila, id)
     End Sub
 
     ' The SMTP account of a sender's mail.

@@ -291,7 +291,7 @@ Public Class salutacion
     ''' <summary>Writes the row as EstadoFila says, then its recipients and attachments as theirs say.</summary>
     Public Sub InsertUpdate(conn As MySqlConnection, trn As MySqlTransaction)
         If _lstCondiciones IsNot Nothing Then setAdicional("CONDICIONES", _lstCondiciones)
-        Select Case EstadoFila
+        Select Case Marca(EstadoFila, id)
             Case "N"
                 usuario_id = ClsVariablesSesion.Instancia.Usuario.entidad_id
                 fechahora = Now

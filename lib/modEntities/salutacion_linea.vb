@@ -112,11 +112,7 @@ Public Class salutacion_linea
 
     ''' <summary>Writes the row as EstadoFila says: insert, update or delete.</summary>
     Public Sub InsertUpdate(conn As MySqlConnection, trn As MySqlTransaction)
-        Select Case EstadoFila
-            Case "N" : id = Insertar(conn, trn, "salutacion_linea", Me, Columnas)
-            Case "U" : Actualizar(conn, trn, "salutacion_linea", Me, Columnas)
-            Case "D" : If id > 0 Then Ejecutar(conn, trn, "DELETE FROM salutacion_linea WHERE id=@p0", id)
-        End Select
+        id = Persistir(conn, trn, "salutacion_linea", Me, Columnas, EstadoFila, id)
         If EstadoFila <> "D" Then EstadoFila = ""
     End Sub
 End Class

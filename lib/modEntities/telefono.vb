@@ -31,11 +31,7 @@ Public Class telefono
 
     ''' <summary>Writes the row as EstadoFila says: insert, update or delete.</summary>
     Public Sub InsertUpdate(conn As MySqlConnection, trn As MySqlTransaction)
-        Select Case EstadoFila
-            Case "N" : Insert(conn, trn)
-            Case "U" : Update(conn, trn)
-            Case "D" : Delete(conn, trn)
-        End Select
+        id = Persistir(conn, trn, "telefono", Me, Columnas, EstadoFila, id)
     End Sub
 
     ''' <summary>The extra attributes as JSON: PREDETERMINADO.</summary>

@@ -163,6 +163,16 @@ Public Class AsociadoTests
             cli = Id(f)
         End Using
         Assert.Equal("2850590940090418135201", Escalar("SELECT cbu FROM entidad_cuenta WHERE entidad_id=@p0 AND descripcion='SUELDO'", cli))
+        Using f As New FrmAsociado(Leer(cli))
+            f.Show()
+            Dialogos.AlAbrir(Of FrmCuentaEnt)(Sub(c)
+                                                  c.txtBanco.Text = "BANCO NACION"
+                                                  c.OK_Button.PerformClick()
+                                              End Sub)
+            f.btnCtaBancModificar.PerformClick()
+            Guardar(f)
+        End Using
+        Assert.Equal("BANCO NACION", Escalar("SELECT banco FROM entidad_cuenta WHERE entidad_id=@p0", cli))
     End Sub
 
     <Fact>

@@ -69,22 +69,29 @@ Public Class ClientesDuplicadosTests
         Dim suc = Ejecutar("INSERT INTO cliente_sucursal (cliente_id, nombre) VALUES (@p0, 'Depósito')", b.id)
         Dim cat = Ejecutar("INSERT INTO cliente_cliente_cat (cliente_id, cliente_categoria_id) VALUES (@p0, 1)", b.id)
         Dim cred = Ejecutar("INSERT INTO dato_crediticio (entidad_id) VALUES (@p0)", b.id)
+        Dim tel = Ejecutar("INSERT INTO telefono (entidad_id, numero) VALUES (@p0, '4444')", b.id)
+        Dim mai = Ejecutar("INSERT INTO mail (entidad_id, direccion, dominio) VALUES (@p0, 'b', 'example.com')", b.id)
+        Dim rel = Ejecutar("INSERT INTO relacion (entidad_id_Origen, entidad_id_Destino, relacion) VALUES (@p0, @p1, 'HIJO/A')", b.id, NuevoCliente(Unico("Hijo")).id)
+        Dim cpte = Ejecutar("INSERT INTO comprobante (entidad_id) VALUES (@p0)", b.id)
         Using f As New FrmClientesDuplicados, r As New RespondeMensajes(DialogResult.Yes)
             f.Show()
             Grupo(f, a.id)
             f.btnModificar.PerformClick()
             ClicCelda(f, a.id, f.colCliPreferido)
             ClicCelda(f, b.id, f.colCliReemplazar)
-            Celda(f, b.id, f.colCliDomicilio)
-            f.btnUtilizarEste.PerformClick()
+            For Each col In {f.colCliDomicilio, f.colCliTelefonos, f.colCliMails, f.colCliVinculos}
+                Celda(f, b.id, col)
+                f.btnUtilizarEste.PerformClick()
+            Next
             f.btnModificar.PerformClick()
             Assert.Equal("Modificar", f.btnModificar.Text)
             Assert.DoesNotContain(a.id, Grupos(f))
         End Using
         Assert.Equal("Calle B 1", Escalar("SELECT domicilio FROM entidad WHERE id=@p0", a.id))
-        Assert.Equal(a.id, CInt(Escalar("SELECT cliente_id FROM cliente_sucursal WHERE id=@p0", suc)))
-        Assert.Equal(a.id, CInt(Escalar("SELECT cliente_id FROM cliente_cliente_cat WHERE id=@p0", cat)))
-        Assert.Equal(a.id, CInt(Escalar("SELECT entidad_id FROM dato_crediticio WHERE id=@p0", cred)))
+        For Each x In {("cliente_sucursal", "cliente_id", suc), ("cliente_cliente_cat", "cliente_id", cat), ("dato_crediticio", "entidad_id", cred),
+                       ("telefono", "entidad_id", tel), ("mail", "entidad_id", mai), ("relacion", "entidad_id_Origen", rel), ("comprobante", "entidad_id", cpte)}
+            Assert.Equal(x.Item1 & " " & a.id, x.Item1 & " " & CInt(Escalar("SELECT " & x.Item2 & " FROM " & x.Item1 & " WHERE id=@p0", x.Item3)))
+        Next
         Assert.True(CBool(Escalar("SELECT baja FROM entidad WHERE id=@p0", b.id)))
         Assert.NotEqual(New Date(1900, 1, 1), CDate(Escalar("SELECT baja_cliente FROM cliente WHERE entidad_id=@p0", b.id)))
         Assert.False(CBool(Escalar("SELECT baja FROM entidad WHERE id=@p0", a.id)))
