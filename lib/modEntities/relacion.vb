@@ -39,6 +39,27 @@ Public Class relacion
         End Get
     End Property
 
+    ''' <summary>The birthday of the person at the other end (day/month), for the grids; "" when not known.</summary>
+    Public ReadOnly Property Cumpleanios As String
+        Get
+            Return DiaMes(Entidad_destino.fecha_nacimiento)
+        End Get
+    End Property
+
+    Private _Aniversario As String
+    ''' <summary>The wedding anniversary of the person at the other end (day/month, from its cliente row), for the grids; "" when not known.</summary>
+    Public ReadOnly Property Aniversario As String
+        Get
+            If _Aniversario Is Nothing Then _Aniversario = DiaMes(Escalar(ClsVariablesSesion.Instancia.getConn,
+                "SELECT fecha_casamiento FROM cliente WHERE entidad_id=@p0", entidad_id_Destino))
+            Return _Aniversario
+        End Get
+    End Property
+
+    Private Shared Function DiaMes(fecha As Object) As String
+        Return If(fecha Is Nothing OrElse CDate(fecha) = New Date(1900, 1, 1), "", CDate(fecha).ToString("dd/MM"))
+    End Function
+
     Private Shared Function Cargar(id As Integer) As entidad
         Dim e As New entidad
         e.FillByentidad(id, ClsVariablesSesion.Instancia.getConn)

@@ -119,6 +119,7 @@ Public Class AsociadoTests
     <Fact>
     Public Sub AgregaYQuitaUnaRelacionElegidaEnDlgEntidad()
         Dim pariente = NuevoCliente(Unico("Pariente"))
+        Ejecutar("UPDATE entidad SET fecha_nacimiento='1980-03-15' WHERE id=@p0", pariente.id)
         Dim cli As Integer
         Using f = Ficha()
             Dialogos.AlAbrir(Of DlgEntidad)(Sub(d)
@@ -137,6 +138,7 @@ Public Class AsociadoTests
         Using f As New FrmAsociado(Leer(cli))
             f.Show()
             Assert.Equal(1, f.dgvPersonasRelacionadas.Rows.Count)
+            Assert.Equal("15/03", f.dgvPersonasRelacionadas.Rows(0).Cells(f.aniversario.Index).FormattedValue)
             f.dgvPersonasRelacionadas.Rows(0).Selected = True
             f.btnQuitarRelacion.PerformClick()
             Assert.Equal(0, f.dgvPersonasRelacionadas.Rows.Count)

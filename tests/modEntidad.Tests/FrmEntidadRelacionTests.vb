@@ -1,6 +1,7 @@
 Public Class FrmEntidadRelacionTests
+    ''' <summary>A client born on 15 March and married on 20 May.</summary>
     Private Shared Function NuevaPersona(apellido As String) As entidad
-        Dim e As New entidad With {.apellido = apellido, .nombre = "Luis"}
+        Dim e As New cliente With {.apellido = apellido, .nombre = "Luis", .fecha_nacimiento = New Date(1980, 3, 15), .fecha_casamiento = New Date(2005, 5, 20)}
         e.Insert(ClsVariablesSesion.Instancia.getConn, Nothing)
         Return e
     End Function
@@ -27,6 +28,8 @@ Public Class FrmEntidadRelacionTests
             frm.btnAgregarRelacion.PerformClick()
             Assert.Equal(1, frm.dgvPersonasRelacionadas.Rows.Count)
             Assert.Equal("CONYUGE", titular.lst_Relacion.Single.relacion)
+            Dim fila = frm.dgvPersonasRelacionadas.Rows(0)
+            Assert.Equal({"15/03", "20/05"}, {fila.Cells(frm.aniversario.Index).FormattedValue, fila.Cells(frm.cumpleanios.Index).FormattedValue})
 
             frm.btnQuitarRelacion.PerformClick()
             Assert.Equal(0, frm.dgvPersonasRelacionadas.Rows.Count)
