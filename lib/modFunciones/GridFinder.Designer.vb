@@ -31,6 +31,7 @@ Partial Class GridFinder
         Me.Controls.Add(Me.Label1)
         Me.Name = "GridFinder"
         Me.Size = New System.Drawing.Size(297, 28)
+        Me.Visible = False
         Me.ResumeLayout(False)
         Me.PerformLayout()
     End Sub

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' A search box for a grid: typing selects the first row whose text, in the columns given, contains what was typed;
-''' Enter goes on to the next such row; Escape clears it, and hides the finder unless it is always shown.
+''' Enter goes on to the next such row; Escape clears it. The finder starts hidden, and Escape hides it, unless it is always shown (mostrarSiempre).
 ''' </summary>
 Public Class GridFinder
     Private _mostrarSiempre As Boolean

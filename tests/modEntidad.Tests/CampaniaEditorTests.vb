@@ -333,6 +333,8 @@ Public Class CampaniaEditorTests
         Dim s = Campania(cat, "Hola [APELLIDO_NOMBRE]", "Estimado [APELLIDO_NOMBRE], DNI [DNI].",
                          Cliente("Primero" & suf, New Date(1900, 1, 1), 11111111), Cliente("Segundo" & suf, New Date(1900, 1, 1), 22222222))
         Using f = Modificar(s)
+            ' Nothing lies over the start of the message box.
+            Assert.Same(f.txtMensaje, f.spcMensaje.Panel1.GetChildAtPoint(f.txtMensaje.Location + New Drawing.Size(10, 10), GetChildAtPointSkip.Invisible))
             Elegir(f.dgvClientes, 0)
             Dim primero = CType(f.dgvClientes.Rows(0).DataBoundItem, salutacion_linea)
             f.btnPreview.PerformClick()
