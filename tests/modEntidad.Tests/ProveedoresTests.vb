@@ -326,12 +326,14 @@ Public Class ProveedoresTests
 
     <Fact>
     Public Sub DlgProveedorGarsaniaFiltraPorConciliado()
+        Usuarios.Sesion()
         Dim palabra = Unico()
         Dim conciliado = NuevoProveedor(palabra & " A"), otro = NuevoProveedor(palabra & " B")
         Dim ec As New entidad_caracteristica With {.entidad_id = conciliado.entidad_id, .caracteristica_id = caracteristica.getCaracteristicaId("SI", "PROVEEDOR CONCILIADO")}
         ec.Insert(conn, Nothing)
         Using d As New DlgProveedor_Garsania
             d.Show()
+            Assert.True(d.txtFiltro.Visible AndAlso d.colFNombre.Visible, "user 330 sees the names")
             d.txtFiltro.Text = palabra
             d.tsbBuscar.PerformClick()
             Assert.Equal(conciliado.id, Assert.Single(Filas(d.dgvProveedores)).id)
