@@ -223,12 +223,18 @@ Public Class ClsCliente
         sfgUser.FillByCliente(CStr(Cliente.id), getConn)
     End Sub
 
-    ''' <summary>Saves sfgUser with a new salt and clave the salted SHA1 of the password given.</summary>
+    ''' <summary>
+    ''' Saves sfgUser with a new salt and clave the salted SHA1 of the password given; when what is given is the
+    ''' stored hash (the card shows it in the password box), the salt and hash read stay.
+    ''' </summary>
     Public Sub PersistirSfGuard(clave As String)
         Try
             With sfgUser
-                .salt = Hash(MD5.Create, New Random().Next(10000, 99999).ToString & .username)
-                .clave = Hash(SHA1.Create, .salt & clave)
+                Dim guardado As New sf_guard_user
+                If Not (guardado.FillByCliente(.cliente_id, getConn) AndAlso guardado.clave.ToLower = clave) Then
+                    .salt = Hash(MD5.Create, New Random().Next(10000, 99999).ToString & .username)
+                    .clave = Hash(SHA1.Create, .salt & clave)
+                End If
                 If .id = 0 Then .Insert(getConn, Nothing) Else .Update(getConn, Nothing)
             End With
         Catch ex As Exception

@@ -50,6 +50,16 @@ Public Class FrmClienteTests
             f.BtnGuardar.PerformClick()
             Assert.Equal(DialogResult.OK, f.DialogResult)
         End Using
+        ' Reopened, only the user name changed: the password stays.
+        entidad = New cliente
+        entidad.FillBycliente(31049, Conn)
+        login = Unico("web")
+        Using f As New FrmClienteUsuario(entidad, ClsVariablesSesion.Instancia)
+            f.Show()
+            f.tbxUsuario.Text = login
+            Dialogos.Responder(DialogResult.OK)
+            f.BtnGuardar.PerformClick()
+        End Using
         Assert.Equal("Avenida 1 311", Escalar("SELECT domicilio FROM entidad WHERE id=31049"))
         Dim salt = CStr(Escalar("SELECT salt FROM sf_guard_user WHERE cliente_id='31049' AND username=@p0", login))
         Dim esperado = Convert.ToBase64String(SHA1.Create.ComputeHash(Encoding.UTF8.GetBytes(salt & "secreta1")))
