@@ -13,7 +13,7 @@ Public Class FrmUsuarioAutogestionNuevo
         Me.cliente = cliente
     End Sub
 
-    Private Sub Cambio(sender As Object, e As EventArgs) Handles cbxMails.SelectedIndexChanged, cbxRolesWeb.SelectedIndexChanged
+    Private Sub Cambio(sender As Object, e As EventArgs) Handles cbxMails.SelectedIndexChanged, cbxRolesWeb.SelectedIndexChanged, cbxMails.EnabledChanged, cbxRolesWeb.EnabledChanged
         btnGuardarUsuarioAutogestion.Enabled = (cbxMails.Enabled AndAlso cbxMails.SelectedIndex > 0) OrElse (cbxRolesWeb.Enabled AndAlso cbxRolesWeb.SelectedIndex > 0)
     End Sub
 

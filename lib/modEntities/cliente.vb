@@ -186,11 +186,12 @@ Public Class cliente
     End Property
 
     Private _UsuarioWeb As usuario
-    ''' <summary>The client's self-service user, keyed like the client; a new one (entidad_id 0) when it has none.</summary>
+    ''' <summary>The client's self-service user, keyed like the client: its person as stored, with entidad_id 0 when it has no usuario row.</summary>
     Public Property UsuarioWeb As usuario
         Get
             If _UsuarioWeb Is Nothing Then
-                _UsuarioWeb = New usuario With {.apellido = apellido, .nombre = nombre}
+                _UsuarioWeb = New usuario
+                Llenar(_UsuarioWeb, ClsVariablesSesion.Instancia.getConn, "SELECT * FROM entidad WHERE id=@p0", id)
                 _UsuarioWeb.FillByUsuario(id, ClsVariablesSesion.Instancia.getConn)
             End If
             Return _UsuarioWeb

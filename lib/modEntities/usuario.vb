@@ -3,6 +3,17 @@ Public Class usuario
     Inherits entidad
 
     Public Property entidad_id As Integer
+
+    ''' <summary>The user's id: entidad_id, 0 while the person has no usuario row; set, it is the person's id.</summary>
+    Public Shadows Property id As Integer
+        Get
+            Return entidad_id
+        End Get
+        Set(value As Integer)
+            MyBase.id = value
+        End Set
+    End Property
+
     Public Property usuario As String = ""
     Public Property password As String = ""
     Public Property sistema As String = ""
@@ -148,10 +159,10 @@ Public Class usuario
     ''' the person when it was changed (EstadoFila "U"). Returns the id.
     ''' </summary>
     Public Shadows Function Insert(conn As MySqlConnection, trn As MySqlTransaction) As Integer
-        If entidad_id = 0 Then entidad_id = id
+        If entidad_id = 0 Then entidad_id = MyBase.id
         If entidad_id = 0 Then
             MyBase.Insert(conn, trn)
-            entidad_id = id
+            entidad_id = MyBase.id
         Else
             id = entidad_id
             If EstadoFila = "U" Then MyBase.Update(conn, trn)

@@ -78,25 +78,65 @@ Public Class AutogestionTests
     End Sub
 
     <Fact>
-    Public Sub FrmUsuarioAutogestionNuevoGuardaElUsuarioElegidoYQuedaSinCambiosPendientes()
+    Public Sub GuardarUsuarioAutogestionEscribeLaPersonaYSuUsuario()
+        Usuarios.Sesion()
+        Dim suf = Usuarios.Sufijo()
+        Dim cls As New ClsUsuario
+        With cls.UsuarioAutogestion
+            .apellido = "Auto" & suf
+            .usuario = "auto" & suf & "@example.com"
+            .lstMail = New List(Of mail) From {New mail With {.direccion = "auto" & suf, .dominio = "example.com"}}
+        End With
+        Assert.True(cls.GuardarUsuarioAutogestion(ClsEnumerados.Instancia.lst_RolWeb, "clave1"))
+        Assert.Equal(modFunciones.FuncUtiles.generarMD5("clave1"), Usuarios.Sql("SELECT u.password FROM usuario u JOIN entidad e ON e.id=u.entidad_id WHERE e.apellido=@p0", "Auto" & suf))
+    End Sub
+
+    ''' <summary>The client card on that client, as DlgCliente opens it.</summary>
+    Private Shared Function Ficha(id As Integer) As FrmAsociado
+        Dim c As New cliente
+        c.FillBycliente(id, ClsVariablesSesion.Instancia.getConn)
+        Dim f As New FrmAsociado(c)
+        f.Show()
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub LaFichaGuardaElUsuarioDosVecesSinTocarLaPersonaYSeGuardaConElUsuarioHecho()
         Using receptor As New ReceptorSmtp
             Usuarios.Sesion()
             RemitenteEn(receptor)
             Dim suf = Usuarios.Sufijo()
-            Dim direccion = "nuevo" & suf & "@example.com"
-            Dim cli = Usuarios.NuevoCliente("Nuevo" & suf, direccion)
-            Using frm As New FrmUsuarioAutogestionNuevo(cli)
-                frm.Show()
-                Assert.False(frm.btnGuardarUsuarioAutogestion.Enabled)
-                frm.cbxMails.SelectedIndex = 1
-                frm.cbxRolesWeb.SelectedIndex = frm.cbxRolesWeb.FindStringExact("CLIENTE AUTOGESTION")
-                Assert.True(frm.btnGuardarUsuarioAutogestion.Enabled)
-                Usuarios.ResponderEnOrden(DialogResult.Yes, DialogResult.OK)
-                frm.btnGuardarUsuarioAutogestion.PerformClick()
-                Assert.False(frm.btnGuardarUsuarioAutogestion.Enabled)
-            End Using
-            Assert.True(receptor.Llego())
-            Assert.Equal(direccion, Usuarios.Sql("SELECT usuario FROM usuario WHERE entidad_id=@p0", cli.id))
+            Dim cli = Usuarios.NuevoCliente("Nuevo" & suf, "nuevo" & suf & "@example.com")
+            Usuarios.Sql("UPDATE entidad SET domicilio='Calle 5 500', tipo_documento='DNI', nro_documento=@p1, iva='CF', sexo='F' WHERE id=@p0", cli.id, New Random().Next(10000000, 99999999))
+            Dim persona = "SELECT CONCAT_WS('|', apellido, nombre, sexo, domicilio, tipo_documento, nro_documento, iva, localidad_id) FROM entidad WHERE id=@p0"
+            Dim antes = Usuarios.Sql(persona, cli.id), web = Usuarios.Sql("SELECT valor FROM parametro WHERE nombre='USA AUTOGESTION WEB'")
+            Usuarios.Sql("INSERT INTO parametro (nombre, valor) VALUES ('USA AUTOGESTION WEB', '1') ON DUPLICATE KEY UPDATE valor='1'")
+            Try
+                Using f = Ficha(cli.id)
+                    Dim guardar As Button = f.Controls.Find("btnGuardarUsuarioAutogestion", True).Single
+                    Assert.False(guardar.Enabled)
+                    f.tbcAsociado.SelectedTab = f.tbcAsociado.TabPages("tbWeb")
+                    CType(f.Controls.Find("cbxMails", True).Single, ComboBox).SelectedIndex = 1
+                    With CType(f.Controls.Find("cbxRolesWeb", True).Single, ComboBox)
+                        .SelectedIndex = .FindStringExact("CLIENTE AUTOGESTION")
+                    End With
+                    Assert.True(guardar.Enabled)
+                    Usuarios.ResponderEnOrden(DialogResult.Yes, DialogResult.OK)
+                    guardar.PerformClick()
+                    Assert.False(guardar.Enabled)
+                    Usuarios.ResponderEnOrden(DialogResult.Yes, DialogResult.OK)
+                    CType(f.Controls.Find("btnResetPass", True).Single, Button).PerformClick()
+                End Using
+                Assert.True(receptor.Llegaron(2))
+                Assert.Equal(antes, Usuarios.Sql(persona, cli.id))
+                ' Reopened, the client has its web login and the card saves.
+                Using f = Ficha(cli.id), r As New RespondeMensajes(DialogResult.Yes)
+                    f.btnGuardarCliente.PerformClick()
+                    Assert.Equal(DialogResult.OK, f.DialogResult)
+                End Using
+            Finally
+                Usuarios.Sql("UPDATE parametro SET valor=@p0 WHERE nombre='USA AUTOGESTION WEB'", If(web, "0"))
+            End Try
         End Using
     End Sub
 End Class
