@@ -2968,7 +2968,7 @@ Partial Class FrmProveedorAnt
         Me.lstCuentaProveedor.HorizontalScrollbar = True
         Me.lstCuentaProveedor.Location = New System.Drawing.Point(535, 291)
         Me.lstCuentaProveedor.Name = "lstCuentaProveedor"
-        Me.lstCuentaProveedor.Size = New System.Drawing.Size(223, 30)
+        Me.lstCuentaProveedor.Size = New System.Drawing.Size(223, 46)
         Me.lstCuentaProveedor.TabIndex = 24
         '
         'cmtCuentaBancaria

@@ -2873,7 +2873,7 @@ Partial Class FrmProveedorCompleto
         Me.lstCuentaProveedor.HorizontalScrollbar = True
         Me.lstCuentaProveedor.Location = New System.Drawing.Point(535, 276)
         Me.lstCuentaProveedor.Name = "lstCuentaProveedor"
-        Me.lstCuentaProveedor.Size = New System.Drawing.Size(223, 43)
+        Me.lstCuentaProveedor.Size = New System.Drawing.Size(223, 46)
         Me.lstCuentaProveedor.TabIndex = 24
         '
         'cmtCuentaBancaria

@@ -228,7 +228,6 @@ Public Class ProveedoresTests
         Assert.Equal(DialogResult.OK, f.DialogResult)
     End Sub
 
-    ' Short account texts: Mono's ListBox fails on an item wider than the 30-pixel-high account list (its horizontal scroll bar leaves no room).
     <Fact>
     Public Sub FrmProveedorAntGuardaElProveedorConUnaCuentaBancaria()
         Dim p = NuevoProveedor(Unico())
@@ -265,6 +264,20 @@ Public Class ProveedoresTests
         End Using
         Dim leido = Leer(p.id)
         Assert.Equal(("Acme Sur", 1500D), (leido.fnombre, leido.cupo))
+    End Sub
+
+    <Fact>
+    Public Sub FrmProveedorAntYCompletoAbrenUnProveedorConCuentaBancaria()
+        Dim p = NuevoProveedor(Unico())
+        Dim c As New entidad_cuenta With {.entidad_id = p.entidad_id, .descripcion = "SUELDOS", .banco = "BANCO NACION", .cbu = "2850590940090418135201"}
+        c.InsertUpdate(conn, Nothing)
+        For Each f As Form In {New FrmProveedorAnt(Leer(p.id)), New FrmProveedorCompleto(Leer(p.id))}
+            Using f
+                f.Show()
+                Assert.Equal(p.razon_social, Ctl(Of TextBox)(f, "txtRazonSocial").Text)
+                Assert.Equal(c.v_descripcion_banco_cuenta, Ctl(Of ListBox)(f, "lstCuentaProveedor").Text)
+            End Using
+        Next
     End Sub
 
     <Fact>
