@@ -69,7 +69,7 @@ Public Class FrmUsuariosPrecio
 
     Public Sub tbcOrdenes_SelectedIndexChanged(sender As Object, e As EventArgs) Handles tbcListaPrecios.SelectedIndexChanged
 
-        If CType(tbpListasPrecios.Parent, TabControl).SelectedTab Is tbpListasPrecios Then
+        If TryCast(tbpListasPrecios.Parent, TabControl)?.SelectedTab Is tbpListasPrecios Then
             Me.RefrescarGrilla()
         End If
     End Sub
@@ -101,7 +101,7 @@ Public Class FrmUsuariosPrecio
 
 
     Private Sub DgvListaPrecios_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvListaPrecios.CellContentClick
-        If dgvListaPrecios.Rows.Count > 0 AndAlso dgvListaPrecios.Columns("colSeleccion").Index = e.ColumnIndex Then
+        If dgvListaPrecios.Rows.Count > 0 AndAlso dgvListaPrecios.Columns("ColSeleccion").Index = e.ColumnIndex Then
 
             ' Unticks every other row so at most one list stays selected. The clicked row keeps
             ' whatever value its checkbox toggled to.

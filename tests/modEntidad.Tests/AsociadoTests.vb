@@ -328,6 +328,32 @@ Public Class AsociadoTests
         Assert.Equal(nombre, Leer(cli).lst_Motivacion.Single.NombreFuente)
     End Sub
 
+    ''' <summary>With a default price list (and branches and self-service on), every tab loads; ticking a list unticks the rest and the saved client takes it.</summary>
+    <Fact>
+    Public Sub ConListaPorDefectoCargaLasPestaniasYGuardaLaListaTildada()
+        ConParametro("LISTA ID POR DEFECTO", "1", Sub() ConParametro("USA CLIENTE SUCURSAL", "1", Sub() ConParametro("USA AUTOGESTION WEB", "1",
+            Sub()
+                Using r As New RespondeMensajes(DialogResult.Yes), f = Ficha()
+                    Assert.Equal("Datos del Asociado", f.Text)
+                    Dim tabs = f.tbcAsociado.TabPages.Cast(Of TabPage).ToList
+                    Assert.Subset(tabs.Select(Function(t) t.Text).ToHashSet, {"Listas de Precios", "Sucursales", "Autogestión", "Percepciones"}.ToHashSet)
+                    f.tbcAsociado.SelectedTab = tabs.Find(Function(t) t.Name = "tbpListasPrecios")
+                    Dim dgv = CType(f.tbcAsociado.SelectedTab.Controls.Find("dgvListaPrecios", True)(0), DataGridView)
+                    Dim celda = dgv.Rows.Cast(Of DataGridViewRow).First(Function(x) CInt(x.Cells("colId").Value) = 2).Cells("ColSeleccion")
+                    Dim rect = dgv.GetCellDisplayRectangle(celda.ColumnIndex, celda.RowIndex, False)
+                    Dim clic As New MouseEventArgs(MouseButtons.Left, 1, rect.X + rect.Width \ 2, rect.Y + rect.Height \ 2, 0)
+                    For Each m In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
+                        GetType(DataGridView).GetMethod(m, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(dgv, {clic})
+                    Next
+                    Assert.Equal({2}, dgv.Rows.Cast(Of DataGridViewRow).Where(Function(x) CBool(x.Cells("ColSeleccion").EditedFormattedValue)).Select(Function(x) CInt(x.Cells("colId").Value)))
+                    f.txtDomicilio.Text = "Calle 1"
+                    dgv.EndEdit()
+                    f.btnGuardarCliente.PerformClick()
+                    Assert.Equal(2, CType(f.Tag, cliente).lista_precio_id)
+                End Using
+            End Sub)))
+    End Sub
+
     <Fact>
     Public Sub SoloLecturaNoCambiaNada()
         Dim c = NuevoCliente(Unico("Lectura"))
