@@ -62,7 +62,8 @@ Public Class FrmProveedorCategoria
         Panel2.Enabled = True
         trvCategorias.Enabled = False
         Cls.Proveedor_cat.EstadoFila = "U"
-        If Not (Cls.Proveedor_cat.padre_id > 0) Then cbxCategoria.Text = ""
+        ' A root has no parent, so the selection is cleared. Mono undoes the first -1 (the list's position goes back to row 0); the second one stays.
+        If Not (Cls.Proveedor_cat.padre_id > 0) Then cbxCategoria.SelectedIndex = -1 : cbxCategoria.SelectedIndex = -1
         btnModificar.Enabled = False
         btnNuevo.Enabled = False
         btnEliminar.Enabled = False

@@ -201,7 +201,7 @@ Public Class ProveedoresTests
     End Sub
 
     <Fact>
-    Public Sub FrmProveedorCategoriaNoEliminaUnaCategoriaConHijasYSiUnaSinHijas()
+    Public Sub FrmProveedorCategoriaModificaUnaRaizSinMoverlaYNoEliminaUnaConHijas()
         Dim padre As New proveedor_categoria With {.categoria = Unico()}
         padre.Insert(conn, Nothing)
         Dim hija As New proveedor_categoria With {.categoria = Unico(), .padre_id = padre.id}
@@ -209,6 +209,10 @@ Public Class ProveedoresTests
         ClsEnumerados.Instancia.Proveedor_Categorias = Nothing
         Using f As New FrmProveedorCategoria, r As New RespondeMensajes(DialogResult.Yes)
             f.Show()
+            f.trvCategorias.SelectedNode = Nodo(f.trvCategorias.Nodes, padre.categoria)
+            f.btnModificar.PerformClick()
+            f.btnGuardar.PerformClick()
+            Assert.Contains(padre.categoria, f.trvCategorias.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
             f.trvCategorias.SelectedNode = Nodo(f.trvCategorias.Nodes, padre.categoria)
             f.btnEliminar.PerformClick()
             Assert.StartsWith("Eliminar: No puede eliminar", Assert.Single(r.Mensajes))
