@@ -25,7 +25,8 @@ Public Class FrmPlantillaComunicacion
         spcCabecera.Panel2Collapsed = True
         spcEncabezado.Panel2Collapsed = True
 
-        spcMensaje.SplitterDistance += 30
+        ' The splitter moves 30 right, taken from Panel2's width: Mono reads SplitterDistance wrong until the form is shown.
+        spcMensaje.SplitterDistance = spcMensaje.Width - spcMensaje.SplitterWidth - spcMensaje.Panel2.ClientSize.Width + 30
         spcTodo.SplitterDistance = 150
         gbxDatos.Text = "Plantilla"
 

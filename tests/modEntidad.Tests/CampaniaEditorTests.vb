@@ -385,12 +385,15 @@ Public Class CampaniaEditorTests
         Dim cat = NuevaCategoria("Plantilla" & suf, "{""ES_PLANTILLA"":true}")
         Dim s = Campania(cat, "Bienvenido", "Hola")
         Dim editor As FrmPlantillaComunicacion = Nothing
+        Dim adjuntos = 0, adjuntar = (Izq:=0, Der:=0)
         Using adm As New FrmAdmPlantillasComunicacion
             adm.Show()
             adm.cbxCategoria.SelectedValue = cat.id
             adm.btnBuscar.PerformClick()
             AlAbrir(Of FrmPlantillaComunicacion)(Sub(f)
                                                      editor = f
+                                                     adjuntos = f.spcMensaje.Panel2.Width
+                                                     adjuntar = (f.btnAdjuntar.Left, f.gbxAdjuntos.Width - f.btnAdjuntar.Right)
                                                      f.txtNombre.Text = "Editada" & suf
                                                      f.txtAsunto.Text = "Bienvenido [APELLIDO_NOMBRE]"
                                                      f.nudOrden.Value = 7
@@ -403,5 +406,8 @@ Public Class CampaniaEditorTests
         Dim leida As New salutacion With {.id = s.id}
         leida.Refresh()
         Assert.Equal(("Editada" & suf, "Bienvenido [APELLIDO_NOMBRE]", 7), (leida.nombre, leida.asunto, leida.vOrdenAdic))
+        ' The designer's attachments panel (344 pixels) less the 30 the template editor gives the message; Adjuntar inside its box.
+        Assert.Equal(314, adjuntos)
+        Assert.True(adjuntar.Izq >= 0 AndAlso adjuntar.Der >= 0, adjuntar.ToString)
     End Sub
 End Class
