@@ -201,7 +201,7 @@ Public Class ProveedoresTests
     End Sub
 
     <Fact>
-    Public Sub FrmProveedorCategoriaNoEliminaUnaCategoriaConHijasYSiUnaSinHijas()
+    Public Sub FrmProveedorCategoriaModificaUnaRaizSinMoverlaYNoEliminaUnaConHijas()
         Dim padre As New proveedor_categoria With {.categoria = Unico()}
         padre.Insert(conn, Nothing)
         Dim hija As New proveedor_categoria With {.categoria = Unico(), .padre_id = padre.id}
@@ -209,6 +209,10 @@ Public Class ProveedoresTests
         ClsEnumerados.Instancia.Proveedor_Categorias = Nothing
         Using f As New FrmProveedorCategoria, r As New RespondeMensajes(DialogResult.Yes)
             f.Show()
+            f.trvCategorias.SelectedNode = Nodo(f.trvCategorias.Nodes, padre.categoria)
+            f.btnModificar.PerformClick()
+            f.btnGuardar.PerformClick()
+            Assert.Contains(padre.categoria, f.trvCategorias.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
             f.trvCategorias.SelectedNode = Nodo(f.trvCategorias.Nodes, padre.categoria)
             f.btnEliminar.PerformClick()
             Assert.StartsWith("Eliminar: No puede eliminar", Assert.Single(r.Mensajes))
@@ -228,7 +232,6 @@ Public Class ProveedoresTests
         Assert.Equal(DialogResult.OK, f.DialogResult)
     End Sub
 
-    ' Short account texts: Mono's ListBox fails on an item wider than the 30-pixel-high account list (its horizontal scroll bar leaves no room).
     <Fact>
     Public Sub FrmProveedorAntGuardaElProveedorConUnaCuentaBancaria()
         Dim p = NuevoProveedor(Unico())
@@ -265,6 +268,20 @@ Public Class ProveedoresTests
         End Using
         Dim leido = Leer(p.id)
         Assert.Equal(("Acme Sur", 1500D), (leido.fnombre, leido.cupo))
+    End Sub
+
+    <Fact>
+    Public Sub FrmProveedorAntYCompletoAbrenUnProveedorConCuentaBancaria()
+        Dim p = NuevoProveedor(Unico())
+        Dim c As New entidad_cuenta With {.entidad_id = p.entidad_id, .descripcion = "SUELDOS", .banco = "BANCO NACION", .cbu = "2850590940090418135201"}
+        c.InsertUpdate(conn, Nothing)
+        For Each f As Form In {New FrmProveedorAnt(Leer(p.id)), New FrmProveedorCompleto(Leer(p.id))}
+            Using f
+                f.Show()
+                Assert.Equal(p.razon_social, Ctl(Of TextBox)(f, "txtRazonSocial").Text)
+                Assert.Equal(c.v_descripcion_banco_cuenta, Ctl(Of ListBox)(f, "lstCuentaProveedor").Text)
+            End Using
+        Next
     End Sub
 
     <Fact>
