@@ -36,6 +36,7 @@ Public Class DlgFuente
 
         ' Keeps only the designer-defined columns bound to the list items.
         dgvFuente.AutoGenerateColumns = False
+        FuentesBindingSource.DataSource = GetType(fuente)
         dgvFuente.DataSource = FuentesBindingSource
         ' Runs the search on load with whatever text the box holds, so the grid opens already
         ' filled.

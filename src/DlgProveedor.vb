@@ -31,6 +31,7 @@ Public Class DlgProveedor
         ' The search and ProveedorSeleccionado use this BindingSource, so they depend on Load
         ' having run.
         bgsProveedor = New BindingSource
+        bgsProveedor.DataSource = GetType(proveedor)
         dgvProveedores.DataSource = bgsProveedor
 
         txtFiltro.Control.Select()

@@ -29,6 +29,7 @@ Public Class DlgProveedor_Garsania
 
     Private Sub DlgProveedor_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.ProveedorBinding = New BindingSource()
+        Me.ProveedorBinding.DataSource = GetType(proveedor)
         Me.dgvProveedores.DataSource = Me.ProveedorBinding
         If ClsVariablesSesion.Instancia.Usuario.usuario = "SOPORTE01" Then
             btnTEMPacreditar.Visible = True

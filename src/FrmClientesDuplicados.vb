@@ -22,9 +22,10 @@ Public Class FrmClientesDuplicados
         modEstilos.ClsEstilo.AplicarEstilo(Me, ClsVariablesSesion.Instancia)
         dgvRepetidos.AutoGenerateColumns = False
         dgvClientes.AutoGenerateColumns = False
+        bgsRepetidos.DataSource = cls.lstCliente
+        bgsClientes.DataSource = GetType(cliente_duplicado)
         dgvRepetidos.DataSource = bgsRepetidos
         dgvClientes.DataSource = bgsClientes
-        bgsRepetidos.DataSource = cls.lstCliente
         btnModificar.Enabled = False
         btnDarDeBaja.Image = My.Resources.lock
 

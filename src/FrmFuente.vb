@@ -32,6 +32,7 @@ Public Class FrmFuente
         ' the designer.
         FuenteDataGridView.AutoGenerateColumns = False
         CerrarTodo()
+        FuenteBindingSource.DataSource = GetType(fuente)
         FuenteDataGridView.DataSource = FuenteBindingSource
         TipoComboBox.DataSource = ClsEnumerados.Instancia.lst_Fuente_tipo
         BuscarToolStripButton_Click(Nothing, Nothing)

@@ -33,6 +33,7 @@ Public Class FrmProveedor
             Cbxpais.DataSource = .Paises
         End With
         dgvTelefonos.AutoGenerateColumns = False
+        bgsTelefono.DataSource = GetType(telefono)
         dgvTelefonos.DataSource = bgsTelefono
         lbxMail.DataSource = bgsEmail
         ltbCategorias.DataSource = bgsProvCateg

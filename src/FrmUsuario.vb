@@ -60,6 +60,7 @@ Public Class FrmUsuario : Inherits Form
         End With
 
         'Seteo la lista de telefonos
+        bgsTelefonos.DataSource = GetType(modEntities.telefono)
         Me.dgvTelefonos.DataSource = bgsTelefonos
 
         'Seteo la lista de Email

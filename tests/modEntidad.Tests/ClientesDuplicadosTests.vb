@@ -55,6 +55,7 @@ Public Class ClientesDuplicadosTests
         Using f As New FrmClientesDuplicados
             f.Show()
             Assert.Equal({n1.id, n2.id}, Grupo(f, n1.id))
+            Assert.Equal((ape & " Ana", ape), (CStr(Fila(f.dgvRepetidos, n1.id).Cells(f.colAyN.Index).FormattedValue), CStr(f.dgvClientes.Rows(0).Cells(f.colCliApellido.Index).FormattedValue)))
             Assert.DoesNotContain(d1.id, Grupos(f))
             Clic(f.lklPorDni)
             Assert.Equal({d1.id, d2.id}, Grupo(f, d1.id))

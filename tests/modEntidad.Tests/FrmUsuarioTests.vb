@@ -32,6 +32,7 @@ Public Class FrmUsuarioTests
                                                  f.btnAceptar.PerformClick()
                                              End Sub)
             frm.btnAddTel.PerformClick()
+            Assert.Equal("4567890", frm.dgvTelefonos.Rows(0).Cells(frm.NumeroDataGridView.Index).FormattedValue)
             Dialogos.AlAbrir(Of FrmMail)(Sub(f)
                                              f.txtMail.Text = "u" & suf & "@example.com"
                                              f.btnAceptar.PerformClick()

@@ -39,6 +39,7 @@ Public Class FuentesTests
             f.BuscarToolStripButton.PerformClick()
             Dim g = f.FuenteDataGridView
             g.CurrentCell = g.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.DataBoundItem IsNot Nothing AndAlso CType(r.DataBoundItem, fuente).id = fila.id).Cells("nombreDataGridView")
+            Assert.Equal(p & " NUEVA", g.CurrentCell.FormattedValue)
             f.ModificarToolStripButton.PerformClick()
             f.NombreTextBox.Text = p & " OTRA"
             f.TipoComboBox.Text = "ENTIDAD"
@@ -62,7 +63,7 @@ Public Class FuentesTests
             dlg.Show()
             dlg.txtNombre.Text = p.ToLower
             dlg.TSBBuscar.PerformClick()
-            Assert.Equal(2, dlg.dgvFuente.RowCount)
+            Assert.Equal({p & " FERIA", p & " RADIO"}, dlg.dgvFuente.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("nombreDataGridView").FormattedValue)).OrderBy(Function(x) x))
             dlg.dgvFuente.SelectAll()
             dlg.btnAceptar.PerformClick()
             Assert.Equal(DialogResult.OK, dlg.DialogResult)

@@ -60,6 +60,7 @@ Public Class ProveedoresTests
                                                 t.btnAceptar.PerformClick()
                                             End Sub)
             f.btnAddTel.PerformClick()
+            Assert.Equal("4567890", f.dgvTelefonos.Rows(0).Cells(f.colNumero.Index).FormattedValue)
             Dialogos.AlAbrir(Of FrmMail)(Sub(m)
                                             m.txtMail.Text = "ventas@" & razon & ".com"
                                             m.btnAceptar.PerformClick()
@@ -104,6 +105,7 @@ Public Class ProveedoresTests
             filtro.Text = p.razon_social
             buscar.PerformClick()
             Assert.Equal(p.id, Assert.Single(Filas(grilla)).id)
+            Assert.Equal(p.razon_social, grilla.Rows(0).Cells("razon_social").FormattedValue)
             filtro.Text = ""
             legajo.Text = p.legajo.ToString
             buscar.PerformClick()
@@ -335,6 +337,7 @@ Public Class ProveedoresTests
             d.txtFiltro.Text = palabra
             d.tsbBuscar.PerformClick()
             Assert.Equal(conciliado.id, Assert.Single(Filas(d.dgvProveedores)).id)
+            Assert.Equal(conciliado.razon_social, d.dgvProveedores.Rows(0).Cells(d.razon_social.Index).FormattedValue)
             Assert.Equal("Encontrados: 1", d.lblEncontrados.Text)
             d.cbxCaractConciliado_pruebav.Text = "AMBOS"
             d.tsbBuscar.PerformClick()
