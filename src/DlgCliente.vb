@@ -36,6 +36,7 @@ Public Class DlgCliente
 
     Private Sub DlgCliente_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ClsEstilo.AplicarEstilo(Me, ClsVariablesSesion.Instancia)
+        txtStrBusqueda.Control.MinimumSize = New Size(200, 0) ' The designer's width, which Mono's toolbar layout drops.
 
         btnBajaCliente.Image = My.Resources.lock
         btnReactivarCliente.Image = My.Resources.lock

@@ -39,6 +39,7 @@ Public Class DlgClienteOld
 
     Private Sub DlgCliente_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         modEstilos.ClsEstilo.AplicarEstilo(Me, modEntities.ClsVariablesSesion.Instancia)
+        txtStrBusqueda.Control.MinimumSize = New Size(200, 0) ' The designer's width, which Mono's toolbar layout drops.
 
         btnBajaCliente.Image = Global.modEntidad.My.Resources.Resources.lock
 

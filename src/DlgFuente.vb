@@ -32,6 +32,7 @@ Public Class DlgFuente
     End Sub
     Private Sub DlgFuente_Load(sender As Object, e As EventArgs) Handles Me.Load
         ClsEstilo.AplicarEstilo(CType(Me, Form), ClsVariablesSesion.Instancia)
+        txtNombre.Control.MinimumSize = New Size(116, 0) ' The designer's width, which Mono's toolbar layout drops.
 
 
         ' Keeps only the designer-defined columns bound to the list items.

@@ -45,6 +45,9 @@ Public Class DlgProducto
 #Region "Form"
     Private Sub DlgProducto_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ClsEstilo.AplicarEstilo(Me, ClsVariablesSesion.Instancia)
+        txtDescripcion.Control.MinimumSize = New Size(200, 0) ' The designer's width, which Mono's toolbar layout drops.
+        txtCodProveedor.Control.MinimumSize = New Size(80, 0)
+        txtCodBar.Control.MinimumSize = New Size(100, 0)
         dgvProductos.AutoGenerateColumns = False
         bgsProducto.DataSource = Cls.lstProducto
         dgvProductos.DataSource = bgsProducto

@@ -25,6 +25,8 @@ Public Class DlgProveedor
 
     Private Sub DlgProveedor_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         modEstilos.ClsEstilo.AplicarEstilo(Me, ClsVariablesSesion.Instancia)
+        txtFiltro.Control.MinimumSize = New Size(200, 0) ' The designer's width, which Mono's toolbar layout drops.
+        txtLegajo.Control.MinimumSize = New Size(100, 0)
 
         EliminarToolStripMenuItem.Image = My.Resources.Resources.lock
 

@@ -28,6 +28,8 @@ Public Class DlgProveedor_Garsania
     End Sub
 
     Private Sub DlgProveedor_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        txtFiltro.Control.MinimumSize = New Size(200, 0) ' The designer's width, which Mono's toolbar layout drops.
+        txtLegajo.Control.MinimumSize = New Size(100, 0)
         Me.ProveedorBinding = New BindingSource()
         Me.ProveedorBinding.DataSource = GetType(proveedor)
         Me.dgvProveedores.DataSource = Me.ProveedorBinding

@@ -14,6 +14,7 @@ Public Class DlgUsuarios
 
     Private Sub DlgUsuarios_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         modEstilos.ClsEstilo.AplicarEstilo(Me, ClsVariablesSesion.Instancia)
+        txtFiltro.Control.MinimumSize = New Size(250, 0) ' The designer's width, which Mono's toolbar layout drops.
         bgsUsuario.DataSource = GetType(usuario)
         dgvUsuarios.DataSource = bgsUsuario
         txtFiltro.Control.Select()

@@ -28,6 +28,7 @@ Public Class FrmFuente
     End Sub
 
     Private Sub FrmFuente_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        NombreToolStripTextBox.Control.MinimumSize = New Size(233, 0) ' The designer's width, which Mono's toolbar layout drops.
         ' This is set before the DataSource is bound so the grid keeps only the columns defined in
         ' the designer.
         FuenteDataGridView.AutoGenerateColumns = False

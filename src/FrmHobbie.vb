@@ -13,6 +13,7 @@ Public Class FrmHobbie
     Private Sub FrmHobbie_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         modEstilos.ClsEstilo.AplicarEstilo(Me, modEntities.ClsVariablesSesion.Instancia)
+        txtbuscar.Control.MinimumSize = New Size(200, 0) ' The designer's width, which Mono's toolbar layout drops.
         Me.Icon = modFunciones.FuncUtiles.Bytes2Icon(modEntities.ClsVariablesSesion.Instancia.Sucursal.pic_icon)
 
         BindHobbie.DataSource = modEntities.ClsEnumerados.Instancia.Hobbies

@@ -13,6 +13,7 @@ Public Class FrmOcupacion
     End Sub
     Private Sub FrmOcupacion_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         modEstilos.ClsEstilo.AplicarEstilo(Me, ClsVariablesSesion.Instancia)
+        txtbuscar.Control.MinimumSize = New Size(200, 0) ' The designer's width, which Mono's toolbar layout drops.
         ' Only the two designer columns show, bound through their DataPropertyName.
         gridOcupacion.AutoGenerateColumns = False
         CerrarTodo(True)

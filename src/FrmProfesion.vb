@@ -16,6 +16,7 @@ Public Class FrmProfesion
     Private Sub FrmProfesion_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         modEstilos.ClsEstilo.AplicarEstilo(Me, ClsVariablesSesion.Instancia)
+        txtbuscar.Control.MinimumSize = New Size(200, 0) ' The designer's width, which Mono's toolbar layout drops.
         Icon = modFunciones.FuncUtiles.Bytes2Icon(ClsVariablesSesion.Instancia.Sucursal.pic_icon)
 
         ' Set again here so it also holds when the session constructor was used.
