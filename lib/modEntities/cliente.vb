@@ -9,7 +9,7 @@ Public Class cliente
     End Sub
 
     Private Const ColumnasCliente As String = "entidad_id,id_web,legajo,fecha_alta,cupo,fecha_actualizacion,domicilio_laboral,fecha_casamiento,baja_cliente,adicionales," &
-        "profesion_id,ocupacion_id,estado_id,exdomicilio,tieneanio,tienetelefono,tienemail,fecha_bloqueo,condicion_iva_id,iibb,sucursal_id,valora"
+        "lista_precio_id,profesion_id,ocupacion_id,estado_id,exdomicilio,tieneanio,tienetelefono,tienemail,fecha_bloqueo,condicion_iva_id,iibb,sucursal_id,valora"
     Private Shared ReadOnly SinFecha As New Date(1900, 1, 1)
 
     Private _EstadoFila_cliente As String

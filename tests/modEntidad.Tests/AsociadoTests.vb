@@ -361,7 +361,7 @@ Public Class AsociadoTests
                     f.txtDomicilio.Text = "Calle 1"
                     dgv.EndEdit()
                     f.btnGuardarCliente.PerformClick()
-                    Assert.Equal(2, CType(f.Tag, cliente).lista_precio_id)
+                    Assert.Equal(2, CInt(Escalar("SELECT lista_precio_id FROM cliente WHERE entidad_id=@p0", CType(f.Tag, cliente).id)))
                 End Using
             End Sub)))
     End Sub

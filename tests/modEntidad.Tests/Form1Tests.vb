@@ -66,31 +66,26 @@ Public Class Form1Tests
     <Fact>
     Public Sub LasCajasDeBusquedaDeLasBarrasTienenSuAncho()
         BaseDatos.Conectar()
-        Dim s = ClsVariablesSesion.Instancia, antes = s.Usuario, anchos As New List(Of Integer)
-        s.Usuario = New usuario ' not a superuser, from whom DlgProveedor_Garsania hides its name box
-        Try
-            For Each frm As Form In {New DlgCliente, New DlgClienteOld, New DlgFuente, New DlgProducto(False), New DlgProveedor, New DlgProveedor_Garsania,
-                                     New DlgUsuarios(s), New FrmFuente, New FrmHobbie(s), New FrmOcupacion(s), New FrmProfesion(s)}
-                Using frm
-                    frm.Show()
-                    Dim controles As New Queue(Of Control)({frm})
-                    While controles.Count > 0
-                        Dim c = controles.Dequeue()
-                        For Each h As Control In c.Controls
-                            controles.Enqueue(h)
-                        Next
-                        If Not TypeOf c Is ToolStrip Then Continue While
-                        Dim items = CType(c, ToolStrip).Items.Cast(Of ToolStripItem).Where(Function(i) i.Visible AndAlso i.Placement = ToolStripItemPlacement.Main).ToList
-                        For Each caja In items.OfType(Of ToolStripTextBox)
-                            anchos.Add(caja.Control.Width)
-                            If caja IsNot items.Last Then Assert.True(items(items.IndexOf(caja) + 1).Bounds.Left >= caja.Control.Bounds.Right, frm.Name & "." & caja.Name)
-                        Next
-                    End While
-                End Using
-            Next
-        Finally
-            s.Usuario = antes
-        End Try
+        Dim s = ClsVariablesSesion.Instancia, anchos As New List(Of Integer)
+        For Each frm As Form In {New DlgCliente, New DlgClienteOld, New DlgFuente, New DlgProducto(False), New DlgProveedor, New DlgProveedor_Garsania,
+                                 New DlgUsuarios(s), New FrmFuente, New FrmHobbie(s), New FrmOcupacion(s), New FrmProfesion(s)}
+            Using frm
+                frm.Show()
+                Dim controles As New Queue(Of Control)({frm})
+                While controles.Count > 0
+                    Dim c = controles.Dequeue()
+                    For Each h As Control In c.Controls
+                        controles.Enqueue(h)
+                    Next
+                    If Not TypeOf c Is ToolStrip Then Continue While
+                    Dim items = CType(c, ToolStrip).Items.Cast(Of ToolStripItem).Where(Function(i) i.Visible AndAlso i.Placement = ToolStripItemPlacement.Main).ToList
+                    For Each caja In items.OfType(Of ToolStripTextBox)
+                        anchos.Add(caja.Control.Width)
+                        If caja IsNot items.Last Then Assert.True(items(items.IndexOf(caja) + 1).Bounds.Left >= caja.Control.Bounds.Right, frm.Name & "." & caja.Name)
+                    Next
+                End While
+            End Using
+        Next
         Assert.Equal({200, 200, 116, 200, 80, 100, 200, 100, 200, 100, 250, 233, 200, 200, 200}, anchos)
     End Sub
 End Class
