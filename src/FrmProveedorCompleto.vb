@@ -268,7 +268,7 @@ Partial Public Class FrmProveedorCompleto
         End If
     End Sub
 
-    Private Sub btnCategorias_Click(sender As Object, e As EventArgs)
+    Private Sub btnCategorias_Click(sender As Object, e As EventArgs) Handles btnCategorias.Click
         Dim frm = modPermisos.ClsPermisos.loadForm(New FrmProveedorAddCategoria(Cls), False)
         frm.MdiParent = Nothing
         frm.ShowDialog()
@@ -278,7 +278,7 @@ Partial Public Class FrmProveedorCompleto
         BSProveedorCategoria.ResetBindings(False)
     End Sub
 
-    Private Sub NuevoToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub NuevoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles NuevoToolStripMenuItem.Click
         Dim frmEntCta = New FrmCuentaEnt()
         If frmEntCta.ShowDialog = Windows.Forms.DialogResult.OK Then
 
@@ -290,7 +290,7 @@ Partial Public Class FrmProveedorCompleto
         End If
     End Sub
 
-    Private Sub ModificarToolStripMenuItem1_Click(sender As Object, e As EventArgs)
+    Private Sub ModificarToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ModificarToolStripMenuItem1.Click
         Dim frmEntCta = New FrmCuentaEnt(CType(BsProvCuenta.Item(BsProvCuenta.Position), entidad_cuenta))
         If frmEntCta.ShowDialog = Windows.Forms.DialogResult.OK Then
             BsProvCuenta.DataSource = Cls.Proveedor.Entidad.lstEntidadCuenta.Where(Function(ec) ec.EstadoFila <> "D").ToList
@@ -299,7 +299,7 @@ Partial Public Class FrmProveedorCompleto
         End If
     End Sub
 
-    Private Sub EliminarToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub EliminarToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EliminarToolStripMenuItem.Click
         Dim cta = CType(BsProvCuenta.Item(BsProvCuenta.Position), entidad_cuenta)
         If MessageBox.Show("¿Está seguro que desea eliminar la cuenta " & cta.descripcion & "?", "Confirmación", MessageBoxButtons.YesNo, MessageBoxIcon.None, MessageBoxDefaultButton.Button2) = DialogResult.Yes Then
             If cta.id = 0 Then

@@ -273,6 +273,47 @@ Public Class ProveedoresTests
     End Sub
 
     <Fact>
+    Public Sub FrmProveedorCompletoAgregaCategoriaYAgregaModificaYEliminaCuentas()
+        Dim p = NuevoProveedor(Unico())
+        For Each d In {"SUELDOS", "GASTOS"}
+            Dim c As New entidad_cuenta With {.entidad_id = p.entidad_id, .descripcion = d, .banco = "BANCO NACION", .cbu = "2850590940090418135201"}
+            c.InsertUpdate(conn, Nothing)
+        Next
+        Using f As New FrmProveedorCompleto(Leer(p.id))
+            f.Show()
+            Dialogos.AlAbrir(Of FrmProveedorAddCategoria)(Sub(c)
+                                                             Nodo(c.trvCategoriaProveedor.Nodes, "PAPELERIA").Checked = True
+                                                             c.btnCerrar.PerformClick()
+                                                         End Sub)
+            f.btnCategorias.PerformClick()
+            Dim cuenta = Sub(nombre As String)
+                             Dialogos.AlAbrir(Of FrmCuentaEnt)(Sub(c)
+                                                                  c.txtNombre.Text = nombre
+                                                                  c.rbtCtaCte.Checked = True
+                                                                  c.txtBanco.Text = "B"
+                                                                  c.txtCuit.Text = "20123456786"
+                                                                  c.txtCbu.Text = "2850590940090418135201"
+                                                                  c.OK_Button.PerformClick()
+                                                              End Sub)
+                         End Sub
+            cuenta("NUEVA")
+            f.NuevoToolStripMenuItem.PerformClick()
+            f.lstCuentaProveedor.SelectedIndex = 0
+            cuenta("HABERES")
+            f.ModificarToolStripMenuItem1.PerformClick()
+            f.lstCuentaProveedor.SelectedIndex = 1
+            Dialogos.Responder(DialogResult.Yes)
+            f.EliminarToolStripMenuItem.PerformClick()
+            Dialogos.Responder(DialogResult.Yes)
+            Dialogos.Responder(DialogResult.OK)
+            f.BtnGuardar.PerformClick()
+            Assert.Equal(DialogResult.OK, f.DialogResult)
+        End Using
+        Assert.Equal(2, Assert.Single(proveedor_proveedor_categoria.FillListByProveedor(p.id, conn)).proveedor_categoria_id)
+        Assert.Equal({"HABERES", "NUEVA"}, entidad_cuenta.FillListByEntidad(p.entidad_id, conn).Select(Function(c) c.descripcion).OrderBy(Function(d) d))
+    End Sub
+
+    <Fact>
     Public Sub FrmProveedorAntYCompletoAbrenUnProveedorConCuentaBancaria()
         Dim p = NuevoProveedor(Unico())
         Dim c As New entidad_cuenta With {.entidad_id = p.entidad_id, .descripcion = "SUELDOS", .banco = "BANCO NACION", .cbu = "2850590940090418135201"}
