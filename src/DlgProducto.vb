@@ -139,7 +139,7 @@ Public Class DlgProducto
 #Region "Controles"
     Private Sub dgvProductos_SelectionChanged(sender As Object, e As EventArgs) Handles dgvProductos.SelectionChanged
         ' Guards ProductoSeleccionado from returning Nothing on an empty grid.
-        If dgvProductos.RowCount > 0 Then
+        If bgsProducto.Count > 0 Then
             Me.lblMagnitud.Text = ProductoSeleccionado.vProductoCantidadMagnitud
         End If
     End Sub

@@ -34,6 +34,12 @@ Public Class ProductosTests
             frm.txtCodProveedor.Text = "P" & suf
             frm.btnBuscar.PerformClick()
             Assert.Equal({"QUESO " & suf}, Descripciones(frm))
+            Using r As New RespondeMensajes(DialogResult.OK)
+                frm.txtCodProveedor.Text = "XX-999"
+                frm.btnBuscar.PerformClick()
+                Assert.Equal({"Atención: No se encontraron resultados para la busqueda"}, r.Mensajes)
+            End Using
+            Assert.Equal(0, frm.dgvProductos.RowCount)
 
             frm.txtCodProveedor.Text = ""
             frm.txtDescripcion.Text = suf
