@@ -48,6 +48,8 @@ Public Class DlgProducto
         txtDescripcion.Control.MinimumSize = New Size(200, 0) ' The designer's width, which Mono's toolbar layout drops.
         txtCodProveedor.Control.MinimumSize = New Size(80, 0)
         txtCodBar.Control.MinimumSize = New Size(100, 0)
+        ' Mono measures the toolbar's labels in its wider menu font, so Buscar would lie under the rubro combo: the combo then starts after it, keeping its right edge.
+        If cbxRubro.Left < btnBuscar.Bounds.Right Then cbxRubro.Bounds = Rectangle.FromLTRB(btnBuscar.Bounds.Right + 3, cbxRubro.Top, cbxRubro.Right, cbxRubro.Bottom)
         dgvProductos.AutoGenerateColumns = False
         bgsProducto.DataSource = Cls.lstProducto
         dgvProductos.DataSource = bgsProducto

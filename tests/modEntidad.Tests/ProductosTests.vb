@@ -19,6 +19,9 @@ Public Class ProductosTests
         NuevoProducto("AGUA " & suf, 5, "", "", 1)
         Using frm As New DlgProducto(False)
             frm.Show()
+            For Each item As ToolStripItem In {frm.txtCodBar, frm.btnBuscar}
+                Assert.False(frm.cbxRubro.Bounds.IntersectsWith(item.Bounds), item.Name & " lies under the rubro combo")
+            Next
             frm.txtDescripcion.Text = suf
             frm.btnBuscar.PerformClick()
             Assert.Equal({"AGUA " & suf, "QUESO " & suf}, Descripciones(frm))
