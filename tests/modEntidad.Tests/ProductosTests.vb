@@ -19,6 +19,9 @@ Public Class ProductosTests
         NuevoProducto("AGUA " & suf, 5, "", "", 1)
         Using frm As New DlgProducto(False)
             frm.Show()
+            For Each item As ToolStripItem In {frm.txtCodBar, frm.btnBuscar}
+                Assert.False(frm.cbxRubro.Bounds.IntersectsWith(item.Bounds), item.Name & " lies under the rubro combo")
+            Next
             frm.txtDescripcion.Text = suf
             frm.btnBuscar.PerformClick()
             Assert.Equal({"AGUA " & suf, "QUESO " & suf}, Descripciones(frm))
@@ -34,6 +37,12 @@ Public Class ProductosTests
             frm.txtCodProveedor.Text = "P" & suf
             frm.btnBuscar.PerformClick()
             Assert.Equal({"QUESO " & suf}, Descripciones(frm))
+            Using r As New RespondeMensajes(DialogResult.OK)
+                frm.txtCodProveedor.Text = "XX-999"
+                frm.btnBuscar.PerformClick()
+                Assert.Equal({"Atención: No se encontraron resultados para la busqueda"}, r.Mensajes)
+            End Using
+            Assert.Equal(0, frm.dgvProductos.RowCount)
 
             frm.txtCodProveedor.Text = ""
             frm.txtDescripcion.Text = suf
