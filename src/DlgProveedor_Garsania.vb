@@ -28,6 +28,7 @@ Public Class DlgProveedor_Garsania
     End Sub
 
     Private Sub DlgProveedor_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ClsEstilo.AjustarColumnas(Me) ' Under Mono, refits the columns that fit their cells when rows come.
         txtFiltro.Control.MinimumSize = New Size(200, 0) ' The designer's width, which Mono's toolbar layout drops.
         txtLegajo.Control.MinimumSize = New Size(100, 0)
         Me.ProveedorBinding = New BindingSource()

@@ -27,6 +27,7 @@ Public Class FrmEntidadRelacion
         dgvPersonasRelacionadas.AutoGenerateColumns = False
     End Sub
     Private Sub FrmEntidadRelacion_Load(sender As Object, e As EventArgs) Handles Me.Load
+        ClsEstilo.AjustarColumnas(Me) ' Under Mono, refits the columns that fit their cells when rows come.
         Me.Text = "Relaciones de " & Cls.Entidad.AyN
         If Cls.Entidad IsNot Nothing Then
             cbxTipoRelacion.DataSource = ClsEnumerados.Instancia.lst_Relacion

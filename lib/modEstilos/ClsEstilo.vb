@@ -1,13 +1,33 @@
 ''' <summary>The look of the program's screens.</summary>
 Public Class ClsEstilo
-    Private Shared ReadOnly ColorAlterno As Color = Color.FromArgb(240, 245, 250)
-
-    ''' <summary>Gives the form and its grids the program's look.</summary>
+    ''' <summary>Gives the form the program's look; each grid keeps the colours its designer gives it.</summary>
     Public Shared Sub AplicarEstilo(frm As Form, sesion As ClsVariablesSesion)
         frm.KeyPreview = True
+        AjustarColumnas(frm)
+    End Sub
+
+    ''' <summary>Mono fits a grid's columns to their cells only when it lays the grid out, not when bound rows come
+    ''' (a new data source, a search, ResetBindings, an added item), so they keep the width they had: under Mono, lays
+    ''' each grid of the form out again after each binding and each change of its bound list.</summary>
+    Public Shared Sub AjustarColumnas(frm As Form)
+        If Type.GetType("Mono.Runtime") Is Nothing Then Return
         For Each grilla In Controles(frm).OfType(Of DataGridView)()
-            grilla.AlternatingRowsDefaultCellStyle.BackColor = ColorAlterno
+            AjustarAlCambiarLista(grilla)
         Next
+    End Sub
+
+    Private Shared Sub AjustarAlCambiarLista(grilla As DataGridView)
+        Dim gestor As CurrencyManager = Nothing
+        Dim ajustar As ComponentModel.ListChangedEventHandler = Sub() grilla.PerformLayout()
+        Dim enganchar = Sub()
+                            If gestor IsNot Nothing Then RemoveHandler gestor.ListChanged, ajustar
+                            gestor = If(grilla.DataSource Is Nothing, Nothing, CType(grilla.BindingContext(grilla.DataSource, grilla.DataMember), CurrencyManager))
+                            ' Added after the grid's own handler, so it runs once the grid holds the new rows.
+                            If gestor IsNot Nothing Then AddHandler gestor.ListChanged, ajustar
+                            grilla.PerformLayout()
+                        End Sub
+        enganchar()
+        AddHandler grilla.DataBindingComplete, Sub() enganchar()
     End Sub
 
     Private Shared Iterator Function Controles(padre As Control) As IEnumerable(Of Control)

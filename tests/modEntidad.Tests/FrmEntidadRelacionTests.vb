@@ -30,6 +30,7 @@ Public Class FrmEntidadRelacionTests
             Assert.Equal("CONYUGE", titular.lst_Relacion.Single.relacion)
             Dim fila = frm.dgvPersonasRelacionadas.Rows(0)
             Assert.Equal({"15/03", "20/05"}, {fila.Cells(frm.aniversario.Index).FormattedValue, fila.Cells(frm.cumpleanios.Index).FormattedValue})
+            FuentesTests.SeLeeEntera(frm.dgvPersonasRelacionadas)
 
             frm.btnQuitarRelacion.PerformClick()
             Assert.Equal(0, frm.dgvPersonasRelacionadas.Rows.Count)

@@ -17,6 +17,20 @@ Public Class FuentesTests
         Return fuente.FillList(ClsVariablesSesion.Instancia.getConn)
     End Function
 
+    ''' <summary>Each row of the grid can be read whole: its text stands out from the row's back colour, and each column
+    ''' that fits its cells is as wide as its text.</summary>
+    Friend Shared Sub SeLeeEntera(g As DataGridView)
+        For Each r As DataGridViewRow In g.Rows
+            For Each c As DataGridViewCell In r.Cells
+                Dim s = c.InheritedStyle
+                Assert.True(Math.Abs(s.ForeColor.GetBrightness - s.BackColor.GetBrightness) > 0.5, $"row {r.Index}: {s.ForeColor} on {s.BackColor}")
+                If c.Visible AndAlso c.OwningColumn.InheritedAutoSizeMode.ToString.Contains("Cells") Then
+                    Assert.True(c.OwningColumn.Width >= TextRenderer.MeasureText(CStr(c.FormattedValue), s.Font).Width, $"{c.OwningColumn.Name} cuts ""{c.FormattedValue}""")
+                End If
+            Next
+        Next
+    End Sub
+
     <Fact>
     Public Sub FrmFuenteAgregaYModificaUnaFuente()
         BaseDatos.Conectar()
@@ -64,6 +78,7 @@ Public Class FuentesTests
             dlg.txtNombre.Text = p.ToLower
             dlg.TSBBuscar.PerformClick()
             Assert.Equal({p & " FERIA", p & " RADIO"}, dlg.dgvFuente.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("nombreDataGridView").FormattedValue)).OrderBy(Function(x) x))
+            SeLeeEntera(dlg.dgvFuente)
             dlg.dgvFuente.SelectAll()
             dlg.btnAceptar.PerformClick()
             Assert.Equal(DialogResult.OK, dlg.DialogResult)

@@ -97,15 +97,16 @@ Public Class ProveedoresTests
 
     <Fact>
     Public Sub DlgProveedorBuscaPorNombreYLegajoYAvisaSiNoHayResultados()
-        Dim p = NuevoProveedor(Unico())
+        Dim p = NuevoProveedor(Unico()), otro = NuevoProveedor(p.razon_social & " Molinos del Plata")
         Using d As New DlgProveedor, r As New RespondeMensajes(DialogResult.OK)
             d.Show()
             Dim filtro = Ctl(Of ToolStripTextBox)(d, "txtFiltro"), legajo = Ctl(Of ToolStripTextBox)(d, "txtLegajo")
             Dim buscar = Ctl(Of ToolStripButton)(d, "tsbBuscar"), grilla = Ctl(Of DataGridView)(d, "dgvProveedores")
             filtro.Text = p.razon_social
             buscar.PerformClick()
-            Assert.Equal(p.id, Assert.Single(Filas(grilla)).id)
+            Assert.Equal({p.id, otro.id}, Filas(grilla).Select(Function(x) x.id))
             Assert.Equal(p.razon_social, grilla.Rows(0).Cells("razon_social").FormattedValue)
+            FuentesTests.SeLeeEntera(grilla)
             filtro.Text = ""
             legajo.Text = p.legajo.ToString
             buscar.PerformClick()
@@ -357,6 +358,7 @@ Public Class ProveedoresTests
             d.tsbBuscar.PerformClick()
             Assert.Equal(conciliado.id, Assert.Single(Filas(d.dgvProveedores)).id)
             Assert.Equal(conciliado.razon_social, d.dgvProveedores.Rows(0).Cells(d.razon_social.Index).FormattedValue)
+            FuentesTests.SeLeeEntera(d.dgvProveedores)
             Assert.Equal("Encontrados: 1", d.lblEncontrados.Text)
             d.cbxCaractConciliado_pruebav.Text = "AMBOS"
             d.tsbBuscar.PerformClick()
