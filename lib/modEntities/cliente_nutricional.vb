@@ -23,6 +23,8 @@ Public Class cliente_nutricional
     Public Shared Function FillByCliente(cli As cliente, conn As MySqlConnection) As cliente_nutricional
         Dim n As New cliente_nutricional With {.cliente_id = cli.id, .Cliente = cli}
         Llenar(n, conn, "SELECT * FROM cliente_nutricional WHERE cliente_id=@p0", cli.id)
+        ' No height, read as 0.00, is handed as 0: the card shows it as "0", which it reads as none.
+        If n.estatura = 0 Then n.estatura = 0
         Return n
     End Function
 

@@ -320,7 +320,7 @@ Public Class AsociadoTests
         Call New fuente With {.nombre = nombre, .tipo = "EVENTO"}.Insert(Conn, Nothing)
         ClsEnumerados.Instancia.lstFuente = Nothing
         Dim cli As Integer
-        ConParametro("TABS_CLIENTE", "FIDELIZACION",
+        ConParametro("TABS_CLIENTE", "FIDELIZACION,NUTRICIONALES",
             Sub()
                 Using f = Ficha()
                     f.tbcAsociado.SelectedTab = f.TabFidelizacion
@@ -335,6 +335,11 @@ Public Class AsociadoTests
                         f.btnGuardarCliente.PerformClick()
                     End Using
                     cli = Id(f)
+                End Using
+                ' Saved with no height, it opens again whole, with no index.
+                Using r As New RespondeMensajes(DialogResult.Yes), f As New FrmAsociado(Leer(cli))
+                    f.Show()
+                    Assert.Equal((1, ""), (f.dgvMotivaciones.Rows.Count, f.txtImc.Text))
                 End Using
             End Sub)
         Assert.Equal(nombre, Leer(cli).lst_Motivacion.Single.NombreFuente)

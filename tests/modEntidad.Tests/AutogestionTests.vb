@@ -124,11 +124,24 @@ Public Class AutogestionTests
                     Usuarios.ResponderEnOrden(DialogResult.Yes, DialogResult.OK)
                     guardar.PerformClick()
                     Assert.False(guardar.Enabled)
+                    ' A dialog over the card (a phone added) leaves Guardar off.
+                    Dialogos.AlAbrir(Of FrmTelefono)(Sub(t)
+                                                          t.txtNumero.Text = "4551234"
+                                                          t.btnAceptar.PerformClick()
+                                                      End Sub)
+                    f.AgregarToolStripMenuItem.PerformClick()
+                    Assert.False(guardar.Enabled)
                     Usuarios.ResponderEnOrden(DialogResult.Yes, DialogResult.OK)
                     CType(f.Controls.Find("btnResetPass", True).Single, Button).PerformClick()
+                    Assert.False(guardar.Enabled)
+                    Assert.True(receptor.Llegaron(2))
+                    Assert.Equal(antes, Usuarios.Sql(persona, cli.id))
+                    Using r As New RespondeMensajes(DialogResult.Yes)
+                        f.btnGuardarCliente.PerformClick()
+                        Assert.DoesNotContain(r.Mensajes, Function(m) m.Contains("primero guarde"))
+                    End Using
+                    Assert.Equal(DialogResult.OK, f.DialogResult)
                 End Using
-                Assert.True(receptor.Llegaron(2))
-                Assert.Equal(antes, Usuarios.Sql(persona, cli.id))
                 ' Reopened, the client has its web login and the card saves.
                 Using f = Ficha(cli.id), r As New RespondeMensajes(DialogResult.Yes)
                     f.btnGuardarCliente.PerformClick()
