@@ -228,7 +228,27 @@ Public Class ProveedoresTests
         Assert.DoesNotContain(hija.id, ids)
     End Sub
 
-    Private Sub GuardarAnt(f As FrmProveedorAnt)
+    ''' <summary>Fills the next FrmCuentaEnt with a current account named nombre and accepts it.</summary>
+    Private Shared Sub LlenarCuenta(nombre As String)
+        Dialogos.AlAbrir(Of FrmCuentaEnt)(Sub(c)
+                                             c.txtNombre.Text = nombre
+                                             c.rbtCtaCte.Checked = True
+                                             c.txtBanco.Text = "B"
+                                             c.txtCuit.Text = "20123456786"
+                                             c.txtCbu.Text = "2850590940090418135201"
+                                             c.OK_Button.PerformClick()
+                                         End Sub)
+    End Sub
+
+    ''' <summary>Ticks PAPELERIA in the next FrmProveedorAddCategoria and closes it.</summary>
+    Private Shared Sub TildarPapeleria()
+        Dialogos.AlAbrir(Of FrmProveedorAddCategoria)(Sub(c)
+                                                         Nodo(c.trvCategoriaProveedor.Nodes, "PAPELERIA").Checked = True
+                                                         c.btnCerrar.PerformClick()
+                                                     End Sub)
+    End Sub
+
+    Private Sub Guardar(f As FrmEntidad)
         Dialogos.Responder(DialogResult.Yes)
         Dialogos.Responder(DialogResult.OK)
         f.BtnGuardar.PerformClick()
@@ -241,16 +261,9 @@ Public Class ProveedoresTests
         Using f As New FrmProveedorAnt(p)
             f.Show()
             f.txtFNombre.Text = "ACME NORTE"
-            Dialogos.AlAbrir(Of FrmCuentaEnt)(Sub(c)
-                                                 c.txtNombre.Text = "C"
-                                                 c.rbtCtaCte.Checked = True
-                                                 c.txtBanco.Text = "B"
-                                                 c.txtCuit.Text = "20123456786"
-                                                 c.txtCbu.Text = "2850590940090418135201"
-                                                 c.OK_Button.PerformClick()
-                                             End Sub)
+            LlenarCuenta("C")
             f.NuevoToolStripMenuItem.PerformClick()
-            GuardarAnt(f)
+            Guardar(f)
         End Using
         Assert.Equal("Acme Norte", Leer(p.id).fnombre)
         Dim cuenta = Assert.Single(entidad_cuenta.FillListByEntidad(p.entidad_id, conn))
@@ -264,10 +277,7 @@ Public Class ProveedoresTests
             f.Show()
             f.txtFNombre.Text = "acme sur"
             f.txtCupo.Text = "1500"
-            Dialogos.Responder(DialogResult.Yes)
-            Dialogos.Responder(DialogResult.OK)
-            f.BtnGuardar.PerformClick()
-            Assert.Equal(DialogResult.OK, f.DialogResult)
+            Guardar(f)
         End Using
         Dim leido = Leer(p.id)
         Assert.Equal(("Acme Sur", 1500D), (leido.fnombre, leido.cupo))
@@ -282,33 +292,17 @@ Public Class ProveedoresTests
         Next
         Using f As New FrmProveedorCompleto(Leer(p.id))
             f.Show()
-            Dialogos.AlAbrir(Of FrmProveedorAddCategoria)(Sub(c)
-                                                             Nodo(c.trvCategoriaProveedor.Nodes, "PAPELERIA").Checked = True
-                                                             c.btnCerrar.PerformClick()
-                                                         End Sub)
+            TildarPapeleria()
             f.btnCategorias.PerformClick()
-            Dim cuenta = Sub(nombre As String)
-                             Dialogos.AlAbrir(Of FrmCuentaEnt)(Sub(c)
-                                                                  c.txtNombre.Text = nombre
-                                                                  c.rbtCtaCte.Checked = True
-                                                                  c.txtBanco.Text = "B"
-                                                                  c.txtCuit.Text = "20123456786"
-                                                                  c.txtCbu.Text = "2850590940090418135201"
-                                                                  c.OK_Button.PerformClick()
-                                                              End Sub)
-                         End Sub
-            cuenta("NUEVA")
+            LlenarCuenta("NUEVA")
             f.NuevoToolStripMenuItem.PerformClick()
             f.lstCuentaProveedor.SelectedIndex = 0
-            cuenta("HABERES")
+            LlenarCuenta("HABERES")
             f.ModificarToolStripMenuItem1.PerformClick()
             f.lstCuentaProveedor.SelectedIndex = 1
             Dialogos.Responder(DialogResult.Yes)
             f.EliminarToolStripMenuItem.PerformClick()
-            Dialogos.Responder(DialogResult.Yes)
-            Dialogos.Responder(DialogResult.OK)
-            f.BtnGuardar.PerformClick()
-            Assert.Equal(DialogResult.OK, f.DialogResult)
+            Guardar(f)
         End Using
         Assert.Equal(2, Assert.Single(proveedor_proveedor_categoria.FillListByProveedor(p.id, conn)).proveedor_categoria_id)
         Assert.Equal({"HABERES", "NUEVA"}, entidad_cuenta.FillListByEntidad(p.entidad_id, conn).Select(Function(c) c.descripcion).OrderBy(Function(d) d))
@@ -333,13 +327,10 @@ Public Class ProveedoresTests
         Dim p = NuevoProveedor(Unico())
         Using f As New FrmProveedorAnt(p)
             f.Show()
-            Dialogos.AlAbrir(Of FrmProveedorAddCategoria)(Sub(c)
-                                                             Nodo(c.trvCategoriaProveedor.Nodes, "PAPELERIA").Checked = True
-                                                             c.btnCerrar.PerformClick()
-                                                         End Sub)
+            TildarPapeleria()
             f.btnCategorias.PerformClick()
             Assert.Equal({"INSUMOS / PAPELERIA"}, f.ltbCategorias.Items.Cast(Of proveedor_proveedor_categoria).Select(Function(c) c.CategoriaArbol))
-            GuardarAnt(f)
+            Guardar(f)
         End Using
         Assert.Equal(2, Assert.Single(proveedor_proveedor_categoria.FillListByProveedor(p.id, conn)).proveedor_categoria_id)
     End Sub
@@ -361,7 +352,7 @@ Public Class ProveedoresTests
             f.btnCategorias.PerformClick()
             Assert.True(tildada)
             Assert.Empty(f.ltbCategorias.Items)
-            GuardarAnt(f)
+            Guardar(f)
         End Using
         Assert.Empty(proveedor_proveedor_categoria.FillListByProveedor(p.id, conn))
     End Sub
