@@ -236,8 +236,7 @@ Public Class CampaniaEditorTests
 
             AlAbrir(Of FrmAsociado)(Sub(a)
                                         a.txtApellido.Text = "Cambiado" & suf
-                                        Dialogos.Responder(DialogResult.Yes)
-                                        Dialogos.Responder(DialogResult.OK)
+                                        ResponderEnOrden(DialogResult.Yes, DialogResult.OK)
                                         a.btnGuardarCliente.PerformClick()
                                     End Sub)
             f.btnCliModificar.PerformClick()

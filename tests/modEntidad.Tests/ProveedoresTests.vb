@@ -249,8 +249,7 @@ Public Class ProveedoresTests
     End Sub
 
     Private Sub Guardar(f As FrmEntidad)
-        Dialogos.Responder(DialogResult.Yes)
-        Dialogos.Responder(DialogResult.OK)
+        ResponderEnOrden(DialogResult.Yes, DialogResult.OK)
         f.BtnGuardar.PerformClick()
         Assert.Equal(DialogResult.OK, f.DialogResult)
     End Sub
