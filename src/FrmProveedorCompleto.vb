@@ -303,7 +303,7 @@ Partial Public Class FrmProveedorCompleto
         Dim cta = CType(BsProvCuenta.Item(BsProvCuenta.Position), entidad_cuenta)
         If MessageBox.Show("¿Está seguro que desea eliminar la cuenta " & cta.descripcion & "?", "Confirmación", MessageBoxButtons.YesNo, MessageBoxIcon.None, MessageBoxDefaultButton.Button2) = DialogResult.Yes Then
             If cta.id = 0 Then
-                Cls.EntidadCuenta.lstPagoProvCuenta.Remove(CType(BsProvCuenta.Item(BsProvCuenta.Position), pago_prov_cuenta))
+                Cls.Proveedor.Entidad.lstEntidadCuenta.Remove(cta)
             Else
                 ' Saved accounts are flagged "D" and kept in the list; the rebind below hides
                 ' them.

@@ -293,8 +293,14 @@ Public Class ProveedoresTests
             f.Show()
             TildarPapeleria()
             f.btnCategorias.PerformClick()
-            LlenarCuenta("NUEVA")
-            f.NuevoToolStripMenuItem.PerformClick()
+            For Each nombre In {"NUEVA", "BORRAR"}
+                LlenarCuenta(nombre)
+                f.NuevoToolStripMenuItem.PerformClick()
+            Next
+            f.lstCuentaProveedor.SelectedIndex = 3
+            Dialogos.Responder(DialogResult.Yes)
+            f.EliminarToolStripMenuItem.PerformClick()
+            Assert.Equal({"SUELDOS", "GASTOS", "NUEVA"}, f.lstCuentaProveedor.Items.Cast(Of entidad_cuenta).Select(Function(c) c.descripcion))
             f.lstCuentaProveedor.SelectedIndex = 0
             LlenarCuenta("HABERES")
             f.ModificarToolStripMenuItem1.PerformClick()
