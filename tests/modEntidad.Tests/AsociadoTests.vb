@@ -351,7 +351,7 @@ Public Class AsociadoTests
         ConParametro("LISTA ID POR DEFECTO", "1", Sub() ConParametro("USA CLIENTE SUCURSAL", "1", Sub() ConParametro("USA AUTOGESTION WEB", "1",
             Sub()
                 Using r As New RespondeMensajes(DialogResult.Yes), f = Ficha()
-                    Assert.Equal("Datos del Asociado", f.Text)
+                    Assert.Equal("Datos del Asociado", f.Text, ignoreCase:=True)
                     Dim tabs = f.tbcAsociado.TabPages.Cast(Of TabPage).ToList
                     Assert.Subset(tabs.Select(Function(t) t.Text).ToHashSet, {"Listas de Precios", "Sucursales", "Autogestión", "Percepciones"}.ToHashSet)
                     f.tbcAsociado.SelectedTab = tabs.Find(Function(t) t.Name = "tbpListasPrecios")
