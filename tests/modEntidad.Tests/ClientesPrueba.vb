@@ -96,8 +96,7 @@ Public MustInherit Class ClientesPrueba
 
     ''' <summary>Saves the client card as its Guardar button does, answering Yes to its question and OK to its notice.</summary>
     Protected Shared Sub Guardar(f As FrmAsociado)
-        Dialogos.Responder(DialogResult.Yes)
-        Dialogos.Responder(DialogResult.OK)
+        ResponderEnOrden(DialogResult.Yes, DialogResult.OK)
         f.btnGuardarCliente.PerformClick()
     End Sub
 End Class

@@ -119,8 +119,7 @@ Public Class ListasTests
             Assert.DoesNotContain(lista, Function(x) x.nombre = nombre)
 
             f.dgvHobbie.Rows(0).Selected = True
-            Dialogos.Responder(DialogResult.Yes)
-            Dialogos.Responder(DialogResult.OK)
+            ResponderEnOrden(DialogResult.Yes, DialogResult.OK)
             f.btnEliminar.PerformClick()
             f.txtbuscar.Text = ""
             f.btnBuscar.PerformClick()

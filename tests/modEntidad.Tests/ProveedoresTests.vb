@@ -373,8 +373,7 @@ Public Class ProveedoresTests
             f.btnAgregar.PerformClick()
             f.dgvMonedas.CurrentCell = f.dgvMonedas.Rows.Cast(Of DataGridViewRow).First(Function(r) CType(r.DataBoundItem, proveedor_moneda).moneda_id = 1).Cells(0)
             f.btnQuitar.PerformClick()
-            Dialogos.Responder(DialogResult.Yes)
-            Dialogos.Responder(DialogResult.OK)
+            ResponderEnOrden(DialogResult.Yes, DialogResult.OK)
             f.btnConfirmar.PerformClick()
             Assert.Equal(DialogResult.OK, f.DialogResult)
         End Using
