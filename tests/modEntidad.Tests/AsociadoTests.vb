@@ -348,10 +348,10 @@ Public Class AsociadoTests
     ''' <summary>With a default price list (and branches and self-service on), every tab loads; ticking a list unticks the rest and the saved client takes it.</summary>
     <Fact>
     Public Sub ConListaPorDefectoCargaLasPestaniasYGuardaLaListaTildada()
-        ConParametro("LISTA ID POR DEFECTO", "1", Sub() ConParametro("USA CLIENTE SUCURSAL", "1", Sub() ConParametro("USA AUTOGESTION WEB", "1",
+        ConParametro("LISTA ID POR DEFECTO", "1", Sub() ConParametro("USA CLIENTE SUCURSAL", "1", Sub() ConParametro("USA AUTOGESTION WEB", "1", Sub() ConParametro("NOMBRE_CARACTER", "Asociado",
             Sub()
                 Using r As New RespondeMensajes(DialogResult.Yes), f = Ficha()
-                    Assert.Equal("Datos del Asociado", f.Text, ignoreCase:=True)
+                    Assert.Equal("Datos del Asociado", f.Text)
                     Dim tabs = f.tbcAsociado.TabPages.Cast(Of TabPage).ToList
                     Assert.Subset(tabs.Select(Function(t) t.Text).ToHashSet, {"Listas de Precios", "Sucursales", "Autogestión", "Percepciones"}.ToHashSet)
                     f.tbcAsociado.SelectedTab = tabs.Find(Function(t) t.Name = "tbpListasPrecios")
@@ -368,7 +368,7 @@ Public Class AsociadoTests
                     f.btnGuardarCliente.PerformClick()
                     Assert.Equal(2, CInt(Escalar("SELECT lista_precio_id FROM cliente WHERE entidad_id=@p0", CType(f.Tag, cliente).id)))
                 End Using
-            End Sub)))
+            End Sub))))
     End Sub
 
     <Fact>
