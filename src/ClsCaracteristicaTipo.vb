@@ -87,6 +87,6 @@ Public Class ClsCaracteristicaTipo
             Return lstCaracteristicaTipo.Exists(Function(x) x.Trim Like tipo.Trim)
         End If
 
-        Return lstCaracteristicaTipo.Exists(Function(x) x.Trim.ToUpper Like String.Format("{0}.{1}", PrefijoTipo, tipo.Trim.ToUpper))
+        Return lstCaracteristicaTipo.Exists(Function(x) x.Trim.ToUpper Like String.Format("{0}.{1}", PrefijoTipo.Trim.ToUpper, tipo.Trim.ToUpper))
     End Function
 End Class
