@@ -85,9 +85,9 @@ Public Class ClsExportarAsociados
             .Title = "Archivo de Asociados"
             .Filter = "Archivos soportados|*.csv;*.csv;"
             ' The name carries the year and the previous month, padded to two digits. Running in
-            ' month 5 of year Y gives asociados-Y04.csv, and in month 1 the month part is 00 with
-            ' the same year.
-            Dim strFile As String = "asociados-" & Now.Year() & FuncUtiles.CerosAIzq(CStr(Now.Month() - 1), 2, "0", True) & ".csv"
+            ' month 5 of year Y gives asociados-Y04.csv, and in month 1 it gives December of the
+            ' previous year.
+            Dim strFile As String = "asociados-" & Now.AddMonths(-1).Year() & FuncUtiles.CerosAIzq(CStr(Now.AddMonths(-1).Month()), 2, "0", True) & ".csv"
             .FileName = strFile
 
             If .ShowDialog() = Windows.Forms.DialogResult.OK Then
@@ -403,7 +403,7 @@ Public Class ClsExportarAsociados
 
                 .Title = "Archivo de Asociados"
                 .Filter = "Archivos soportados|*.txt;*.txt;"
-                Dim strFile As String = "baja_asociados-" & Now.Year() & FuncUtiles.CerosAIzq(CStr(Now.Month() - 1), 2, "0", True) & ".txt"
+                Dim strFile As String = "baja_asociados-" & Now.AddMonths(-1).Year() & FuncUtiles.CerosAIzq(CStr(Now.AddMonths(-1).Month()), 2, "0", True) & ".txt"
                 .FileName = strFile
 
                 If .ShowDialog() = Windows.Forms.DialogResult.OK Then
