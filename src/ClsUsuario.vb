@@ -100,6 +100,7 @@ Public Class ClsUsuario
                 End If
             End If
         End With
+        Return True
     End Function
 
     Public Sub PersistirTelefonosUsuario()
@@ -449,6 +450,7 @@ Public Class ClsUsuario
                     End If
                     cargarEntidadEnUsuario(f.Tag)
                 End If
+                f.Dispose()
             End If
             Usuario.EstadoFila = "U"
         Else
@@ -624,11 +626,11 @@ Public Class ClsUsuario
             End If
             .tipo_documento = Frm.CbxTipoDoc.Text
             .localidad_id = Frm.CbxLocalidad.SelectedValue
-            .fecha_nacimiento = Frm.dtpFechaNac.Value
             .observacion = Frm.txtObservaciones.Text
 
-            If Frm.PbFoto.Image.PhysicalDimension.GetHashCode <> My.Resources.kuser1.PhysicalDimension.GetHashCode Then
-                .foto = FuncUtiles.Image2Bytes(Frm.PbFoto.Image)
+            Dim fotoBytes As Byte() = FuncUtiles.Image2Bytes(Frm.PbFoto.Image)
+            If Not fotoBytes.SequenceEqual(FuncUtiles.Image2Bytes(My.Resources.kuser1)) Then
+                .foto = fotoBytes
             End If
 
             .baja = Frm.chkBaja.Checked
