@@ -11,6 +11,7 @@ Public Class DlgCliente
     Protected ClienteBinding As New BindingSource
 
     Private lstFiltrosBusqueda As New List(Of cliente.filtro_busqueda_json)
+    Private ocultarMenuCliente As Boolean = False
 
     Public Sub New()
         InitializeComponent()
@@ -27,6 +28,7 @@ Public Class DlgCliente
         ClienteBinding.DataSource = Cls.lstCliente
         dgvClientes.DataSource = ClienteBinding
         cmsCliente.Visible = False
+        ocultarMenuCliente = True
     End Sub
 
     Private Sub Init()
@@ -247,6 +249,10 @@ Public Class DlgCliente
     End Sub
 
     Private Sub cmsCliente_Opening(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles cmsCliente.Opening
+        If ocultarMenuCliente Then
+            e.Cancel = True
+            Exit Sub
+        End If
         For Each s As ToolStripItem In cmsCliente.Items
             s.Visible = True
             s.Enabled = (dgvClientes.CurrentRow IsNot Nothing)
