@@ -55,6 +55,7 @@ Public Class DlgClienteUsuario
         parte2 = ComputeSHA1(concatenado2)
         _fast = parte1
         _password = parte2
+        Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Tag = (Me.DialogResult = Windows.Forms.DialogResult.OK)
 
         Me.Close()
