@@ -177,7 +177,7 @@ Public Class DlgComprobante
 
 
     Private Sub btnConfirmar_Click(sender As Object, e As EventArgs) Handles btnConfirmar.Click
-		If dgv.SelectedRows.Count > 0 Then
+		If seleccionEnDiferido OrElse dgv.SelectedRows.Count > 0 Then
 
 			If seleccionEnDiferido Then
 				Dim lstSeleccionados As New List(Of ComprobanteAux)
