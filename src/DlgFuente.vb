@@ -50,8 +50,9 @@ Public Class DlgFuente
         Dim frm = ClsPermisos.loadForm(New FrmFuente, True)
         frm.MdiParent = Nothing
         If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
-            FuentesBindingSource.ResetBindings(False)
+            TSBBuscar_Click(Nothing, Nothing)
         End If
+        frm.Dispose()
 
     End Sub
 
