@@ -110,7 +110,7 @@ Public Class DlgProducto
         Else
             MessageBox.Show("No se encontraron resultados para la busqueda", "Atención", MessageBoxButtons.OK, MessageBoxIcon.Information)
             txtDescripcion.SelectAll()
-            txtCodProveedor.SelectAll()
+            txtCodBar.SelectAll()
             txtCodProveedor.SelectAll()
         End If
     End Sub
@@ -151,7 +151,7 @@ Public Class DlgProducto
         If txtCantidad.TextLength > 0 Then
             ' Rounds to 4 decimals, e.g. 1.23456 becomes 1.2346. Empty text becomes 0, which
             ' Validating then rejects.
-            txtCantidad.Text = Math.Round(Convert.ToDecimal(txtCantidad.Text), 4)
+            If IsNumeric(txtCantidad.Text) Then txtCantidad.Text = Math.Round(Convert.ToDecimal(txtCantidad.Text), 4)
         Else
             txtCantidad.Text = 0
         End If
