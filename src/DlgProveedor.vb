@@ -122,6 +122,7 @@ Public Class DlgProveedor
 
             tsbBuscar_Click(Nothing, Nothing)
         End If
+        frmProveedor.Dispose()
     End Sub
 
     Private Sub ModificarToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ModificarToolStripMenuItem.Click
@@ -132,6 +133,7 @@ Public Class DlgProveedor
             If frmProv.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 tsbBuscar_Click(Nothing, Nothing)
             End If
+            frmProv.Dispose()
         End If
     End Sub
 
