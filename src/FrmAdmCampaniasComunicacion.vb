@@ -18,6 +18,8 @@ Public Class FrmAdmCampaniasComunicacion
     Protected soloPlantillas As Boolean = False
 
     Protected plantillasActivas As Boolean? = Nothing
+    Private fuenteNormal As Font
+    Private fuenteNegrita As Font
     Private Sub FrmCampaniasComunicaciones_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         AdecuarEstilos()
         ' Must run before CargarControles, which uses this title for the date defaults.
@@ -27,6 +29,11 @@ Public Class FrmAdmCampaniasComunicacion
         ' cambioFiltro starts True, so the search button shows the stale warning until the first
         ' search.
         btnBuscar_Validating(btnBuscar, Nothing)
+    End Sub
+
+    Private Sub FrmAdmCampaniasComunicacion_Disposed(sender As Object, e As EventArgs) Handles MyBase.Disposed
+        If fuenteNormal IsNot Nothing Then fuenteNormal.Dispose()
+        If fuenteNegrita IsNot Nothing Then fuenteNegrita.Dispose()
     End Sub
 
     Private Sub AdecuarEstilos()
@@ -82,7 +89,7 @@ Public Class FrmAdmCampaniasComunicacion
             cbxAjustaAncho(cbxCategoria)
         End With
 
-        If cbxSucursal.Visible Then
+        If soloPlantillas Then
             ''Sucursales
             With cbxSucursal
                 .ValueMember = "id"
@@ -100,7 +107,7 @@ Public Class FrmAdmCampaniasComunicacion
         End If
 
 
-        If cbxEnvio.Visible Then
+        If Not soloPlantillas Then
             ''Envio
             With cbxEnvio
                 Dim lstEnvios As New List(Of String)
@@ -304,18 +311,20 @@ Public Class FrmAdmCampaniasComunicacion
                 drv.Cells(colImgCompleta.Name).Value = UnirImagenes(imagenes, 1)
             End If
 
-            Dim fuente = New Font(dgvCampanias.Font, FontStyle.Regular)
+            If fuenteNormal Is Nothing Then fuenteNormal = New Font(dgvCampanias.Font, FontStyle.Regular)
+            If fuenteNegrita Is Nothing Then fuenteNegrita = New Font(dgvCampanias.Font, FontStyle.Bold)
+            Dim fuente = fuenteNormal
             ' Template categories ignore dates: bold only once confirmed.
             If x.Salutacion_categoria.vEsPlantillaAdic Then
                 If x.vConfirmado Then
-                    fuente = New Font(dgvCampanias.Font, FontStyle.Bold)
+                    fuente = fuenteNegrita
                 End If
             Else
                 ' Bold when the campaign's range overlaps the picker range, read at paint time
                 ' rather than at the last search. Example: search 1/3–31/3, campaign 15/3–10/4
                 ' overlaps and is bold; campaign 1/4–30/4 stays regular.
                 If x.fecha_desde.Date <= dtpHasta.Value And x.fecha_hasta >= dtpDesde.Value Then
-                    fuente = New Font(dgvCampanias.Font, FontStyle.Bold)
+                    fuente = fuenteNegrita
                 End If
             End If
 
