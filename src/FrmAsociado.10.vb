@@ -259,7 +259,7 @@ Partial Public Class FrmAsociado
         ' Formatting is applied only to non-blank text and only when the configuration uses
         ' customer file numbers.
         If Not String.IsNullOrWhiteSpace(txtPrefijoLegajo.Text) AndAlso cfg_Configuracion.Param_USA_LEGAJO_CLIENTE Then
-            txtPrefijoLegajo.Text = FuncUtiles.CerosAIzq(txtPrefijoLegajo.Text, longitudNumericoLegajo, "0", True)
+            txtPrefijoLegajo.Text = FuncUtiles.CerosAIzq(txtPrefijoLegajo.Text, longitudPrefijo, "0", True)
         End If
     End Sub
 
