@@ -84,6 +84,7 @@ Partial Public Class FrmAsociado
         ' is assigned here.
         Me.New(Cli)
         Me.soloLectura = soloLectura
+        CambioNombreForm()
     End Sub
     Public Sub New(ByRef Cli As cliente)
 
