@@ -133,12 +133,12 @@ Partial Public Class FrmAsociado
             formConfig = ClsEnumerados.Instancia.lstFormularioConfiguracion.Find(Function(x) x.nombre_form.ToUpper = "FrmAsociado".ToUpper)
             ' CInt turns the stored text into a number and then a Boolean: "0" gives False, any
             ' other number True, and non-numeric text throws.
-            If Not String.IsNullOrEmpty(formConfig.getAdicional("validacion_EstadoCivil")) Then validacionHabilitada = CInt(formConfig.getAdicional("validacion_EstadoCivil"))
+            If Not String.IsNullOrEmpty(formConfig.getAdicional("validacion_Sexo")) Then validacionHabilitada = CInt(formConfig.getAdicional("validacion_Sexo"))
         End If
 
         'SEXO
         Dim LstSexo As New List(Of String)
-        ' The flag read from "validacion_EstadoCivil" decides whether "Sin Especificar" leads the
+        ' The flag read from "validacion_Sexo" decides whether "Sin Especificar" leads the
         ' sex list.
         If formConfig IsNot Nothing AndAlso validacionHabilitada Then LstSexo.Add("Sin Especificar")
 
@@ -150,10 +150,11 @@ Partial Public Class FrmAsociado
 
         Dim listEstadoCivil As New List(Of String)
         'Si esta configurado el valor del formulario para q obligue a ingresar el estado Civil, traer el listado de Estado Civil con "Sin especificar"
-        If formConfig IsNot Nothing AndAlso Not String.IsNullOrEmpty(formConfig.getAdicional("validacion_Sexo")) Then validacionHabilitada = CInt(formConfig.getAdicional("validacion_Sexo"))
+        validacionHabilitada = False
+        If formConfig IsNot Nothing AndAlso Not String.IsNullOrEmpty(formConfig.getAdicional("validacion_EstadoCivil")) Then validacionHabilitada = CInt(formConfig.getAdicional("validacion_EstadoCivil"))
 
-        ' validacionHabilitada may still hold the value read from "validacion_EstadoCivil" when
-        ' "validacion_Sexo" is empty, so that earlier key can also add "Sin Especificar" here.
+        ' validacionHabilitada is reset before reading "validacion_EstadoCivil", so only that key
+        ' can add "Sin Especificar" here.
         If (validacionHabilitada) Then listEstadoCivil.Add("Sin Especificar")
         listEstadoCivil.AddRange(ClsEnumerados.Instancia.lst_Estado_Civil)
         cbxEstadoCivil.DataSource = listEstadoCivil
