@@ -40,7 +40,7 @@ Partial Public Class FrmAsociado
             If lstFLP.Count > 0 Then
                 Dim flp As FlowLayoutPanel = lstFLP.First
                 For Each c In (From d As Object In flp.Controls Where d.GetType Is GetType(SplitContainer)).ToList
-                    For Each e In c.Panel2.Controls
+                    For Each e In CType(c.Panel2.Controls, Control.ControlCollection).Cast(Of Control)().ToList()
                         flpDietas.Controls.Add(e)
                     Next
                 Next
@@ -128,7 +128,7 @@ Partial Public Class FrmAsociado
         tbcAsociado.TabPages.Add(tbpImg)
         frmImg = New modImagenes.FrmImagenesEntidad(Cls.Cliente, True, True, "DOCUMENTO CLIENTE", False, False)
         frmImg.FrmImagenesLoad()
-        For Each c As Object In frmImg.Controls
+        For Each c As Object In frmImg.Controls.Cast(Of Control)().ToList()
             tbpImg.Controls.Add(c)
         Next
 
@@ -165,7 +165,7 @@ Partial Public Class FrmAsociado
         If modEntities.cfg_Configuracion.Param_USA_LEGAJO_CLIENTE Then
             If usaPrefijo Then
                 If txtPrefijoLegajo.Text.Trim.Length = 0 Then
-                    ToolTip1.SetToolTip(Me.txtLegajo, "El campo es prefijo es obligatorio")
+                    ToolTip1.SetToolTip(Me.txtPrefijoLegajo, "El campo es prefijo es obligatorio")
                     Return False
                 End If
             End If
