@@ -277,7 +277,7 @@ Partial Public Class FrmAsociado
 		' or document has more than two characters after trimming.
 		If CType(Cls.Cliente, entidad).EstadoFila = "N" Then
 			If txtApellido.Text.Trim.Count > 2 Or txtNombre.Text.Trim.Count > 2 Or txtDocumento.Text.Trim.Count > 2 Then
-				Cls.BuscarEntidades(IIf(txtApellido.Text.Length > 0, txtApellido.Text.Trim, ""), IIf(txtNombre.Text.Length > 0, txtNombre.Text.Trim, ""), If(txtDocumento.Text.Length > 0, CType(txtDocumento.Text.Trim, UInteger), 0UI))
+				Cls.BuscarEntidades(IIf(txtApellido.Text.Length > 0, txtApellido.Text.Trim, ""), IIf(txtNombre.Text.Length > 0, txtNombre.Text.Trim, ""), If(txtDocumento.Text.Length > 0 AndAlso IsNumeric(txtDocumento.Text), CType(txtDocumento.Text.Trim, UInteger), 0UI))
 				' A positive id means the search matched an existing client, whose data then
 				' replaces what is on the form.
 				If Cls.Cliente.entidad_id > 0 Then CargarCliente()
@@ -447,7 +447,7 @@ Partial Public Class FrmAsociado
         ' the current fee editor.
         If EstaAutorizadoPara(ClsVariablesSesion.Instancia.Usuario, "MODIFICAR IMPORTE CUOTA", True, "", "Autorizar la modificación del importe de cuota.") Then
             Dim cuota As Decimal = Cls.Cliente.vImporteCuota
-            Dim frm As modFunciones.FrmIngresar = New modFunciones.FrmIngresar("Indique el importe de cuota para el socio actual.", "Cuota", cuota, "D"c, 0, True, True)
+            Using frm As modFunciones.FrmIngresar = New modFunciones.FrmIngresar("Indique el importe de cuota para el socio actual.", "Cuota", cuota, "D"c, 0, True, True)
             ClsEstilo.AplicarEstilo(frm, ClsVariablesSesion.Instancia)
             With frm
 
@@ -458,6 +458,7 @@ Partial Public Class FrmAsociado
                     MostrarCuota()
                 End If
             End With
+            End Using
         End If
 
     End Sub
