@@ -54,6 +54,7 @@ Partial Public Class FrmAsociado
             If Not String.IsNullOrWhiteSpace(legajo) Then
                 If legajo.Length < longitudPrefijo Then
                     prefijo = CerosAIzq(legajo, longitudPrefijo)
+                    legajo = prefijo
                 Else
                     If usaPrefijoNumerico Then
                         prefijo = legajo.Substring(0, longitudPrefijo)
@@ -586,8 +587,8 @@ Partial Public Class FrmAsociado
     Private Sub lklNacimCumpl_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles lklCumpleaños.LinkClicked, lklNacimiento.LinkClicked
 
 
-        Dim FuenteNormal As New Font("Verdana", 7, FontStyle.Regular)
-        Dim FuenteNegrita As New Font("Verdana", 8, FontStyle.Bold)
+        Static FuenteNormal As New Font("Verdana", 7, FontStyle.Regular)
+        Static FuenteNegrita As New Font("Verdana", 8, FontStyle.Bold)
 
         dtpFechaNacimiento.Visible = True
         lklNacimiento.Font = IIf(sender Is lklNacimiento, FuenteNegrita, FuenteNormal)
