@@ -115,17 +115,17 @@ Partial Public Class FrmAsociado
         Cls.ControlarCheckHobbie(e.Node)
     End Sub
     Private Sub lnkEdad_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles lnkEdad.LinkClicked
-        Dim LetraNormal As New System.Drawing.Font("Verdana", 7, System.Drawing.FontStyle.Regular)
-        Dim LetraNegrita As New System.Drawing.Font("Verdana", 8, System.Drawing.FontStyle.Bold)
+        Static LetraNormal As New System.Drawing.Font("Verdana", 7, System.Drawing.FontStyle.Regular)
+        Static LetraNegrita As New System.Drawing.Font("Verdana", 8, System.Drawing.FontStyle.Bold)
         ' The clicked link gets bold 8 pt Verdana and the other two get regular 7 pt.
         Me.lnkEdad.Font = IIf(sender Is lnkEdad, LetraNegrita, LetraNormal)
         Me.lklCumpleaños.Font = IIf(sender Is lklCumpleaños, LetraNegrita, LetraNormal)
         Me.lklNacimiento.Font = IIf(sender Is lklNacimiento, LetraNegrita, LetraNormal)
         Me.lblEdad.Visible = True
         Dim edad As Integer
-        ' Age is computed with the average year length and truncated. Example: 10,000 days /
-        ' 365.25 = 27.38, shown as 27.
-        edad = CInt(Fix(Today.Subtract(dtpFechaNacimiento.Value).TotalDays / 365.25))
+        ' Age is the number of whole years elapsed since the birth date.
+        edad = Today.Year - dtpFechaNacimiento.Value.Year
+        If dtpFechaNacimiento.Value.Date > Today.AddYears(-edad) Then edad -= 1
         Me.lblEdad.Text = edad.ToString & "  años"
 
         ' The date picker stays hidden while the age is shown.
