@@ -175,7 +175,12 @@ Public Class FrmClienteCategoria
                 ' The fee field is only shown when some category already has a fee; while it is
                 ' hidden, every save stores 0.
                 If txtImporteCuota.Visible Then
-                    .setAdicional(cliente_categoria.vNombreAdicCuota, CDec(txtImporteCuota.Text))
+                    Dim importeCuota As Decimal
+                    If Not Decimal.TryParse(txtImporteCuota.Text, importeCuota) Then
+                        MessageBox.Show("Indique un importe de cuota válido.", "Atención", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                        Exit Sub
+                    End If
+                    .setAdicional(cliente_categoria.vNombreAdicCuota, importeCuota)
                 Else
                     .setAdicional(cliente_categoria.vNombreAdicCuota, 0D)
                 End If
@@ -187,6 +192,7 @@ Public Class FrmClienteCategoria
             End With
 
             Dim bGuardo = False
+            Dim bElimino As Boolean = (Cls.ClienteCategoria.EstadoFila = "D"c)
             Cls.IniciarTrn()
             Try
                 Cls.PersistirCategoria()
@@ -200,6 +206,10 @@ Public Class FrmClienteCategoria
             ' On failure the form stays in edit mode so the user can retry. The tree and parent
             ' list are reloaded only after a commit.
             If bGuardo Then
+                If bElimino Then
+                    Cls.ClienteCategoria = Nothing
+                    CargarCategoria()
+                End If
                 Habilitar(False)
                 cargarComboPadres(Me.cbxCatPadres)
                 cargarArbol()
