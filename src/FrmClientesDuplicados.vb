@@ -41,8 +41,8 @@ Public Class FrmClientesDuplicados
 
     Private Sub lklPorNombre_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles lklPorCuil.LinkClicked, lklPorDni.LinkClicked, lklPorNombre.LinkClicked
         Me.Cursor = Cursors.WaitCursor
-        Dim letraGrande As New Font("Verdana", 11, FontStyle.Bold)
-        Dim letraChica As New Font("Verdana", 9, FontStyle.Regular)
+        Static letraGrande As New Font("Verdana", 11, FontStyle.Bold)
+        Static letraChica As New Font("Verdana", 9, FontStyle.Regular)
 
         colDNI.Visible = False
         colAyN.Visible = False
@@ -161,7 +161,7 @@ Public Class FrmClientesDuplicados
                         MessageBox.Show("Los clientes han sido reemplazados con éxito.", "Clientes Actualizados", MessageBoxButtons.OK, MessageBoxIcon.Information)
                         btnModificar.Text = "Modificar"
                         Dim a As cliente_duplicado = dgvRepetidos.CurrentRow.DataBoundItem
-                        a.v_lst_Duplicados("NOMBRE") = Nothing
+                        a.v_lst_Duplicados(buscarPor) = Nothing
                         dgvRepetidos_SelectionChanged(Nothing, Nothing)
                         ' One or zero records left means the group is no longer a duplicate. It is
                         ' removed from the list, and the handler runs again to load whichever
@@ -215,7 +215,7 @@ Public Class FrmClientesDuplicados
 
     Private Sub cmsClientes_Opening(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles cmsClientes.Opening
 
-        If bgsClientes.Position > -1 And btnCancelar.Enabled And Not dgvClientes.CurrentCell.ColumnIndex = colCliPreferido.Index And Not dgvClientes.CurrentCell.ColumnIndex = colCliReemplazar.Index And Not dgvClientes.CurrentCell.ColumnIndex = colCliComunicaciones.Index Then
+        If bgsClientes.Position > -1 AndAlso btnCancelar.Enabled AndAlso Not dgvClientes.CurrentCell.ColumnIndex = colCliPreferido.Index AndAlso Not dgvClientes.CurrentCell.ColumnIndex = colCliReemplazar.Index AndAlso Not dgvClientes.CurrentCell.ColumnIndex = colCliComunicaciones.Index Then
             btnUtilizarEste.Enabled = True
             If cls.Cliente.v_dupl_preferido Then
                 btnUtilizarEste.Text = "Reestablecer valores originales"
@@ -355,7 +355,7 @@ Public Class FrmClientesDuplicados
                 MessageBox.Show("El cliente ha sido dado de baja con correctamente.", "Éxito", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 btnModificar.Text = "Modificar"
                 Dim a As cliente_duplicado = dgvRepetidos.CurrentRow.DataBoundItem
-                a.v_lst_Duplicados("NOMBRE") = Nothing
+                a.v_lst_Duplicados(buscarPor) = Nothing
                 dgvRepetidos_SelectionChanged(Nothing, Nothing)
                 If cls.lstClientesReemplazo.Count <= 1 Then
                     bgsRepetidos.Remove(dgvRepetidos.CurrentRow.DataBoundItem)
@@ -418,14 +418,16 @@ Public Class FrmClientesDuplicados
                 .lstMail.AddRange(cls.Cliente.lstMail)
                 If .lstMail.Count > 0 Then .tienemail = True
             ElseIf indiceCol = colCliVinculos.Index Then
-                ' Links are skipped when the preferred client already has one with the same origin
-                ' and destination ids. Ids that point at the source client are then rewritten to
-                ' the preferred id, so the link moves over. For example, 7→12 copied from client
-                ' 12 to preferred client 5 is added as 7→5.
+                ' Ids that point at the source client are rewritten to the preferred id, so the
+                ' link moves over, and links are skipped when the preferred client already has one
+                ' with the resulting origin and destination ids. For example, 7→12 copied from
+                ' client 12 to preferred client 5 is added as 7→5.
                 For Each rel In cls.Cliente.lst_Relacion
-                    If .lst_Relacion.Find(Function(x) x.entidad_id_Origen = rel.entidad_id_Origen And x.entidad_id_Destino = rel.entidad_id_Destino) Is Nothing Then
-                        If rel.entidad_id_Origen = cls.Cliente.id Then rel.entidad_id_Origen = .id
-                        If rel.entidad_id_Destino = cls.Cliente.id Then rel.entidad_id_Destino = .id
+                    Dim origen = If(rel.entidad_id_Origen = cls.Cliente.id, .id, rel.entidad_id_Origen)
+                    Dim destino = If(rel.entidad_id_Destino = cls.Cliente.id, .id, rel.entidad_id_Destino)
+                    If .lst_Relacion.Find(Function(x) x.entidad_id_Origen = origen And x.entidad_id_Destino = destino) Is Nothing Then
+                        rel.entidad_id_Origen = origen
+                        rel.entidad_id_Destino = destino
                         .lst_Relacion.Add(rel)
                     End If
                 Next
