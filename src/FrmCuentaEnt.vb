@@ -123,6 +123,7 @@ Public Class FrmCuentaEnt
         Dim tb As TextBox = CType(sender, TextBox)
         If tb.TextLength = 0 Then
             ErrorProvider1.SetError(CType(sender, Control), "Indique el dato")
+            e.Cancel = True
         Else
             ErrorProvider1.SetError(CType(sender, Control), Nothing)
         End If
@@ -207,5 +208,6 @@ Public Class FrmCuentaEnt
             txtCbu.Text = CStr(frm.Tag)
             txtCbu.Focus()
         End If
+        frm.Dispose()
     End Sub
 End Class
