@@ -28,12 +28,12 @@ Public Class FrmDatosCrediticios
         cbxTipoPropiedad.DataSource = Instancia.lst_Tipo_Propiedad
         cbxTipoPropietario.DataSource = Instancia.Tipos_Propietario
         cbxTipoPropiedadRodado.DataSource = Instancia.lst_Tipo_Propietario_Rodado
-        ' A client with an Id is only marked for update and gets its address; the full credit data
-        ' is loaded only when Id is not positive.
+        ' A client with an Id is marked for update and its full credit data is loaded; the data is
+        ' also loaded when Id is not positive.
         If Cls.Cliente.Id > 0 Then
             Cls.Cliente.Dato_Crediticio.EstadoFila = "U"c
             Cls.Cliente.EstadoFila = "U"c
-            txtDomicilioDatosCrediticios.Text = Cls.Cliente.domicilio
+            CargarDatoCrediticio()
         Else
             CargarDatoCrediticio()
         End If
@@ -140,7 +140,7 @@ Public Class FrmDatosCrediticios
                 If .estado_propiedad <> "Propia" And .estado_propiedad <> "Alquilada" _
                     And .estado_propiedad <> "Prestada" And .estado_propiedad <> "Compartida" Then
                     cbxEstadoPropiedad.Text = "Otros"
-                    txtOtrosCasos.Text = .estado_propiedad & "."
+                    txtOtrosCasos.Text = If(.estado_propiedad.EndsWith("."), .estado_propiedad.Substring(0, .estado_propiedad.Length - 1), .estado_propiedad)
                     txtOtrosCasos.Visible = True
                 Else
                     cbxEstadoPropiedad.Text = .estado_propiedad
@@ -186,21 +186,21 @@ Public Class FrmDatosCrediticios
             If .tipo_propietario_rodado <> "" Then cbxTipoPropiedadRodado.Text = .tipo_propietario_rodado
             ' Each reference is read by fixed offsets in the order house, address, phone, contact,
             ' with widths 10, 30, 20 and 30 to match the text boxes' MaxLength. A stored string
-            ' shorter than the last slice end (269) makes Substring throw
-            ' ArgumentOutOfRangeException.
+            ' shorter than the last slice end (270) is padded with spaces before slicing.
             If .referenciascomerciales.Length > 0 Then
-                txtCasa1.Text = .referenciascomerciales.Substring(0, 10)
-                txtDomicilio1.Text = .referenciascomerciales.Substring(9, 30)
-                txtTEParticular1.Text = .referenciascomerciales.Substring(39, 20)
-                txtContacto1.Text = .referenciascomerciales.Substring(59, 30)
-                txtCasa2.Text = .referenciascomerciales.Substring(89, 10)
-                txtDomicilio2.Text = .referenciascomerciales.Substring(99, 30)
-                txtTEParticular2.Text = .referenciascomerciales.Substring(129, 20)
-                txtContacto2.Text = .referenciascomerciales.Substring(149, 30)
-                txtCasa3.Text = .referenciascomerciales.Substring(179, 10)
-                txtDomicilio3.Text = .referenciascomerciales.Substring(189, 30)
-                txtTEParticular3.Text = .referenciascomerciales.Substring(219, 20)
-                txtContacto3.Text = .referenciascomerciales.Substring(239, 30)
+                Dim refs As String = .referenciascomerciales.PadRight(270)
+                txtCasa1.Text = refs.Substring(0, 10).TrimEnd()
+                txtDomicilio1.Text = refs.Substring(10, 30).TrimEnd()
+                txtTEParticular1.Text = refs.Substring(40, 20).TrimEnd()
+                txtContacto1.Text = refs.Substring(60, 30).TrimEnd()
+                txtCasa2.Text = refs.Substring(90, 10).TrimEnd()
+                txtDomicilio2.Text = refs.Substring(100, 30).TrimEnd()
+                txtTEParticular2.Text = refs.Substring(130, 20).TrimEnd()
+                txtContacto2.Text = refs.Substring(150, 30).TrimEnd()
+                txtCasa3.Text = refs.Substring(180, 10).TrimEnd()
+                txtDomicilio3.Text = refs.Substring(190, 30).TrimEnd()
+                txtTEParticular3.Text = refs.Substring(220, 20).TrimEnd()
+                txtContacto3.Text = refs.Substring(240, 30).TrimEnd()
             End If
 
             chkAutoriza.Checked = .autoriza_referencia
@@ -274,11 +274,11 @@ Public Class FrmDatosCrediticios
             .patente = txtPatente.Text
             If IsNumeric(txtValor.Text) Then .valor = txtValor.Text
             If cbxTipoPropiedadRodado.Text <> "" Then .Tipo_Propietario_Rodado = cbxTipoPropiedadRodado.Text
-            ' The parts are joined unpadded in the same order the load slices them. The load reads
-            ' fixed offsets, so the slices only line up when each part fills its width.
-            .REFERENCIASCOMERCIALES = txtCasa1.Text & txtDomicilio1.Text & txtTEParticular1.Text & txtContacto1.Text _
-                                  & txtCasa2.Text & txtDomicilio2.Text & txtTEParticular2.Text & txtContacto2.Text _
-                                  & txtCasa3.Text & txtDomicilio3.Text & txtTEParticular3.Text & txtContacto3.Text
+            ' The parts are joined in the same order the load slices them, each padded to its width
+            ' so the fixed offsets the load reads line up.
+            .REFERENCIASCOMERCIALES = txtCasa1.Text.PadRight(10) & txtDomicilio1.Text.PadRight(30) & txtTEParticular1.Text.PadRight(20) & txtContacto1.Text.PadRight(30) _
+                                  & txtCasa2.Text.PadRight(10) & txtDomicilio2.Text.PadRight(30) & txtTEParticular2.Text.PadRight(20) & txtContacto2.Text.PadRight(30) _
+                                  & txtCasa3.Text.PadRight(10) & txtDomicilio3.Text.PadRight(30) & txtTEParticular3.Text.PadRight(20) & txtContacto3.Text.PadRight(30)
             .AUTORIZA_REFERENCIA = chkAutoriza.Checked
             ' The credit record takes the client's entidad_Id so both point to the same entity.
             .entidad_id = Cls.Cliente.entidad_Id
