@@ -118,7 +118,8 @@ Public Class FrmEntidadRelacion
 
     Private Sub ModificarToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ModificarToolStripMenuItem.Click
         If dgvPersonasRelacionadas.SelectedRows.Count > 0 Then
-            Dim ent As entidad = CType(dgvPersonasRelacionadas.CurrentRow.DataBoundItem, relacion).Entidad_destino
+            Dim r As relacion = CType(dgvPersonasRelacionadas.CurrentRow.DataBoundItem, relacion)
+            Dim ent As entidad = If(r.entidad_id_Origen <> Cls.Entidad.id, r.Entidad_origen, r.Entidad_destino)
             Dim f As New FrmPersona(ent, False)
             If f.ShowDialog = DialogResult.OK Then ReiniciarGrid()
         End If
