@@ -57,6 +57,12 @@ Public Class FrmEnviarMailComprobantes
         ' Continue only if every child control's Validating handler passes.
         Dim resultadoValidacion As Boolean = Me.ValidateChildren
         If resultadoValidacion = True Then
+            If chkGuardarMail.Checked Then
+                If (Not Me.guardarNuevoMail()) Then
+                    Exit Sub
+                End If
+            End If
+
             For Each item In clbDestinatario.CheckedItems
                 Me.listCorreo.Add(item)
             Next
@@ -66,12 +72,6 @@ Public Class FrmEnviarMailComprobantes
             If cbxRemitente.Enabled Then
                 If cbxRemitente.SelectedIndex <> -1 Then
                     Me.listCorreo.Add(cbxRemitente.SelectedItem)
-                End If
-            End If
-
-            If chkGuardarMail.Checked Then
-                If (Not Me.guardarNuevoMail()) Then
-                    Exit Sub
                 End If
             End If
 
@@ -90,10 +90,11 @@ Public Class FrmEnviarMailComprobantes
         connAux.IniciarTrn()
 
         Try
-            ' First throws when no entry is flagged "N"; that lands in the Catch, which rolls
-            ' back, shows the message and returns False.
-            Dim mailNuevo As mail = listCorreo.First(Function(x) x.EstadoFila = "N")
-            mailNuevo.InsertUpdate(connAux.getConn, connAux.gettrn)
+            ' The last entry flagged "N" is the one shown; with none there is nothing to insert.
+            Dim mailNuevo As mail = listCorreo.LastOrDefault(Function(x) x.EstadoFila = "N")
+            If mailNuevo IsNot Nothing Then
+                mailNuevo.InsertUpdate(connAux.getConn, connAux.gettrn)
+            End If
             connAux.gettrn.Commit()
             resultado = True
         Catch ex As Exception
