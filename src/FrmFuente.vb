@@ -44,6 +44,7 @@ Public Class FrmFuente
 
     Private Sub AgregarToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AgregarToolStripButton.Click
         NombreTextBox.Text = ""
+        FuenteDataGridView.Enabled = False
         Panel2.Enabled = True
         Cls.Fuente = New fuente
         Cls.Fuente.EstadoFila = "N"c
@@ -131,6 +132,7 @@ Public Class FrmFuente
         If Me.ValidateChildren = False Then
             Exit Sub
         End If
+        Dim nombreAnt = Cls.Fuente.nombre, tipoAnt = Cls.Fuente.tipo, fechaAnt = Cls.Fuente.fecha
         With Cls.Fuente
             .nombre = NombreTextBox.Text
             .tipo = TipoComboBox.Text
@@ -151,6 +153,7 @@ Public Class FrmFuente
             blnCommitOK = True
         Catch ex As System.Exception
             Cls.gettrn.Rollback()
+            Cls.Fuente.nombre = nombreAnt : Cls.Fuente.tipo = tipoAnt : Cls.Fuente.fecha = fechaAnt
             MessageBox.Show("Ha ocurrido un error." + vbCrLf + ex.Message, "Error")
         End Try
         If blnCommitOK Then
