@@ -58,6 +58,8 @@ Public Class FrmOcupacion
         ' On empty text the form stays in edit mode so the entry can be corrected.
         If txtOcupacion.Text <> "" Then
             With cls.Ocupacion
+                Dim ocupacionAnterior = .ocupacion
+                Dim fechaAnterior = .fecha_celebracion
                 .ocupacion = txtOcupacion.Text
                 .fecha_celebracion = dtpDiaCelebracion.Value
                 Try
@@ -73,7 +75,10 @@ Public Class FrmOcupacion
                     ' adding or removing the same entry again.
                     .EstadoFila = Nothing
                 Catch ex As Exception
+                    .ocupacion = ocupacionAnterior
+                    .fecha_celebracion = fechaAnterior
                     MessageBox.Show("Ha ocurrido un error al  guardar.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Exit Sub
                 End Try
             End With
         Else
