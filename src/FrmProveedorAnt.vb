@@ -306,6 +306,7 @@ Partial Public Class FrmProveedorAnt
 
     Private Sub ModificarToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ModificarToolStripMenuItem1.Click
 
+        If BsProvCuenta.Position < 0 Then Exit Sub
         Dim frm As New FrmCuentaEnt(BsProvCuenta.Item(BsProvCuenta.Position))
         If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
             BsProvCuenta.DataSource = Cls.Proveedor.Entidad.lstEntidadCuenta.Where(Function(ec) ec.EstadoFila <> "D").ToList
@@ -316,6 +317,7 @@ Partial Public Class FrmProveedorAnt
 
     Private Sub EliminarToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EliminarToolStripMenuItem.Click
 
+        If BsProvCuenta.Position < 0 Then Exit Sub
         Dim v As entidad_cuenta = BsProvCuenta.Item(BsProvCuenta.Position)
 
         If MessageBox.Show("¿Está seguro que desea eliminar la cuenta " & v.descripcion & "?", "Confirmación", MessageBoxButtons.YesNo, MessageBoxIcon.None, MessageBoxDefaultButton.Button2) = System.Windows.Forms.DialogResult.Yes Then
