@@ -131,6 +131,8 @@ Public Class FrmSucursal
     Private Sub btnGuardar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGuardar.Click
         If txtNroSuc.Text.Trim.Equals("") Or txtNroSuc.Text.Length = 0 Then
             ErrorProvider1.SetError(txtNroSuc, "Ingrese número de sucursal.")
+        ElseIf Not Integer.TryParse(txtNroSuc.Text, Nothing) Then
+            ErrorProvider1.SetError(txtNroSuc, "Ingrese número de sucursal.")
         ElseIf txtNombre.Text.Trim.Equals("") Or txtNombre.Text.Length = 0 Then
             ErrorProvider1.SetError(txtNombre, "Ingrese nombre de sucursal.")
         ElseIf lblEntidad.Text.Trim.Equals("") Then
@@ -156,11 +158,12 @@ Public Class FrmSucursal
             End With
             Try
                 cls.PerisistirSucursal()
-                ' The shared active list is cleared and then read again, so the grid binds to
-                ' whatever lst_SucursalActivas returns after the save, not to the list it showed
+                ' Both shared lists are cleared and the current view is loaded again, so the grid
+                ' binds to the lists as they are after the save, not to the list it showed
                 ' before.
                 Instancia.lst_SucursalActivas = Nothing
-                sucursalBinding.DataSource = Instancia.lst_SucursalActivas
+                Instancia.lst_Sucursal = Nothing
+                cargarSucursales(Not chkEliminados.Checked)
                 sucursalBinding.ResetBindings(False)
                 colMarca.Visible = CBool(mostarColumnaMarca())
                 cerrarTodo(True)
@@ -179,7 +182,7 @@ Public Class FrmSucursal
     End Sub
 
     Private Sub btnBuscarEnt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarEnt.Click
-        Dim dlg As New DlgEntidad("Todos")
+        Using dlg As New DlgEntidad("Todos")
         With dlg
             If .ShowDialog() = DialogResult.OK Then
                 cls.Sucursal.Entidad = CType(dlg.Tag, modEntities.entidad)
@@ -187,6 +190,7 @@ Public Class FrmSucursal
                 MostrarEntidad(cls.Sucursal.Entidad)
             End If
         End With
+        End Using
     End Sub
 
     Private Sub MostrarEntidad(ByVal Entidad As modEntities.entidad)
