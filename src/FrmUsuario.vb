@@ -206,6 +206,7 @@ Public Class FrmUsuario : Inherits Form
             bgsTelefonos.DataSource = Cls.FillTelefonosUsuario
             bgsTelefonos.ResetBindings(False)
         End If
+        Dlg.Dispose()
         Dlg = Nothing
     End Sub
     Private Sub btnEditTel_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnEditTel.Click
@@ -220,6 +221,7 @@ Public Class FrmUsuario : Inherits Form
             bgsTelefonos.ResetBindings(False)
 
         End If
+        Dlg.Dispose()
         Dlg = Nothing
     End Sub
     Private Sub btnRemTel_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnRemTel.Click
@@ -240,6 +242,7 @@ Public Class FrmUsuario : Inherits Form
             bgsEmail.DataSource = Cls.FillEmailsUsuario
             bgsEmail.ResetBindings(False)
         End If
+        Frm.Dispose()
     End Sub
 
     Private Sub btnRemMail_Click(sender As Object, e As EventArgs) Handles btnRemMail.Click
@@ -301,9 +304,11 @@ Public Class FrmUsuario : Inherits Form
                 If Cls.SaveUsuario() Then
                     MessageBox.Show("El Usuario se ha dado de alta.", "Alta Usuario", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Me.DialogResult = DialogResult.OK
+                    Cls.gettrn.Commit()
+                    Me.Close()
+                Else
+                    Cls.gettrn.Rollback()
                 End If
-                Cls.gettrn.Commit()
-                Me.Close()
             Catch ex As Exception
                 Cls.gettrn.Rollback()
                 MessageBox.Show("Ha ocurrido un error." & vbCrLf & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
