@@ -174,6 +174,8 @@ Public Class FrmUsuarioAutogestion
             cargarComboMails()
         End If
 
+        frmNuevoMail.Dispose()
+
     End Sub
 
 
