@@ -145,7 +145,7 @@ Partial Public Class FrmAsociado
         Cls.Cliente.lstFoto.Add(xFoto)
 
         nroFoto = vLstFoto.FindAll(Function(x) x.EstadoFila <> "D").Count
-        nroFoto = xFoto.nro_orden
+        nroFoto = getLstFotoPerfil().IndexOf(xFoto) + 1
         MostrarFoto()
         Return True
 
@@ -282,6 +282,8 @@ Partial Public Class FrmAsociado
             End If
         Else
             lblEntidadBuscada.Text = ""
+            lblEntidadBuscada.Tag = Nothing
+            ErrorProvider1.SetError(btnAgregarRelacion, Nothing)
             btnAgregarRelacion.Enabled = False
             btnCancelarRelacion.Enabled = False
         End If
@@ -478,8 +480,8 @@ Partial Public Class FrmAsociado
     End Sub
     Sub calcularImc()
         ' The index is cleared unless both weight and height are numeric and the height is not the
-        ' literal "0". The result feeds txtImc_TextChanged, which refreshes the diagnosis.
-        If IsNumeric(txtPeso.Text) AndAlso IsNumeric(txtEstatura.Text) AndAlso txtEstatura.Text <> "0" Then
+        ' value zero. The result feeds txtImc_TextChanged, which refreshes the diagnosis.
+        If IsNumeric(txtPeso.Text) AndAlso IsNumeric(txtEstatura.Text) AndAlso CDec(txtEstatura.Text) <> 0 Then
 
             txtImc.Text = cliente_nutricional.getIMC(CDec(txtPeso.Text), CDec(txtEstatura.Text))
         Else
