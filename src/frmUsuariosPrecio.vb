@@ -50,10 +50,11 @@ Public Class FrmUsuariosPrecio
     ' Procedimiento para cargar los valores por defecto
     Private Sub CargarValoresDefecto()
         ' Obtén el valor del parámetro para la lista de precios por defecto
-        ListaDefecto = CInt(parametro.GetValor("LISTA ID POR DEFECTO", "0", "ID de la lista de precio por defecto para el caso de clientes que utilicen listas de precios", ClsEnumerados.Acceso.Todos))
+        Dim valor As String = CStr(parametro.GetValor("LISTA ID POR DEFECTO", "0", "ID de la lista de precio por defecto para el caso de clientes que utilicen listas de precios", ClsEnumerados.Acceso.Todos))
+        ListaDefecto = If(IsNumeric(valor), CInt(valor), 0)
 
         ' Si el valor no es un número válido o no existe en la lista, valida que sea 0
-        If Not IsNumeric(ListaDefecto) OrElse (ListaDefecto <> 0 AndAlso Not ClsEnumerados.Instancia.lstListaPrecio.Exists(Function(x) x.id = ListaDefecto)) Then
+        If Not IsNumeric(valor) OrElse (ListaDefecto <> 0 AndAlso Not ClsEnumerados.Instancia.lstListaPrecio.Exists(Function(x) x.id = ListaDefecto)) Then
             ' A parameter naming a list not found in lstListaPrecio falls back to 0, so no row
             ' matches it.
             ListaDefecto = 0
