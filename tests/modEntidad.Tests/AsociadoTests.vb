@@ -100,6 +100,13 @@ Public Class AsociadoTests
                     Assert.Equal(DialogResult.OK, f.DialogResult)
                 End Using
                 Assert.Equal("01" & siguiente.ToString("0000"), Escalar("SELECT c.legajo FROM cliente c JOIN entidad e ON e.id=c.entidad_id WHERE e.apellido=@p0", apellido))
+                ' A stored legajo shorter than the prefix is taken as the prefix.
+                Dim corto = NuevoCliente(Unico("Corto"))
+                Ejecutar("UPDATE cliente SET legajo='7' WHERE entidad_id=@p0", corto.id)
+                Using f As New FrmAsociado(Leer(corto.id))
+                    f.Show()
+                    Assert.Equal("07", f.txtPrefijoLegajo.Text)
+                End Using
             End Sub)))
         Assert.Contains(r.Mensajes, Function(m) m.Contains("mismo Número de Documento"))
     End Sub
@@ -288,6 +295,8 @@ Public Class AsociadoTests
                 Using f = Ficha()
                     f.tbcAsociado.SelectedTab = f.TabDatosNutricionales
                     f.txtPeso.Text = "80"
+                    f.txtEstatura.Text = "00"
+                    Assert.Equal("", f.txtImc.Text)
                     f.txtEstatura.Text = (1.6D).ToString
                     Assert.Equal((31.25D).ToString, f.txtImc.Text)
                     Assert.Equal("Obesidad grado I", f.lblDiagNutric.Text)
@@ -312,6 +321,15 @@ Public Class AsociadoTests
                 End Using
                 Assert.Equal(2L, CLng(Escalar("SELECT COUNT(*) FROM cliente_intolerancias WHERE cliente_id=@p0", cli)))
             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LaEdadSonLosAniosCumplidos()
+        Using f = Ficha()
+            f.dtpFechaNacimiento.Value = Today.AddYears(-5)
+            GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.lnkEdad, {New LinkLabelLinkClickedEventArgs(f.lnkEdad.Links(0))})
+            Assert.Equal("5  años", f.lblEdad.Text)
+        End Using
     End Sub
 
     <Fact>

@@ -29,6 +29,11 @@ Public Class FrmClienteCategoriaTests
         Using f As New FrmClienteCategoria(ClsVariablesSesion.Instancia)
             f.Show()
             f.btnNueva.PerformClick()
+            f.txtImporteCuota.Text = ""
+            Dialogos.Responder(DialogResult.OK)
+            Guardar(f, nombre)
+            Assert.Null(Categoria(nombre))
+            f.txtImporteCuota.Text = "0"
             Guardar(f, nombre)
             Dim padre = Categoria(nombre)
             Assert.Equal(0, padre.padre_id)

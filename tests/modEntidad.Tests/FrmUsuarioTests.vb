@@ -27,6 +27,9 @@ Public Class FrmUsuarioTests
             frm.txtApellido.Text = "Usuario" & suf
             frm.txtNombre.Text = "Nuevo"
             frm.txtUsuario.Text = "u" & suf
+            frm.CheckBoxFechaNacimiento.Checked = True
+            frm.dtpFechaNac.Value = New Date(1990, 5, 5)
+            frm.CheckBoxFechaNacimiento.Checked = False
             Dialogos.AlAbrir(Of FrmTelefono)(Sub(f)
                                                  f.txtNumero.Text = "4567890"
                                                  f.btnAceptar.PerformClick()
@@ -50,6 +53,7 @@ Public Class FrmUsuarioTests
         Dim u As New usuario
         u.FillByUsuario(id, s.getConn)
         Assert.Equal(("u" & suf, "Nuevo"), (u.usuario, u.nombre))
+        Assert.Equal(New Date(1900, 1, 1), u.fecha_nacimiento)
         Assert.Equal("4567890", u.lst_Telefono.Single.numero)
         Assert.Equal("u" & suf & "@example.com", u.lstMail.Single.v_email)
         Assert.Equal({1, otra}, u.lst_UsuarioSucursal.Select(Function(x) x.sucursal_id).OrderBy(Function(x) x))

@@ -27,6 +27,10 @@ Public Class SucursalesTests
         Using frm As New FrmSucursal(ClsVariablesSesion.Instancia)
             frm.Show()
             frm.btnNuevo.PerformClick()
+            frm.txtNroSuc.Text = "siete"
+            frm.txtNombre.Text = nombre
+            frm.btnGuardar.PerformClick()
+            Assert.Equal("Ingrese número de sucursal.", frm.ErrorProvider1.GetError(frm.txtNroSuc))
             frm.txtNroSuc.Text = "7"
             frm.txtNombre.Text = nombre
             frm.txtDir.Text = "Calle 7"
