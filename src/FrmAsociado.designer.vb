@@ -1217,9 +1217,9 @@ Partial Class FrmAsociado
         Me.lblPais.ForeColor = System.Drawing.Color.White
         Me.lblPais.Location = New System.Drawing.Point(60, 147)
         Me.lblPais.Name = "lblPais"
-        InitializeComponentPart2()
-        InitializeComponentPart3()
-        InitializeComponentPart4()
+        InitializeComponentDatosPersonales()
+        InitializeComponentDatosCrediticios()
+        InitializeComponentNutricionYFidelizacion()
     End Sub
 
 End Class
