@@ -28,15 +28,12 @@ Public Class FrmDatosCrediticios
         cbxTipoPropiedad.DataSource = Instancia.lst_Tipo_Propiedad
         cbxTipoPropietario.DataSource = Instancia.Tipos_Propietario
         cbxTipoPropiedadRodado.DataSource = Instancia.lst_Tipo_Propietario_Rodado
-        ' A client with an Id is marked for update and its full credit data is loaded; the data is
-        ' also loaded when Id is not positive.
+        ' A client with an Id is marked for update; the credit data is loaded in either case.
         If Cls.Cliente.Id > 0 Then
             Cls.Cliente.Dato_Crediticio.EstadoFila = "U"c
             Cls.Cliente.EstadoFila = "U"c
-            CargarDatoCrediticio()
-        Else
-            CargarDatoCrediticio()
         End If
+        CargarDatoCrediticio()
         txtDomicilio1.Select()
     End Sub
 

@@ -164,8 +164,6 @@ Public Class FrmSucursal
                 Instancia.lst_SucursalActivas = Nothing
                 Instancia.lst_Sucursal = Nothing
                 cargarSucursales(Not chkEliminados.Checked)
-                sucursalBinding.ResetBindings(False)
-                colMarca.Visible = CBool(mostarColumnaMarca())
                 cerrarTodo(True)
             Catch ex As Exception
                 MessageBox.Show("Ha ocurrido un error al  guardar.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)

@@ -54,7 +54,7 @@ Public Class FrmUsuariosPrecio
         ListaDefecto = If(IsNumeric(valor), CInt(valor), 0)
 
         ' Si el valor no es un número válido o no existe en la lista, valida que sea 0
-        If Not IsNumeric(valor) OrElse (ListaDefecto <> 0 AndAlso Not ClsEnumerados.Instancia.lstListaPrecio.Exists(Function(x) x.id = ListaDefecto)) Then
+        If ListaDefecto <> 0 AndAlso Not ClsEnumerados.Instancia.lstListaPrecio.Exists(Function(x) x.id = ListaDefecto) Then
             ' A parameter naming a list not found in lstListaPrecio falls back to 0, so no row
             ' matches it.
             ListaDefecto = 0
