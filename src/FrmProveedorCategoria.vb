@@ -105,19 +105,19 @@ Public Class FrmProveedorCategoria
                 cargarComboPadres()
                 CerrarTodo()
                 cargarArbol()
+                ' The toolbar returns to browse state once saved; failed validation or a rollback
+                ' leaves the edit open to be corrected and saved again.
+                trvCategorias.Enabled = True
+                btnModificar.Enabled = True
+                btnNuevo.Enabled = True
+                btnEliminar.Enabled = True
+                btnGuardar.Enabled = False
+                btnCancelar.Enabled = False
             Catch ex As Exception
                 Cls.gettrn.Rollback()
                 MessageBox.Show("Se produjo un error " & ex.Message, "ATENCION", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
         End If
-        ' The toolbar returns to browse state in every outcome, including failed validation or a
-        ' rollback.
-        trvCategorias.Enabled = True
-        btnModificar.Enabled = True
-        btnNuevo.Enabled = True
-        btnEliminar.Enabled = True
-        btnGuardar.Enabled = False
-        btnCancelar.Enabled = False
     End Sub
     Private Sub trvCategorias_AfterSelect(sender As Object, e As TreeViewEventArgs) Handles trvCategorias.AfterSelect
         Panel2.Enabled = False
