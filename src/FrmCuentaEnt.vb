@@ -9,6 +9,8 @@ Public Class FrmCuentaEnt
     ''' </summary>
     Dim CuitObligatorio As Boolean = True
     Dim CheckCajaAhorro As Boolean? = Nothing
+    ' The type and CBU as the dialog found them, put back when it closes without OK.
+    Dim TipoAlAbrir, CbuAlAbrir As String
 
 
     Public Sub New()
@@ -62,11 +64,13 @@ Public Class FrmCuentaEnt
         ' Add any initialization after the InitializeComponent() call.
         ClsVariablesSesion.Instancia = VariableSesion
         ' The passed entity is edited in place. The type and CBU handlers write to it while the
-        ' dialog is open, so those changes stay even if the user cancels.
+        ' dialog is open, and closing without OK puts them back.
         cls.EntidadCuenta = EC
         Me.CuitObligatorio = cuitObligatorio
     End Sub
     Private Sub FrmCuentaProv_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        TipoAlAbrir = cls.EntidadCuenta.tipo
+        CbuAlAbrir = cls.EntidadCuenta.cbu
         CargarCuenta()
 
         txtNombre.Select()
@@ -199,6 +203,13 @@ Public Class FrmCuentaEnt
     Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_Button.Click
         DialogResult = Windows.Forms.DialogResult.Cancel
         Me.Close()
+    End Sub
+
+    Private Sub FrmCuentaEnt_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles MyBase.FormClosing
+        If DialogResult <> Windows.Forms.DialogResult.OK Then
+            cls.EntidadCuenta.tipo = TipoAlAbrir
+            cls.EntidadCuenta.cbu = CbuAlAbrir
+        End If
     End Sub
 
     Private Sub lklNroCuenta_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles lklNroCuenta.LinkClicked

@@ -35,6 +35,19 @@ Public Class FrmCuentaEntTests
     End Sub
 
     <Fact>
+    Public Sub CancelarDejaComoEstabaLaCuentaQueSeModifica()
+        Dim cuenta As New entidad_cuenta With {.descripcion = "SUELDOS", .banco = "B", .cuit = "20-12345678-6", .tipo = "CAJA DE AHORRO", .cbu = "2850590940090418135201"}
+        Using frm As New FrmCuentaEnt(cuenta)
+            frm.Show()
+            frm.rbtCtaCte.Checked = True
+            frm.txtCbu.Text = "2850590940090418135202"
+            frm.OK_Button.PerformClick()
+            frm.Cancel_Button.PerformClick()
+        End Using
+        Assert.Equal(("CAJA DE AHORRO", "2850590940090418135201"), (cuenta.tipo, cuenta.cbu))
+    End Sub
+
+    <Fact>
     Public Sub NroCuentaArmaUnCbuValido()
         Using frm As New FrmCuentaEntNro
             frm.Show()
