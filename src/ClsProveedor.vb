@@ -763,6 +763,9 @@ Public Class ClsProveedor
                     End If
 
                     cargarEntidadEnProveedor(nent)
+                Else
+                    ' Cancelling the pick takes no entity: both records stay as they were.
+                    Exit Sub
                 End If
             End If
             ' The matched entity already exists, so it is saved as an update even when the
