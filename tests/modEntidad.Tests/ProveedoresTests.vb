@@ -96,6 +96,24 @@ Public Class ProveedoresTests
     End Sub
 
     <Fact>
+    Public Sub FrmProveedorNoTomaNingunaPersonaSiSeCancelaLaEleccion()
+        Dim razon = Unico()
+        NuevoProveedor(razon)
+        NuevoProveedor(razon)
+        Using f As New FrmProveedor(ClsVariablesSesion.Instancia)
+            f.Show()
+            f.CheckBoxFechaNacimiento.Checked = True
+            f.dtpFechaNac.Value = New Date(1975, 3, 4)
+            f.txtApellido.Text = razon
+            Dialogos.Responder(DialogResult.Yes)
+            Dialogos.AlAbrir(Of DlgEntidad)(Sub(d) d.btnCancelar.PerformClick())
+            GetType(Control).GetMethod("OnLostFocus", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.txtNombre, {EventArgs.Empty})
+            Assert.True(f.CheckBoxFechaNacimiento.Checked)
+            Assert.Equal(New Date(1975, 3, 4), f.dtpFechaNac.Value)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub DlgProveedorBuscaPorNombreYLegajoYAvisaSiNoHayResultados()
         Dim p = NuevoProveedor(Unico()), otro = NuevoProveedor(p.razon_social & " Molinos del Plata")
         Using d As New DlgProveedor, r As New RespondeMensajes(DialogResult.OK)
@@ -226,6 +244,22 @@ Public Class ProveedoresTests
         Dim ids = proveedor_categoria.FillList(conn).Select(Function(c) c.id).ToList
         Assert.Contains(padre.id, ids)
         Assert.DoesNotContain(hija.id, ids)
+    End Sub
+
+    <Fact>
+    Public Sub FrmProveedorCategoriaQueNoSeGuardaSigueEnEdicion()
+        Dim nombre = UCase(Unico())
+        Using f As New FrmProveedorCategoria, r As New RespondeMensajes(DialogResult.OK)
+            f.Show()
+            f.btnNuevo.PerformClick()
+            f.txtCategoria.Text = nombre & New String("X"c, 100)
+            f.btnGuardar.PerformClick()
+            Assert.StartsWith("ATENCION: Se produjo un error", Assert.Single(r.Mensajes))
+            Assert.True(f.btnGuardar.Enabled)
+            f.txtCategoria.Text = nombre
+            f.btnGuardar.PerformClick()
+            Assert.NotNull(Nodo(f.trvCategorias.Nodes, nombre))
+        End Using
     End Sub
 
     ''' <summary>Fills the next FrmCuentaEnt with a current account named nombre and accepts it.</summary>
