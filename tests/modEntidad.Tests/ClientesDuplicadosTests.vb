@@ -73,6 +73,10 @@ Public Class ClientesDuplicadosTests
         Dim tel = Ejecutar("INSERT INTO telefono (entidad_id, numero) VALUES (@p0, '4444')", b.id)
         Dim mai = Ejecutar("INSERT INTO mail (entidad_id, direccion, dominio) VALUES (@p0, 'b', 'example.com')", b.id)
         Dim rel = Ejecutar("INSERT INTO relacion (entidad_id_Origen, entidad_id_Destino, relacion) VALUES (@p0, @p1, 'HIJO/A')", b.id, NuevoCliente(Unico("Hijo")).id)
+        Dim hija = NuevoCliente(Unico("Hija")).id
+        For Each id In {a.id, b.id}
+            Ejecutar("INSERT INTO relacion (entidad_id_Origen, entidad_id_Destino, relacion) VALUES (@p0, @p1, 'HIJO/A')", id, hija)
+        Next
         Dim cpte = Ejecutar("INSERT INTO comprobante (entidad_id) VALUES (@p0)", b.id)
         Using f As New FrmClientesDuplicados, r As New RespondeMensajes(DialogResult.Yes)
             f.Show()
@@ -93,6 +97,7 @@ Public Class ClientesDuplicadosTests
                        ("telefono", "entidad_id", tel), ("mail", "entidad_id", mai), ("relacion", "entidad_id_Origen", rel), ("comprobante", "entidad_id", cpte)}
             Assert.Equal(x.Item1 & " " & a.id, x.Item1 & " " & CInt(Escalar("SELECT " & x.Item2 & " FROM " & x.Item1 & " WHERE id=@p0", x.Item3)))
         Next
+        Assert.Equal(1L, CLng(Escalar("SELECT COUNT(*) FROM relacion WHERE entidad_id_Origen=@p0 AND entidad_id_Destino=@p1", a.id, hija)))
         Assert.True(CBool(Escalar("SELECT baja FROM entidad WHERE id=@p0", b.id)))
         Assert.NotEqual(New Date(1900, 1, 1), CDate(Escalar("SELECT baja_cliente FROM cliente WHERE entidad_id=@p0", b.id)))
         Assert.False(CBool(Escalar("SELECT baja FROM entidad WHERE id=@p0", a.id)))
