@@ -107,7 +107,6 @@ Public Class FrmProveedorCategoria
                 cargarArbol()
                 ' The toolbar returns to browse state once saved; failed validation or a rollback
                 ' leaves the edit open to be corrected and saved again.
-                trvCategorias.Enabled = True
                 btnModificar.Enabled = True
                 btnNuevo.Enabled = True
                 btnEliminar.Enabled = True
